@@ -1,0 +1,60 @@
+Partial Class Configuratie
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RMTextKopieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RMTextPlakken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RegelKnippenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegelKopierenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegelPlakkenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ABDataRegelOmlaag3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABDataRegelOmhoog3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RMGrid As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents KolomUitvullenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IntervalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UitvInterval As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents AantalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UitvAantal As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UitvoerenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RegelKnippenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegelKopierenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegelPlakkenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ABDataRegelomlaag2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABDataRegelOmhoog2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RMCheckBox As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AllesSelecteren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AllesDeselecteren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KolomKopieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KolomPlakken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RegelKnippenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegelKopierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegelPlakkenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ABDataRegelOmlaag As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABDataRegelOmhoog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABPos As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AbActive As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Lok_nr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LokNaam As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AO As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR1 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR2 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR3 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR4 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR5 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR6 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR7 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR8 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR9 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR10 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR11 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR12 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents OGR13 As System.Windows.Forms.DataGridViewCheckBoxColumn
+
+End Class
