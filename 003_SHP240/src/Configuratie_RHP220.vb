@@ -79,7 +79,7 @@ Partial Public Class Configuratie
         ' earlier save.
         System.Array.Clear(Variabelen.LTBitPatternClass, 0, 1687)
         System.Array.Clear(Variabelen.LTBitPatterngroup, 0, 343)
-        For lestijd = 1 To 6
+        For lestijd As Integer = 1 To 6
             For lesuur As Integer = 0 To Val(MaxAB.Text) - 1
                 If ABData.Item("LT" & Trim(Str(lestijd)), lesuur).Value = True And ABData.Item("AbActive", lesuur).Value = True Then
                     Variabelen.LTBitPatternClass(lestijd, CInt(ABData.Item("ABPos", lesuur).Value)) = True

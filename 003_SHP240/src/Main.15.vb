@@ -406,6 +406,16 @@ Retry:
 
     Private Delegate Function LowLevelKeyboardProcDelegate(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
+    ''' <summary>Target of the keyboard hook delegate; nothing installs the hook, so keys pass on.</summary>
+    Private Function HookCallback(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+        Return IntPtr.Zero
+    End Function
+
+    ''' <summary>The address byte of line card KaartAdres (1..24): the inverse of GetCardAdres.</summary>
+    Public Function SetCardadres(ByVal KaartAdres As Integer) As Byte
+        Return CByte(((KaartAdres - 1) \ 6) * 8 + ((KaartAdres - 1) Mod 6) + 1)
+    End Function
+
     Public Structure POINTAPI
         Public x As Integer
         Public y As Integer

@@ -55,4 +55,40 @@ Partial Class Main
     Friend WithEvents AckNackTimer As System.Windows.Forms.Timer
     Public WithEvents SerialTimer As System.Windows.Forms.Timer
     Friend WithEvents LijnTestTimer As Timer
+    Friend WithEvents ResetRXBuffer As System.Windows.Forms.Timer
+    Friend WithEvents PaginaN As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Mixer1 As Alvas.Audio.Mixer
+    Friend WithEvents Player1 As Alvas.Audio.Player
+    Friend WithEvents MutePic1 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic2 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic3 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic4 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic5 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic6 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic7 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic8 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic9 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic10 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic11 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic12 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic13 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic14 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic15 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic16 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic17 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic18 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic19 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic20 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic21 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic22 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic23 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic24 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic25 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic26 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic27 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic28 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic29 As System.Windows.Forms.PictureBox
+    Friend WithEvents MutePic30 As System.Windows.Forms.PictureBox
 End Class

@@ -6,27 +6,8 @@ Imports System.Threading
 Partial Class Main
     Inherits System.Windows.Forms.Form
 
-    Public RingtoneAbort As Boolean
-    Public TelVolume As Integer
-    Public RingToneSelect As Integer
-    Private Const WH_KEYBOARD_LL As Integer = 13
-    Dim RecieveDataByte() As Byte
-    Dim KaartPatroon() As Byte
-    Dim TstHaakCopy() As Boolean
-    Dim TstEHaakCopy() As Boolean
-    Dim CpuInput() As Boolean
-    Dim CpuInputCopy() As Boolean
-    Dim TelInput() As Boolean
-    Dim TelInputCopy() As Boolean
-    Dim WachtrijArray() As Integer
 
-    Public WithEvents DisplayNummer As System.Windows.Forms.Label
-    Private WithEvents SpreekLed As System.Windows.Forms.PictureBox
-    Friend WithEvents SpreekComKnop As System.Windows.Forms.Button
-    Friend WithEvents DisconnectComKnop As System.Windows.Forms.Button
-    Friend WithEvents BusyTimer As System.Windows.Forms.Timer
     Friend WithEvents RingtoneBackground As System.ComponentModel.BackgroundWorker
-    Private WithEvents S As Sound
 
     Private Sub TelSerialEvent()
 

@@ -9,7 +9,6 @@ Partial Friend Class Main
     Friend WithEvents Alarm2Timer As Timer
     Friend WithEvents SpreekKnopTimer As Timer
     Friend WithEvents TouchTimer As Timer
-    Private WithEvents S As Sound
 
     Private Sub SpreekKnop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SpreekComKnop.MouseDown
 
@@ -336,7 +335,7 @@ Partial Friend Class Main
             'Verwijder alle audio routing
             '--------------------------------
             Pollen(False)
-            For Loc = 1 To 240
+            For Loc As Integer = 1 To 240
                 LokSelected(Loc) = False
             Next
             For Grp = 1 To 15

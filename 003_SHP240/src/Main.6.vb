@@ -436,5 +436,4 @@ Partial Class Main
     End Sub
 #End Region
 
-    Private Property S As Sound 'Sound
 End Class

@@ -117,7 +117,6 @@ Partial Friend Class Main
     Dim LijnTestTryAgain As Boolean = False
     Dim LijnTestBusy As Boolean = False
     Dim CheckRXBuffersize As Integer = 0
-    Dim FirstConfigFout As Boolean = False
     Dim OnlineMinutes As Integer = 10
     Dim OffhookMinutes As Integer = 10
     Dim GroupAutoOff As Boolean = False

@@ -4,7 +4,7 @@ Imports WMPLib
 Imports System.Threading
 Imports System.Threading.Thread
 Imports System.ServiceProcess
-Imports Interop.WAV_Player_Recorder
+Imports WAV_Player_Recorder
 
 Partial Class Main
 	Inherits System.Windows.Forms.Form
