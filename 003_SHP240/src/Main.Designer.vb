@@ -2167,7 +2167,6 @@ Partial Class Main
         '
         Me.SerialPort1.ReadBufferSize = 8192
         Me.SerialPort1.ReadTimeout = 100
-        Me.SerialPort1.ReceivedBytesThreshold = 100
         Me.SerialPort1.WriteBufferSize = 8192
         Me.SerialPort1.WriteTimeout = 100
         '
