@@ -73,7 +73,7 @@ Partial Public Class Configuratie
     '------------------------------------------------------------------------------
     ' Bepaling van de sorteermethode voor kolom 2  en 4
     '------------------------------------------------------------------------------
-    Private Sub ABData_Sorted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ABData_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ABData.Sorted
 
 10:     If ABData.SortedColumn.Index = 2 Then SorterenLokNummer_Click(sender, Nothing)
 20:     If ABData.SortedColumn.Index = 3 Then SorterenLokOmschrijving_Click(sender, Nothing)

@@ -60,7 +60,6 @@ Partial Public Class Configuratie
         Write(Filenummer, Data)
         'Save 13 RS uitlees COM poort
         TempStr = RSPort.Text
-        If TempStr.Length = 0 Then Write(Filenummer, "")
         Write(Filenummer, TempStr)
         'Save 14 WavRecorder aan/uit
         Write(Filenummer, WRTactive.Checked)
@@ -251,7 +250,7 @@ Partial Public Class Configuratie
         FileClose(Filenummer)
         For Teller = 0 To LSGrpGrid.RowCount - 1
             ExtRelArray(1, Teller + 1) = LSGrpGrid("ExtRel3", Teller).Value
-            ExtRelArray(2, Teller + 1) = LSGrpGrid("ExtRel3", Teller).Value
+            ExtRelArray(2, Teller + 1) = LSGrpGrid("ExtRel4", Teller).Value
         Next
     End Sub
     Public Sub SaveLSGrpGrid()

@@ -3,7 +3,7 @@ Partial Public Class Configuratie
 
 #Region "Variabelen"
 
-    Private Sub LTKnippen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTKnippen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTKnippen.Click
         ' Clipboard.SetText throws on an empty string, so an empty cell clears the clipboard
         ' instead of copying.
         If LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex).Value = "" Then
@@ -25,11 +25,11 @@ Partial Public Class Configuratie
         End If
     End Sub
 
-    Private Sub LTKopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTKopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTKopieren.Click
         My.Computer.Clipboard.SetText(LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex).Value)
     End Sub
 
-    Private Sub LTPlakken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTPlakken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTPlakken.Click
         ' A pasted value must be five characters with a colon at position 3 (Mid is 1-based), for
         ' example "08:30". Any other clipboard text is ignored without a message.
         If Len(My.Computer.Clipboard.GetText) <> 5 Then Exit Sub
@@ -52,13 +52,13 @@ Partial Public Class Configuratie
         SorteerLT()
     End Sub
 
-    Private Sub LTWijzigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTWijzigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTWijzigen.Click
         RMLestijd.Hide()
         ' The double-click handler gets Nothing as its event args, so it must not read e.
         LestijdGrid_CellDoubleClick(sender, Nothing)
     End Sub
 
-    Private Sub DagKnippen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DagKnippen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DagKnippen.Click
         ' ReDim with RowCount as the upper bound allocates one slot more than there are rows. With
         ' 10 rows, UBound is 10 and slots 0 to 9 hold the day. DagPlakken relies on this and
         ' pastes only up to UBound - 1.
@@ -73,7 +73,7 @@ Partial Public Class Configuratie
         SaveLTGridToArray()
     End Sub
 
-    Private Sub DagKopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DagKopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DagKopieren.Click
         ReDim LTDagClipbord(LestijdGrid.RowCount)
         Dim i As Integer
         For i = 0 To LestijdGrid.RowCount - 1
@@ -81,7 +81,7 @@ Partial Public Class Configuratie
         Next
     End Sub
 
-    Private Sub DagPlakken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DagPlakken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DagPlakken.Click
         Dim i As Integer
         ' The grid only grows to fit the pasted day and never shrinks. Rows below the pasted block
         ' keep their old times.
@@ -96,7 +96,7 @@ Partial Public Class Configuratie
     ''' Hides the menu item for the currently selected group, so a group is never offered as a copy
     ''' target onto itself.
     ''' </summary>
-    Private Sub RMGrpCopy_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub RMGrpCopy_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles RMGrpCopy.Opening
         If LRGrp1.Checked Then : GroupCopy1.Visible = False : Else : GroupCopy1.Visible = True : End If
         If LRGrp2.Checked Then : GroupCopy2.Visible = False : Else : GroupCopy2.Visible = True : End If
         If LRGrp3.Checked Then : GroupCopy3.Visible = False : Else : GroupCopy3.Visible = True : End If
@@ -105,37 +105,37 @@ Partial Public Class Configuratie
         If LRGrp6.Checked Then : GroupCopy6.Visible = False : Else : GroupCopy6.Visible = True : End If
     End Sub
 
-    Private Sub LRGrp1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LRGrp1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LRGrp1.MouseDown
         LRGrp1.Checked = True
         LoadArrayToLTGrid()
     End Sub
 
-    Private Sub LRGrp2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LRGrp2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LRGrp2.MouseDown
         LRGrp2.Checked = True
         LoadArrayToLTGrid()
     End Sub
 
-    Private Sub LRGrp3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LRGrp3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LRGrp3.MouseDown
         LRGrp3.Checked = True
         LoadArrayToLTGrid()
     End Sub
 
-    Private Sub LRGrp4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LRGrp4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LRGrp4.MouseDown
         LRGrp4.Checked = True
         LoadArrayToLTGrid()
     End Sub
 
-    Private Sub LRGrp5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LRGrp5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LRGrp5.MouseDown
         LRGrp5.Checked = True
         LoadArrayToLTGrid()
     End Sub
 
-    Private Sub LRGrp6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub LRGrp6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LRGrp6.MouseDown
         LRGrp6.Checked = True
         LoadArrayToLTGrid()
     End Sub
 
-    Private Sub GroupCopy1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupCopy1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupCopy1.Click
         Dim SourceID As Integer = 0
         If LRGrp1.Checked Then : SourceID = 1 : End If
         If LRGrp2.Checked Then : SourceID = 2 : End If
@@ -153,7 +153,7 @@ Partial Public Class Configuratie
         Next
     End Sub
 
-    Private Sub GroupCopy2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupCopy2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupCopy2.Click
         Dim SourceID As Integer = 0
         If LRGrp1.Checked Then : SourceID = 1 : End If
         If LRGrp2.Checked Then : SourceID = 2 : End If
@@ -168,7 +168,7 @@ Partial Public Class Configuratie
         Next
     End Sub
 
-    Private Sub GroupCopy3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupCopy3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupCopy3.Click
         Dim SourceID As Integer = 0
         If LRGrp1.Checked Then : SourceID = 1 : End If
         If LRGrp2.Checked Then : SourceID = 2 : End If
@@ -183,7 +183,7 @@ Partial Public Class Configuratie
         Next
     End Sub
 
-    Private Sub GroupCopy4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupCopy4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupCopy4.Click
         Dim SourceID As Integer = 0
         If LRGrp1.Checked Then : SourceID = 1 : End If
         If LRGrp2.Checked Then : SourceID = 2 : End If
@@ -198,7 +198,7 @@ Partial Public Class Configuratie
         Next
     End Sub
 
-    Private Sub GroupCopy5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupCopy5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupCopy5.Click
         Dim SourceID As Integer = 0
         If LRGrp1.Checked Then : SourceID = 1 : End If
         If LRGrp2.Checked Then : SourceID = 2 : End If
@@ -213,7 +213,7 @@ Partial Public Class Configuratie
         Next
     End Sub
 
-    Private Sub GroupCopy6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupCopy6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupCopy6.Click
         Dim SourceID As Integer = 0
         If LRGrp1.Checked Then : SourceID = 1 : End If
         If LRGrp2.Checked Then : SourceID = 2 : End If
@@ -232,7 +232,7 @@ Partial Public Class Configuratie
     ''' One handler serves all six sound buttons and matches the late-bound sender.Name. On Cancel,
     ''' the text box keeps its old path.
     ''' </summary>
-    Private Sub LTSndBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTSndBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTSndBut1.Click, LTSndBut2.Click, LTSndBut3.Click, LTSndBut4.Click, LTSndBut5.Click, LTSndBut6.Click
         OpenFileDialog.InitialDirectory = My.Application.Info.DirectoryPath & "\Geluiden"
         OpenFileDialog.Filter = "Audio files (*.wav)|*.wav"
         OpenFileDialog.FileName = ""
@@ -245,7 +245,7 @@ Partial Public Class Configuratie
         If sender.name = "LTSndBut6" Then LTToon6.Text = OpenFileDialog.FileName
     End Sub
 
-    Private Sub Organisatie_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Organisatie_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Organisatie.KeyPress
         ' Marking Enter as handled stops the text box from processing the key. Focus then moves to
         ' Label22.
         If e.KeyChar = ChrW(13) Then
@@ -254,13 +254,13 @@ Partial Public Class Configuratie
         End If
     End Sub
 
-    Private Sub Organisatie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Organisatie_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Organisatie.TextChanged
         ' Only while the window is shown, so setting the text before it appears does not call
         ' Main.SetOrganisatie.
         If Me.Visible Then Main.SetOrganisatie()
     End Sub
 
-    Private Sub OpenPreTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenPreTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenPreTone.Click
         OpenFileDialog.InitialDirectory = My.Application.Info.DirectoryPath & "\Geluiden"
         OpenFileDialog.Filter = "Audio files (*.wav)|*.wav"
         OpenFileDialog.FileName = ""
@@ -268,7 +268,7 @@ Partial Public Class Configuratie
         PreTone.Text = OpenFileDialog.FileName
     End Sub
 
-    Private Sub OpenCallTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenCallTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenCallTone.Click
         OpenFileDialog.InitialDirectory = My.Application.Info.DirectoryPath & "\Geluiden"
         OpenFileDialog.Filter = "Audio files (*.wav)|*.wav"
         OpenFileDialog.FileName = ""
@@ -276,7 +276,7 @@ Partial Public Class Configuratie
         CallTone.Text = OpenFileDialog.FileName
     End Sub
 
-    Private Sub OpenWRToon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenWRToon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenWRToon.Click
         OpenFileDialog.InitialDirectory = My.Application.Info.DirectoryPath & "\Geluiden"
         OpenFileDialog.Filter = "Audio files (*.wav)|*.wav"
         OpenFileDialog.FileName = ""
@@ -284,7 +284,7 @@ Partial Public Class Configuratie
         WRTbestand.Text = OpenFileDialog.FileName
     End Sub
 
-    Private Sub OpenSecondAlarm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenSecondAlarm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenSecondAlarm.Click
         OpenFileDialog.InitialDirectory = My.Application.Info.DirectoryPath & "\Geluiden"
         OpenFileDialog.Filter = "Audio files (*.wav)|*.wav"
         OpenFileDialog.FileName = ""
@@ -292,7 +292,7 @@ Partial Public Class Configuratie
         SecondAlarm.Text = OpenFileDialog.FileName
     End Sub
 
-    Private Sub MaxLT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaxLT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaxLT.SelectedIndexChanged
         Dim LTSelected As Boolean = False
         LTDef1.Enabled = True
         ' Val yields 0 for non-numeric text. Radio button LTDefN is enabled only when MaxLT is at
@@ -361,7 +361,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 
-    Private Sub MaxAB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaxAB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaxAB.SelectedIndexChanged
         Dim item As Control = Nothing
         ' Tab pages whose name contains "Service2" are usable only with more than 120 addresses.
         For Each item In Tabbladen.TabPages

@@ -3,7 +3,7 @@ Option Explicit On
 Partial Public Class Configuratie
     Inherits System.Windows.Forms.Form
 
-    Private Sub MaxGrp_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub MaxGrp_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MaxGrp.SelectedIndexChanged
         Dim a As Integer
         Dim b As Integer
         Dim c As Integer
@@ -53,7 +53,7 @@ Partial Public Class Configuratie
             Main.CheckSelected()
         End If
     End Sub
-    Private Sub MaxMuziek_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub MaxMuziek_CheckedChanged(sender As Object, e As EventArgs) Handles MaxMuziek.CheckedChanged
         If Visible Then
             If MaxMuziek.Checked Then
                 ABData.Columns("Audio").Visible = True
@@ -64,7 +64,7 @@ Partial Public Class Configuratie
             End If
         End If
     End Sub
-    Private Sub MaxTel_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub MaxTel_CheckedChanged(sender As Object, e As EventArgs) Handles MaxTel.CheckedChanged
         If Visible Then
             ' Telephone mode controls the Telefoon column, the ExtRel3/ExtRel4 columns and all
             ' buzzer relay and PIN controls together.
@@ -119,7 +119,7 @@ Partial Public Class Configuratie
             End If
         End If
     End Sub
-    Private Sub Atom1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Atom1_CheckedChanged(sender As Object, e As EventArgs) Handles Atom1.CheckedChanged
         ' Only the Atom2 choice enables the clock picture. Any other choice clears the NTP site
         ' and shows N/A in red.
         If Atom2.Checked = False Then
@@ -133,7 +133,7 @@ Partial Public Class Configuratie
             Label30.Enabled = True
         End If
     End Sub
-    Private Sub LTDef1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub LTDef1_CheckedChanged(sender As Object, e As EventArgs) Handles LTDef1.CheckedChanged
         If LTDef1.Enabled Then
             Main.NoodComKnop.Enabled = True
             Main.NoodLed.Enabled = True
@@ -143,7 +143,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 #Region "Configuratie ingang"
-    Private Sub ABData_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub ABData_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ABData.CellMouseDown
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
         ' A click in column 0 changes only the row and keeps the current column. A right click
         ' selects the cell so the context menu acts on it.
@@ -153,7 +153,7 @@ Partial Public Class Configuratie
             ABData.CurrentCell = ABData.Rows(e.RowIndex).Cells(e.ColumnIndex)
         End If
     End Sub
-    Private Sub ABData_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub ABData_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs) Handles ABData.CellMouseEnter
         ABData.ContextMenuStrip = Nothing
         If e.RowIndex < 0 Then Exit Sub
 
@@ -165,7 +165,7 @@ Partial Public Class Configuratie
         If e.ColumnIndex = 2 Then ABData.ContextMenuStrip = RMGrid
         If e.ColumnIndex = 27 Then ABData.ContextMenuStrip = RMABText
     End Sub
-    Private Sub ABData_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub ABData_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles ABData.CellMouseUp
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then
             Exit Sub
         ElseIf e.ColumnIndex = 0 Then
@@ -173,7 +173,7 @@ Partial Public Class Configuratie
             ABData.CurrentCell = ABData.Item(e.ColumnIndex + 1, e.RowIndex)
         End If
     End Sub
-    Private Sub ABData_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ABData_KeyDown(sender As Object, e As KeyEventArgs) Handles ABData.KeyDown
         Dim temp As String
         Dim rij As Integer
         Dim a As Integer
@@ -215,7 +215,7 @@ Partial Public Class Configuratie
             Next a
         End If
     End Sub
-    Private Sub ABData_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub ABData_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles ABData.CellEndEdit
         Dim rij As Integer
         Dim kolom As Integer
         rij = ABData.CurrentCellAddress.Y
@@ -229,7 +229,7 @@ Partial Public Class Configuratie
         End If
         ABData.Item(kolom, rij).Value = ABGridData(kolom, rij)
     End Sub
-    Private Sub ConfigDebiteuren_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+    Private Sub ConfigDebiteuren_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles ABData.EditingControlShowing
         If ABData.CurrentCell.ColumnIndex = 2 And Not e.Control Is Nothing Then
             Dim txtCel As TextBox = CType(e.Control, TextBox)
             CType(e.Control, TextBox).Font = ABData.Font
@@ -305,7 +305,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 #End Region
-    Private Sub RMTextKnippen_Click(sender As Object, e As EventArgs)
+    Private Sub RMTextKnippen_Click(sender As Object, e As EventArgs) Handles RMTextKnippen.Click
         If Tabbladen.SelectedIndex = 1 Then
             Try
                 My.Computer.Clipboard.SetText(ABData.Item(ABData.CurrentCell.ColumnIndex, ABData.CurrentCell.RowIndex).Value)
@@ -338,7 +338,7 @@ Partial Public Class Configuratie
     End Sub
 
 #Region "Centrale instellingen"
-    Private Sub LSGrpGrid_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub LSGrpGrid_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles LSGrpGrid.CellMouseDown
         If e.RowIndex < 0 Then
             Exit Sub
         ElseIf e.ColumnIndex < 1 Then
@@ -347,7 +347,7 @@ Partial Public Class Configuratie
             LSGrpGrid.CurrentCell = LSGrpGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
         End If
     End Sub
-    Private Sub LSGrpGrid_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub LSGrpGrid_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs) Handles LSGrpGrid.CellMouseEnter
         LSGrpGrid.ContextMenuStrip = Nothing
         If e.RowIndex < 0 Then
             Exit Sub
@@ -358,7 +358,7 @@ Partial Public Class Configuratie
             If e.ColumnIndex = 2 Then LSGrpGrid.ContextMenuStrip = RMABText
         End If
     End Sub
-    Private Sub LSGrpGrid_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub LSGrpGrid_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles LSGrpGrid.CellMouseUp
         Dim a As Integer
         Dim b As Integer
         If e.RowIndex < 0 Then
@@ -379,14 +379,14 @@ Partial Public Class Configuratie
             Next b
         End If
     End Sub
-    Private Sub LSGrpGrid_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub LSGrpGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles LSGrpGrid.KeyDown
         If e.KeyCode = Keys.Delete Then
             If LSGrpGrid.CurrentCell.ColumnIndex = 2 Then
                 LSGrpGrid.Item(LSGrpGrid.CurrentCell.ColumnIndex, LSGrpGrid.CurrentCell.RowIndex).Value = ""
             End If
         End If
     End Sub
-    Private Sub Zoemer_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Zoemer_MouseUp(sender As Object, e As MouseEventArgs) Handles LT1R1.MouseUp, LT1R2.MouseUp, LT2R1.MouseUp, LT2R2.MouseUp, LT3R1.MouseUp, LT3R2.MouseUp, LT4R1.MouseUp, LT4R2.MouseUp, LT5R1.MouseUp, LT5R2.MouseUp, LT6R1.MouseUp, LT6R2.MouseUp
         ZoemerRel(1, 1) = LT1R1.Checked
         ZoemerRel(1, 2) = LT1R2.Checked
         ZoemerRel(2, 1) = LT2R1.Checked
@@ -400,7 +400,7 @@ Partial Public Class Configuratie
         ZoemerRel(6, 1) = LT6R1.Checked
         ZoemerRel(6, 2) = LT6R2.Checked
     End Sub
-    Private Sub Tabbladen_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Tabbladen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Tabbladen.SelectedIndexChanged
         ' Tabs 5 and 6 are painted twice. The second pass runs after 100 ms of processed events.
         If Tabbladen.SelectedIndex = 5 Or Tabbladen.SelectedIndex = 6 Then
             Rackpaint()
@@ -409,7 +409,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 #End Region
-    Public Sub ScanAllCards_Click(sender As Object, e As EventArgs)
+    Public Sub ScanAllCards_Click(sender As Object, e As EventArgs) Handles ScanAllCards.Click
         Dim Data As Integer
         Dim Herhaling As Boolean = False
         Dim BBNdx As Integer = 0

@@ -389,7 +389,7 @@ Start2:
     ''' Enter is swallowed and moves focus to Label22. Apart from that, only digits and control keys
     ''' such as Backspace get through.
     ''' </summary>
-    Private Sub Wachtwoord_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Wachtwoord_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PIN.KeyPress
         If e.KeyChar = Chr(13) Then
             e.Handled = True
             Label22.Focus()

@@ -1,7 +1,7 @@
 Partial Public Class Configuratie
     Inherits System.Windows.Forms.Form
 
-    Private Sub PreTonePlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PreTonePlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreTonePlay.Click
 
         ' Any failure while stopping, setting the volume or starting is swallowed, so a bad file
         ' or device leaves the button without visible effect.
@@ -35,14 +35,14 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub CallTone_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CallTone_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CallTone.TextChanged
 
         ' An empty file name disables the matching preview button.
         If CallTone.Text = "" Then CallTonePlay.Enabled = False Else CallTonePlay.Enabled = True
 
     End Sub
 
-    Private Sub CallTonePlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CallTonePlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CallTonePlay.Click
 
         Try
             Main.PlayAudio.PlayStop()
@@ -69,13 +69,13 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub SecondAlarm_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SecondAlarm_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondAlarm.TextChanged
 
         If SecondAlarm.Text = "" Then SecondAlarmPlay.Enabled = False Else SecondAlarmPlay.Enabled = True
 
     End Sub
 
-    Private Sub SecondAlarmPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SecondAlarmPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondAlarmPlay.Click
 
         Try
             Main.PlayAudio.PlayStop()
@@ -102,7 +102,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub LTPrePlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTPrePlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LT1PrePlay.Click, LT2PrePlay.Click, LT3PrePlay.Click, LT4PrePlay.Click, LT5PrePlay.Click, LT6PrePlay.Click
 
         Dim Index As String
         Dim Nr As Integer
@@ -190,20 +190,20 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub MaxAB_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaxAB_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaxAB.TextUpdate
 
         ' Any typed text is replaced by the row count.
         MaxAB.Text = ABData.RowCount
 
     End Sub
 
-    Private Sub MaxGrp_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaxGrp_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaxGrp.TextUpdate
 
         MaxGrp.Text = GrpDescrpGrid.RowCount
 
     End Sub
 
-    Private Sub MaxLT_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaxLT_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaxLT.TextUpdate
 
         ' Later checks overwrite earlier ones, so the highest enabled definition wins. With none
         ' enabled, the text is left as it was.
@@ -216,7 +216,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub LTToon_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LTToon_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LTToon1.TextChanged, LTToon2.TextChanged, LTToon3.TextChanged, LTToon4.TextChanged, LTToon5.TextChanged, LTToon6.TextChanged
 
         Dim Index As String
 
@@ -228,7 +228,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub Alarm2Actief_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Alarm2Actief_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Alarm2TimerActief.CheckedChanged
 
         ' The time is editable only while the timer is checked.
         If Alarm2TimerActief.Checked = False Then Alarm2Tijd.Enabled = False Else Alarm2Tijd.Enabled = True
@@ -335,7 +335,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub CallinPIN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CallinPIN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CallinPIN.KeyPress
 
         ' Characters below "0" pass only if they are control keys such as Backspace, and
         ' everything above "9" is rejected.
@@ -343,13 +343,13 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub CallGeneralPIN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CallGeneralPIN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CallGeneralPIN.KeyPress
 
         If (e.KeyChar < "0"c And Not Char.IsControl(e.KeyChar)) Or e.KeyChar > "9" Then e.Handled = True
 
     End Sub
 
-    Public Sub CpuResetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub CpuResetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CpuResetButton.Click
 
         ' The button stays disabled through the waits, so a second click cannot start another
         ' reset in the meantime.
@@ -369,7 +369,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NTTButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NTTButton.Click
 
 
         If NTTPanel.Visible = False Then
@@ -382,7 +382,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub MeasureNTT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MeasureNTT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MeasureNTT.Click
 
 
         PaintNTTGraph(True)
@@ -390,7 +390,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTGraph_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub NTTGraph_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NTTGraph.MouseMove
 
 
         ' Below y 118, near the axis, the label is hidden.
@@ -423,7 +423,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTGraph_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NTTGraph_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NTTGraph.MouseEnter
 
 
         NTTResult.Width = 50
@@ -432,7 +432,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTPanel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NTTPanel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NTTPanel.MouseEnter
 
 
         NTTResult.Visible = False
@@ -515,7 +515,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub MaxMeasure_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MaxMeasure_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MaxMeasure.KeyPress
 
 
         ' Char.IsNumber accepts any Unicode numeric character. Enter is swallowed even though it
@@ -525,7 +525,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub MeasureDelay_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MeasureDelay_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MeasureDelay.KeyPress
 
 
         If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
@@ -533,7 +533,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTHigh_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub NTTHigh_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NTTHigh.KeyPress
 
 
         If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
@@ -541,7 +541,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTLow_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub NTTLow_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NTTLow.KeyPress
 
 
         If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
@@ -549,7 +549,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTLow_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NTTLow_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NTTLow.LostFocus
 
 
         ' This keeps Low no higher than High: with High 10 and Low 15, Low becomes " 9". Str adds
@@ -558,7 +558,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub NTTHigh_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NTTHigh_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NTTHigh.LostFocus
 
 
         ' The mirror rule applies here: with Low 20 and High 5, High becomes " 21".
@@ -566,7 +566,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub MeasureDelay_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MeasureDelay_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MeasureDelay.LostFocus
 
 
         ' This caps the per-measurement wait at 300.
@@ -574,7 +574,7 @@ Partial Public Class Configuratie
 
     End Sub
 
-    Private Sub MaxMeasure_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaxMeasure_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaxMeasure.LostFocus
 
 
         ' This caps the number of measurements, and so the progress maximum, at 1000.

@@ -294,7 +294,7 @@ Partial Public Class Configuratie
     ''' Enter commits the time through LostFocus when the picker hides. Esc sets EscFlag so
     ''' LostFocus discards the entry.
     ''' </summary>
-    Private Sub Tijdpakker_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Tijdpakker_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tijdpakker.KeyPress
         If e.KeyChar = Chr(13) Then
             e.Handled = True
             Tijdpakker.Visible = False
@@ -306,7 +306,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 
-    Private Sub Tijdpakker_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tijdpakker_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tijdpakker.LostFocus
         If EscFlag = True Then
             EscFlag = False
             Tijdpakker.Visible = False
@@ -373,7 +373,7 @@ Partial Public Class Configuratie
     End Sub
 
 
-    Private Sub LestijdGrid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub LestijdGrid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LestijdGrid.CellDoubleClick
         ' Capped at 100 rows because the saved array keeps row times below slot 101.
         If LestijdGrid.RowCount = 100 Then Exit Sub
         Dim t As Date
@@ -394,7 +394,7 @@ Partial Public Class Configuratie
         My.Computer.Keyboard.SendKeys("{LEFT}")
     End Sub
 
-    Private Sub LestijdGrid_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub LestijdGrid_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles LestijdGrid.CellMouseDown
         ' The context menu appears only on data rows. A right-click on a header gets none.
         If e.Button = Windows.Forms.MouseButtons.Right Then
             LestijdGrid.ContextMenuStrip = Nothing
@@ -408,7 +408,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 
-    Private Sub LestijdGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub LestijdGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LestijdGrid.KeyDown
         If e.KeyCode = Keys.Delete Then
             LTKnippen_Click(sender, Nothing)
         ElseIf e.KeyCode = Keys.Enter Then
@@ -421,7 +421,7 @@ Partial Public Class Configuratie
         End If
     End Sub
 
-    Private Sub LestijdGrid_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub LestijdGrid_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles LestijdGrid.KeyPress
         ' Only digits 0-9 are accepted. The first digit opens the picker and is sent again so it
         ' lands in the picker.
         If e.KeyChar < Chr(48) Or e.KeyChar > Chr(57) Then e.Handled = True : Exit Sub
