@@ -190,7 +190,7 @@ Partial Public Class Configuratie
                 Main.SerialPort1.PortName = RSPort.Text
                 Main.SerialPort1.Open()
                 'Open de seriele kommunicatie
-                lidataRx = Main.SerialPort1.ReadExisting
+                lidataRx = If(Main.SerialPort1.BytesToRead > 0, Main.SerialPort1.ReadExisting, "")
             Catch ex As Exception
                 ' Any open failure, such as a busy or missing port, is shown here and the port
                 ' stays closed.

@@ -422,8 +422,9 @@ Partial Class Main
         ' *************************** aan Com poort nummer en nummer 2 Stopbits
         Try
             SerialPort1.Open()
-            ' Reads and discards whatever is already waiting in the receive buffer.
-            Dim response As String = SerialPort1.ReadExisting()
+            ' Reads and discards whatever is already waiting in the receive buffer (Mono's ReadExisting
+            ' times out on an empty one).
+            Dim response As String = If(SerialPort1.BytesToRead > 0, SerialPort1.ReadExisting(), "")
         Catch ex As Exception
             SplashScreen.Close()
 
