@@ -10,9 +10,13 @@ Xvfb :$n -screen 0 1280x1024x24 -nolisten tcp -noreset >/dev/null 2>&1 & xvfb=$!
 trap 'kill $xvfb 2>/dev/null' EXIT
 for _ in $(seq 50); do [ -e /tmp/.X11-unix/X$n ] && break; sleep 0.1; done
 export DISPLAY=:$n
-runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48"
 status=0
-for dll in */tests/bin/Debug/net48/*.Tests.dll; do
-  (cd "$(dirname "$dll")" && mono "$runner" "$(basename "$dll")") || status=1
+for dll in 001_Registration/tests/bin/Debug/net48/*.Tests.dll 002_WAVPlayerRecorder/tests/bin/Debug/net48/*.Tests.dll; do
+  (cd "$(dirname "$dll")" && mono "$runner/xunit.console.exe" "$(basename "$dll")") || status=1
 done
+# 003 runs from its own folder (the program reads its files there), against the central stand-in.
+cp "$runner"/xunit.* 003_SHP240/tests/bin/Debug/net48/
+(cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=/tmp/shp240-tests.fifo CENTRAL_LOG=central.log \
+  ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll) || status=1
 exit $status

@@ -314,9 +314,9 @@ Partial Friend Class Main
             Me.TopMost = False
         End If
 
-        ' Items.Count - 1 skips the blank first entry. Only the counts are compared, so swapping
+        ' Items.Count - 1 skips the blank first entry. Only the counts of COM ports are compared, so swapping
         ' one port for another is not seen.
-        If Configuratie.RSPort.Items.Count - 1 < My.Computer.Ports.SerialPortNames.Count Then
+        If Configuratie.RSPort.Items.Count - 1 < My.Computer.Ports.SerialPortNames.Where(Function(n) n Like "COM*").Count Then
             Configuratie.RSPort.Items.Clear()
             Array.Clear(ComArray, 0, 255)
             ' Ports are collected by number, so the list comes out in numeric order (COM2 before
@@ -341,7 +341,7 @@ Partial Friend Class Main
             End Try
         End If
 
-        If Configuratie.RSPort.Items.Count - 1 > My.Computer.Ports.SerialPortNames.Count Then
+        If Configuratie.RSPort.Items.Count - 1 > My.Computer.Ports.SerialPortNames.Where(Function(n) n Like "COM*").Count Then
             ' The selection is saved before the list is cleared, so it can be restored afterwards.
             TempComPort = Configuratie.RSPort.Text
             Configuratie.RSPort.Items.Clear()
