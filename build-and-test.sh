@@ -17,6 +17,7 @@ for dll in 001_Registration/tests/bin/Debug/net48/*.Tests.dll 002_WAVPlayerRecor
 done
 # 003 runs from its own folder (the program reads its files there), against the central stand-in.
 cp "$runner"/xunit.* 003_SHP240/tests/bin/Debug/net48/
-(cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=/tmp/shp240-tests.fifo CENTRAL_LOG=central.log \
+rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
+(cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=${CENTRAL_FIFO:-/tmp/shp240-tests.fifo} CENTRAL_LOG=central.log \
   ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll) || status=1
 exit $status

@@ -14,7 +14,7 @@ Public Class StartupTests
         Assert.True(OnUi(Function() form.SerialPort1.IsOpen), "port")
         Assert.NotNull(LokImageArray(30))
         Assert.NotNull(GrpImageArray(15))
-        Assert.Equal("240", OnUi(Function() Config.MaxAB.Text))
+        Assert.Equal({"60", "5", "4"}, OnUi(Function() {Config.MaxAB.Text, Config.MaxGrp.Text, Config.MaxLT.Text}))
     End Sub
 
     <Fact>
