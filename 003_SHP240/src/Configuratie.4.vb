@@ -31,6 +31,7 @@ Partial Public Class Configuratie
         If LTDef4.Checked = True Then Write(Filenummer, "4")
         If LTDef5.Checked = True Then Write(Filenummer, "5")
         If LTDef6.Checked = True Then Write(Filenummer, "6")
+        If Not (LTDef1.Checked Or LTDef2.Checked Or LTDef3.Checked Or LTDef4.Checked Or LTDef5.Checked Or LTDef6.Checked) Then Write(Filenummer, "0")
         'Save 3 Call Toon
         Data = Replace(CallTone.Text, Chr(Asc(Chr(34))), Chr(129))
         If Data = vbNullString Then Data = ""
