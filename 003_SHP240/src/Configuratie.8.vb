@@ -475,7 +475,7 @@ Start2:
     Private Sub GrpDescrpGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrpDescrpGrid.SelectionChanged
         ' The redirect needs a second row, since cell (1, 1) exists only then.
         If GrpDescrpGrid.RowCount > 1 Then
-            If GrpDescrpGrid.CurrentCell.RowIndex = 0 Then
+            If GrpDescrpGrid.CurrentCellAddress.Y = 0 Then
                 GrpDescrpGrid.CurrentCell = GrpDescrpGrid.Item(1, 1)
             End If
         End If
