@@ -20,7 +20,7 @@ done
 cp "$runner"/xunit.* 003_SHP240/tests/bin/Debug/net48/
 rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
 (cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=${CENTRAL_FIFO:-/tmp/shp240-tests.fifo} CENTRAL_LOG=central.log \
-  ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll) 2>&1 | tee -a "$log" || status=1
+  ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow) 2>&1 | tee -a "$log" || status=1
 # One closing line for all: "N passed, N failed".
 awk '/Total:/ { gsub(",", ""); for (i = 1; i <= NF; i++) { if ($i == "Total:") t += $(i+1); if ($i == "Errors:") e += $(i+1); if ($i == "Failed:") f += $(i+1); if ($i == "Skipped:") s += $(i+1) } }
      END { printf "%d passed, %d failed\n", t - e - f - s, e + f }' "$log"
