@@ -3,7 +3,8 @@
 # speaks the 12-byte frame protocol of 003_SHP240 (see /work/shared/PROTOCOL.md) on a serial line.
 # Usage: central.py SERIAL_PATH [COMMAND_FIFO]   -- commands come from stdin and the FIFO:
 #   lift N | hang N (station 1..240), ring PIN (4 digits), hangup, input K on|off (1..4),
-#   cpuinput K on|off (1..2), fault [CARD], value CARD CH V, level V, silent on|off, badack on|off
+#   cpuinput K on|off (1..2), fault [CARD], value CARD CH V, level V, silent on|off, badack on|off,
+#   raw HEX... (any bytes, sent as an unsolicited frame, e.g. one with a wrong checksum)
 import os, sys, threading, time, termios, tty
 
 def card_address(card):          # SetCardadres: 6 cards a rack, 8 addresses a rack, from 1
@@ -14,6 +15,7 @@ def address_card(addr):          # GetCardAdres: address byte -> card number
 
 CPU, TEL = 31, 32
 QUIET = 0.4                      # s without bytes from the PC before an unsolicited frame goes out
+DEMO_QUIET = 1.5                 # s without bytes: a PC that does not poll (demo mode sends nothing)
 
 lock = threading.RLock()
 hooks = {}                       # card -> 10-bit hook mask (bit n-1 = station n lifted)
@@ -127,12 +129,14 @@ def reader():
 
 def sender():
     # Unsolicited frames go out one per 'P' from the PC, while polling is on and the line has
-    # been quiet for QUIET s, so they do not land in the PC's wait for a 2-byte ack.
+    # been quiet for QUIET s, so they do not land in the PC's wait for a 2-byte ack; to a PC
+    # that sends nothing (demo mode) they go out once the line has been quiet for DEMO_QUIET s.
     while True:
         time.sleep(0.02)
         with lock:
-            if (pending and state['polling'] and state['armed'] and not state['silent']
-                    and time.time() - state['last_rx'] >= QUIET):
+            quiet = time.time() - state['last_rx']
+            if (pending and not state['silent'] and quiet >= QUIET
+                    and (state['polling'] and state['armed'] or quiet >= DEMO_QUIET)):
                 f = pending.pop(0)
                 state['armed'] = False
                 send(f() if callable(f) else f, 'event')
@@ -200,6 +204,8 @@ def command(line):
         state['silent'] = onoff(w[1])
     elif c == 'badack':
         state['badack'] = onoff(w[1])
+    elif c == 'raw':
+        unsolicited(bytes(int(x, 16) for x in w[1:]))
     else:
         raise ValueError('unknown command')
     log('cmd:', line.strip())
