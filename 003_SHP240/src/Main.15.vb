@@ -69,7 +69,7 @@ Partial Friend Class Main
                             Me.Controls("Loknr" & Trim(Str(I))).ForeColor = Color.Black
                         Else
                             If Haak(ToestelNr) Then
-                                If Not ToestelMute(ToestelNr - 1) Then
+                                If Not ToestelMute(ToestelNr) Then
                                     Me.Controls("Loknr" & Trim(Str(I))).BackColor = Color.Red
                                     Me.Controls("Loknr" & Trim(Str(I))).ForeColor = Color.Black
                                 Else
