@@ -457,7 +457,7 @@ Partial Friend Class Main
                     End Try
                 Loop
                 WaitDoevents(50)
-                PlayAudio.PlayStart(Configuratie.WRTbestand.Text, Configuratie.SoundcardComboBox.SelectedIndex, 16000)
+                PlayAudio.PlayStart(Dir, Configuratie.SoundcardComboBox.SelectedIndex, 16000)
             Catch ex As Exception
                 ' The dialog is skipped while a message box is already shown, so repeated ticks do
                 ' not stack dialogs.
