@@ -265,14 +265,14 @@ Partial Friend Class Main
                                 With GemisteOproepen.GemOprText
                                     .Text &= Format(Now, "HH:mm") & vbTab
                                     .Text += Configuratie.ABData.Item("Lok_nr", WachtrijArray(j)).Value & vbTab
-                                    .Text += Configuratie.ABData.Item("Loknaam", WachtrijArray(j)).Value & vbCrLf
+                                    .Text += Configuratie.ABData.Item("LokNaam", WachtrijArray(j)).Value & vbCrLf
                                 End With
 
                             Else
                                 With GemisteOproepen.GemOprText
                                     .Text &= Format(Now, "HH:mm") & vbTab
                                     .Text += Configuratie.ABData.Item("Lok_nr", WachtrijArray(j)).Value & vbTab
-                                    .Text += Configuratie.ABData.Item("Loknaam", WachtrijArray(j)).Value & vbCrLf
+                                    .Text += Configuratie.ABData.Item("LokNaam", WachtrijArray(j)).Value & vbCrLf
                                 End With
                             End If
 
