@@ -490,11 +490,11 @@ Partial Friend Class Main
             If OffHookTabel(t) = 0 And Configuratie.ABData.Item("AbActive", Index2).Value = True Then
                 OffHookFlag = True
                 Index1 = -1
-                Index1 = Array.IndexOf(WachtrijArray, t)
+                Index1 = Array.IndexOf(WachtrijArray, Index2)
                 If Index1 <> -1 Then
                     ' -1 is sorted to the end and cut off. Removing 7 from {3,7,5}: {3,-1,5} ->
-                    ' {-1,3,5} -> {5,3,-1} -> {5,3} -> {3,5}. The queue is left in ascending
-                    ' handset order, not arrival order.
+                    ' {-1,3,5} -> {5,3,-1} -> {5,3} -> {3,5}. The queue holds configuration rows and
+                    ' is left in ascending row order, not arrival order.
                     WachtrijArray(Index1) = -1
                     Array.Sort(WachtrijArray)
                     Array.Reverse(WachtrijArray)
