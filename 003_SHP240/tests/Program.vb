@@ -70,6 +70,10 @@ Friend Module Program
 
     ''' <summary>Sends a command line to the central stand-in (its FIFO, from CENTRAL_FIFO).</summary>
     Public Sub Central(command As String)
-        IO.File.AppendAllText(Environment.GetEnvironmentVariable("CENTRAL_FIFO"), command & vbLf)
+        ' Opened for writing only: Mono's append mode seeks, which a FIFO refuses.
+        Using fifo As New IO.FileStream(Environment.GetEnvironmentVariable("CENTRAL_FIFO"), IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+            Dim bytes = Text.Encoding.ASCII.GetBytes(command & vbLf)
+            fifo.Write(bytes, 0, bytes.Length)
+        End Using
     End Sub
 End Module
