@@ -13,7 +13,7 @@ Public Class CentralTests
     Implements IDisposable
 
     Private ReadOnly F As SHP240.Main = Program.Main
-    Private Shared ReadOnly Wav As String = IO.Path.GetFullPath("Geluiden/Ringtone.WAV")
+    Private Shared ReadOnly Wav As String = IO.Path.Combine(Application.StartupPath, "Geluiden", "Ringtone.WAV")
 
     ''' <summary>The missed-calls window (its default instance; made on the UI thread, read it there).</summary>
     Private Shared ReadOnly Property Missed As GemisteOproepen
@@ -266,7 +266,7 @@ Public Class CentralTests
     End Sub
 
     Private Shared Function ReadCentralLog() As String
-        Using s As New IO.FileStream("central.log", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite), r As New IO.StreamReader(s)
+        Using s As New IO.FileStream(IO.Path.Combine(Application.StartupPath, Environment.GetEnvironmentVariable("CENTRAL_LOG")), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite), r As New IO.StreamReader(s)
             Return r.ReadToEnd()
         End Using
     End Function
