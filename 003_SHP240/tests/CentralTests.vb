@@ -4,10 +4,8 @@ Imports System.Reflection
 Imports System.Linq
 
 ''' <summary>
-''' Jobs that come from the central (S11 classroom calls, S12 incoming call, S9/S10/S5 by the
-''' telephone card's inputs, the configuration-fault frame) in demo mode, and the sending side
-''' (S19) in a call of the test's own that sets DemoMode = False. Classrooms 1..8 are set up as
-''' the Lokalen tab would (active, number, name) and shown by the program's RefreshLokalen.
+''' Jobs from the central (S11, S12, S9/S10/S5 by input, configuration fault) in demo mode; S19 in
+''' calls of the test's own with DemoMode off. Classrooms are set up as the Lokalen tab would.
 ''' </summary>
 Public Class CentralTests
     Implements IDisposable
@@ -15,7 +13,6 @@ Public Class CentralTests
     Private ReadOnly F As SHP240.Main = Program.Main
     Private Shared ReadOnly Wav As String = IO.Path.Combine(Application.StartupPath, "Geluiden", "Ringtone.WAV")
 
-    ''' <summary>The missed-calls window (its default instance; made on the UI thread, read it there).</summary>
     Private Shared ReadOnly Property Missed As GemisteOproepen
         Get
             Return SHP240.My.MyProject.Forms.GemisteOproepen
@@ -97,7 +94,7 @@ Public Class CentralTests
         Rooms(2)
         OnUi(Sub() Config.CallTone.Text = Wav)
         Try
-            OnUi(Sub() F.GetType().GetMethod("Classroom_MouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {F.LokPic2, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)}))
+            Handler("Classroom_MouseDown", F.LokPic2, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
             Assert.True(OnUi(Function() O50V(2) AndAlso LokSelected(2) AndAlso F.Loknm2.BackColor = Color.Red), "called")
             Assert.True(WaitFor(Function() CallTonePlaying), "call tone")
             Assert.True(WaitFor(Function() LastClassroomClick = -1 AndAlso Not O50V(2) AndAlso Not LokSelected(2), 10000), "call ends with the tone")
@@ -114,7 +111,7 @@ Public Class CentralTests
         Assert.True(WaitFor(Function() F.PlayAudio.IsPlaying()), "Ringtone.WAV")
         Idle()
         Central("hangup")
-        Assert.True(WaitFor(Function() F.DisplayNummer.Text = "Niet actief" AndAlso Not F.RingtoneBackground.IsBusy, 10000), "ended: " & OnUi(Function() F.DisplayNummer.Text & F.RingtoneAbort & F.PlayAudio.IsPlaying()))
+        Assert.True(WaitFor(Function() F.DisplayNummer.Text = "Niet actief" AndAlso Not F.RingtoneBackground.IsBusy, 10000), "ended")
         Idle()
     End Sub
 
@@ -139,6 +136,7 @@ Public Class CentralTests
         Assert.True(WaitFor(Function() Not OntruimingFlag, 10000), "evacuation off")
         Idle()
 
+        Dim tijd = OnUi(Function() Config.Alarm2Tijd.Value)
         OnUi(Sub()
                  Config.SecondAlarm.Text = Wav
                  Config.Alarm2TimerActief.Checked = True
@@ -167,6 +165,7 @@ Public Class CentralTests
                  Config.LTToon1.Text = ""
                  Config.SecondAlarm.Text = ""
                  Config.LTDef1.Checked = def1
+                 Config.Alarm2Tijd.Value = tijd
              End Sub)
     End Sub
 
