@@ -53,6 +53,9 @@ Public Class Password
                 PINOK = True
             End If
 
+            ' Closed before it is disposed: under Mono a modal dialog that is only disposed leaves the
+            ' main panel disabled.
+            Me.Close()
             Me.Dispose()
 
         End If
