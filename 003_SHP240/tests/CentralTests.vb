@@ -252,12 +252,17 @@ Public Class CentralTests
             Central("badack off") : Central("silent on") : Threading.Thread.Sleep(200)
             Assert.True(SendCard1(), "no ack")
 
-            F.BeginInvoke(Sub() Licensed(Function() F.GetType().GetMethod("CheckConTimer_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {Nothing, Nothing})))
+            ' The watchdog polls only when nothing else is busy, and warns when no frame at all came back.
+            Assert.True(WaitFor(Function() Not BusyFlag And Not LestijdFlag And Not Config.Visible), $"idle {BusyFlag} {LestijdFlag}")
+            F.BeginInvoke(Sub() Licensed(Function()
+                                             IsNoPol = False
+                                             Return F.GetType().GetMethod("CheckConTimer_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {Nothing, Nothing})
+                                         End Function))
             Dim box = WaitForForm(Of MessBox)(20000)
             Assert.NotNull(box)
             Assert.StartsWith("Er is een communicatie probleem", OnUi(Function() box.Label1.Text))
             OnUi(Sub() box.OkButton.PerformClick())
-            Assert.True(WaitFor(Function() DemoMode))
+            Assert.True(WaitFor(Function() DemoMode), "demo mode again")
         Finally
             Central("badack off") : Central("silent off") : Threading.Thread.Sleep(200)
             SendCard1()

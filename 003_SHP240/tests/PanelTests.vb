@@ -38,7 +38,7 @@ Public Class PanelTests
             OnUi(Sub() f.LTText.Text = "")
             ring()
             Assert.True(WaitFor(Function() ended, 60000))
-            Assert.True(played, "played to its end")
+            Assert.True(WaitFor(Function() played), "played to its end")
             Assert.Equal("Lestijdgroep 1 Actief", OnUi(Function() f.LTText.Text))
             Assert.False(LestijdFlag Or Playing)
             Assert.True(OnUi(Function() f.Enabled And Not f.LTText.Visible), "panel back")

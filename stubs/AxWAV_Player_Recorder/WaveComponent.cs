@@ -50,34 +50,39 @@ namespace AxWAV_Player_Recorder
             return 0;
         }
 
-        /// <summary>Stops any play (without DonePlay) and plays File for data bytes / bytes per second.</summary>
+        /// <summary>Stops any play (DonePlay only if it had reached its end) and plays File for data bytes / bytes per second.</summary>
         public int PlayStart(ref string File, ref int DeviceIndex, ref int BufferSize)
         {
             CheckDevice(DeviceIndex);
             var d = new WaveFileDetails();
             long ms = ReadHeader(File, ref d) * 1000 / d.nAvgBytesPerSec;
+            bool ended;
             lock (gate)
             {
-                StopLocked();
+                ended = StopLocked();
                 durationMs = ms;
                 stopped = false;
                 clock.Restart();
                 int g = generation;
                 timer = new Timer(_ => Finish(g), null, ms, Timeout.Infinite);
             }
+            if (ended) Done();
             return 0;
         }
 
-        public int PlayStop() { lock (gate) StopLocked(); return 0; }
+        public int PlayStop() { bool ended; lock (gate) ended = StopLocked(); if (ended) Done(); return 0; }
         public bool IsPlaying() { lock (gate) return !stopped && clock.ElapsedMilliseconds < durationMs; }
         /// <summary>True when the last play ran to its end (not stopped).</summary>
         public bool DonePlay() { lock (gate) return !stopped && clock.ElapsedMilliseconds >= durationMs; }
 
-        private void StopLocked()
+        /// <summary>Stops the play; True when it had already reached its end but its DonePlay was not yet sent.</summary>
+        private bool StopLocked()
         {
+            bool ended = !stopped && timer != null && clock.ElapsedMilliseconds >= durationMs;
             if (!stopped && clock.ElapsedMilliseconds < durationMs) stopped = true;
             generation++;
             if (timer != null) { timer.Dispose(); timer = null; }
+            return ended;
         }
 
         private void Finish(int g)
@@ -88,8 +93,10 @@ namespace AxWAV_Player_Recorder
                 durationMs = Math.Min(durationMs, clock.ElapsedMilliseconds); // a timer that fires early ends the play now
                 timer.Dispose(); timer = null;
             }
-            foreach (__cWave sink in events.Sinks()) sink.DonePlay();
+            Done();
         }
+
+        private void Done() { foreach (__cWave sink in events.Sinks()) sink.DonePlay(); }
 
         private void CheckDevice(int index)
         {
