@@ -1,0 +1,90 @@
+Imports SHP240
+Imports System.Reflection
+
+''' <summary>Job S14, the configuration dialog's parts: the Service tab against the central stand-in, tones, bell times, grids.</summary>
+Public Class ConfigPartsTests
+    Private Shared Sub Handler(name As String)
+        Dim m = GetType(Configuratie).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        m.Invoke(Config, {Nothing, Nothing})
+    End Sub
+
+    ''' <summary>Runs a handler on the UI thread with DemoMode off, as a licensed program, and back on.</summary>
+    Private Shared Sub Licensed(name As String)
+        OnUi(Sub()
+                 DemoMode = False
+                 Try
+                     Handler(name)
+                 Finally
+                     DemoMode = True
+                 End Try
+             End Sub)
+    End Sub
+
+    Private Shared Shown As IAsyncResult
+
+    Private Shared Sub OpenDialog()
+        Dim form = Program.Main
+        Shown = form.BeginInvoke(Sub() form.SPKnoppen_MouseUp(form.SPKnopConfig, Nothing))
+        Assert.NotNull(WaitForForm(Of Configuratie)(10000))
+    End Sub
+
+    Private Shared Sub CloseDialog()
+        OnUi(Sub() Config.Close())
+        Assert.True(Shown.AsyncWaitHandle.WaitOne(20000))
+        For Each f In {"Config.Dat", "ABData.Dat", "LsGrpData.Dat", "Lestijden.Dat"} : IO.File.Delete(f) : Next
+    End Sub
+
+    <Fact>
+    Public Sub ScanningTheCardsReadsTheCentralAndFlagsActiveLinesOutsideTheThresholds()
+        Dim keep = OnUi(Function() {OpenLine, HookTreshHold, ShortLine})
+        Try
+            OnUi(Sub()
+                     OpenLine = 50 : HookTreshHold = 100 : ShortLine = 200
+                     Config.ABData("AbActive", 0).Value = True : Config.ABData("AbActive", 12).Value = True
+                     Config.CardAddress.Value = 2
+                 End Sub)
+            Central("value 2 3 20") : Threading.Thread.Sleep(200)
+            Licensed("ScanAllCards_Click")
+            ' card 2 channel 3 is slot 15 and ABData row 12; others answer the default 128
+            Assert.Equal({128, 20, 128}, OnUi(Function() {AnalogDigital(1), AnalogDigital(15), AnalogDigital(60)}))
+            Assert.Equal({False, True}, OnUi(Function() {ConfigError(1), ConfigError(15)}))
+            Central("value 2 3 150") : Threading.Thread.Sleep(200)
+            Licensed("ScanOneCard_Click")
+            Assert.Equal({150, False}, OnUi(Function() {AnalogDigital(15), ConfigError(15)}))
+        Finally
+            Central("value 2 3 128")
+            OnUi(Sub()
+                     OpenLine = keep(0) : HookTreshHold = keep(1) : ShortLine = keep(2)
+                     Config.ABData("AbActive", 0).Value = Nothing : Config.ABData("AbActive", 12).Value = Nothing
+                     Config.CardAddress.Value = 1
+                     Array.Clear(ConfigError, 0, ConfigError.Length)
+                 End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheNttPanelCountsTheTelephoneCardsLevelsAndTheCpuResetReachesTheCentral()
+        OpenDialog()
+        Dim counts = GetType(Configuratie).GetField("TempData", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Try
+            OnUi(Sub()
+                     Config.Tabbladen.SelectedIndex = 4
+                     Handler("NTTButton_Click")
+                     Config.MaxMeasure.Text = "3" : Config.MeasureDelay.Text = "20"
+                 End Sub)
+            Central("level 77") : Threading.Thread.Sleep(200)
+            Licensed("MeasureNTT_Click")
+            Assert.InRange(OnUi(Function() CType(counts.GetValue(Config), Integer())(77)), 2, 3)
+            Licensed("CpuResetButton_Click")
+            Assert.True(OnUi(Function() Config.CpuResetButton.Enabled))
+            Assert.Contains("< AA 1F 49", IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, Environment.GetEnvironmentVariable("CENTRAL_LOG"))))
+        Finally
+            Central("level 128")
+            OnUi(Sub()
+                     If Config.NTTPanel.Visible Then Handler("NTTButton_Click")
+                     Config.Tabbladen.SelectedIndex = 0
+                 End Sub)
+            CloseDialog()
+        End Try
+    End Sub
+End Class
