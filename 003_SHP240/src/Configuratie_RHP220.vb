@@ -386,9 +386,9 @@ Partial Public Class Configuratie
         ' For an empty cell under an existing time, the picker suggests the previous time plus the
         ' interval: 08:15 with 50 gives 09:05. The date prefix only lets the time be parsed.
         If LestijdGrid.CurrentCell.RowIndex > 0 And LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex).Value = "" Then
-            t = Format(Date.Now, "dd-MM-yy ") + LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex - 1).Value
+            t = Format(Date.Now, "d") + " " + LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex - 1).Value
             t = t.AddMinutes(Val(LTIntervalCombo.Text))
-            Tijdpakker.Text = t
+            Tijdpakker.Value = t
         End If
         Tijdpakker.Focus()
         My.Computer.Keyboard.SendKeys("{LEFT}")
