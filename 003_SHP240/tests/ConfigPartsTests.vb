@@ -3,9 +3,11 @@ Imports System.Reflection
 
 ''' <summary>Job S14, the configuration dialog's parts: the Service tab against the central stand-in, tones, bell times, grids.</summary>
 Public Class ConfigPartsTests
-    Private Shared Sub Handler(name As String)
+    Private Shared ReadOnly Wav As String = IO.Path.Combine(Application.StartupPath, "Geluiden", "Ringtone.WAV")
+
+    Private Shared Sub Handler(name As String, Optional sender As Object = Nothing)
         Dim m = GetType(Configuratie).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
-        m.Invoke(Config, {Nothing, Nothing})
+        m.Invoke(Config, {sender, Nothing})
     End Sub
 
     ''' <summary>Runs a handler on the UI thread with DemoMode off, as a licensed program, and back on.</summary>
@@ -82,6 +84,41 @@ Public Class ConfigPartsTests
             Central("level 128")
             OnUi(Sub()
                      If Config.NTTPanel.Visible Then Handler("NTTButton_Click")
+                     Config.Tabbladen.SelectedIndex = 0
+                 End Sub)
+            CloseDialog()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheTimePickerEntersABellTimeSuggestsTheNextAndTheGroupsToneIsPreviewed()
+        Dim keep = CType(LTGrp.Clone(), String(,,))
+        OpenDialog()
+        Try
+            OnUi(Sub()
+                     Config.Tabbladen.SelectedIndex = 3
+                     Config.LRGrp1.Checked = True
+                     Config.LestijdGrid.CurrentCell = Config.LestijdGrid(2, 0)
+                     Handler("LestijdGrid_CellDoubleClick")
+                     Config.Tijdpakker.Text = "08:15"
+                     Handler("Tijdpakker_LostFocus")
+                     Config.LestijdGrid.CurrentCell = Config.LestijdGrid(2, 1)
+                     Handler("LestijdGrid_CellDoubleClick")
+                 End Sub)
+            ' the previous time plus the interval (50)
+            Assert.Equal({"08:15", "08:15", "09:05", "True"}, OnUi(Function() {CStr(Config.LestijdGrid(2, 0).Value), LTGrp(1, 2, 0), Config.Tijdpakker.Text, CStr(Config.Tijdpakker.Visible)}))
+            OnUi(Sub()
+                     Handler("Tijdpakker_LostFocus")
+                     Config.LTToon3.Text = Wav
+                     Handler("LTPrePlay_Click", Config.LT3PrePlay)
+                 End Sub)
+            Assert.Equal({"09:05", "True"}, OnUi(Function() {LTGrp(1, 2, 1), CStr(Program.Main.PlayAudio.IsPlaying())}))
+        Finally
+            OnUi(Sub()
+                     Program.Main.PlayAudio.PlayStop()
+                     Config.LTToon3.Text = ""
+                     Array.Copy(keep, LTGrp, keep.Length)
+                     Config.LoadArrayToLTGrid()
                      Config.Tabbladen.SelectedIndex = 0
                  End Sub)
             CloseDialog()
