@@ -91,6 +91,41 @@ Public Class ConfigPartsTests
     End Sub
 
     <Fact>
+    Public Sub TheTonesPreviewThroughPlayAudioAndTheOrganisationNameIsDrawnOnThePanel()
+        Dim boxes = {"PreTone", "CallTone", "SecondAlarm"}
+        Dim name = OnUi(Function() Config.Organisatie.Text)
+        OpenDialog()
+        Try
+            Dim playing = OnUi(Function() boxes.Select(Function(b)
+                                                            Config.Controls.Find(b, True)(0).Text = Wav
+                                                            Handler(b & "Play_Click")
+                                                            Dim p = Program.Main.PlayAudio.IsPlaying()
+                                                            Program.Main.PlayAudio.PlayStop()
+                                                            Return p
+                                                        End Function).ToArray())
+            Assert.Equal({True, True, True}, playing)
+            ' drawn in black by a licensed program ("Demomode" in blue otherwise)
+            Dim pic = OnUi(Function()
+                               DemoMode = False
+                               Try
+                                   Config.Organisatie.Text = "Testschool"
+                                   Return CType(Program.Main.OrganisatiePic.Image.Clone(), Drawing.Bitmap)
+                               Finally
+                                   DemoMode = True
+                               End Try
+                           End Function)
+            Assert.Contains(Enumerable.Range(0, pic.Width * pic.Height).Select(Function(i) pic.GetPixel(i Mod pic.Width, i \ pic.Width)),
+                            Function(c) c.A = 255 AndAlso c.R < 60 AndAlso c.G < 60 AndAlso c.B < 60)
+        Finally
+            OnUi(Sub()
+                     For Each b In boxes : Config.Controls.Find(b, True)(0).Text = "" : Next
+                     Config.Organisatie.Text = name
+                 End Sub)
+            CloseDialog()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheTimePickerEntersABellTimeSuggestsTheNextAndTheGroupsToneIsPreviewed()
         Dim keep = CType(LTGrp.Clone(), String(,,))
         OpenDialog()
