@@ -28,6 +28,10 @@ Public Class ConfigPartsTests
     Private Shared Sub CloseDialog()
         OnUi(Sub() Config.Close())
         Assert.True(Shown.AsyncWaitHandle.WaitOne(20000))
+        ' no current cells, as before the dialog was first shown: Mono keeps a current cell whose row goes while hidden, and fails when the grid is shown again
+        OnUi(Sub()
+                 For Each g In {Config.ABData, Config.LSGrpGrid, Config.GrpDescrpGrid, Config.LestijdGrid} : g.CurrentCell = Nothing : Next
+             End Sub)
         For Each f In {"Config.Dat", "ABData.Dat", "LsGrpData.Dat", "Lestijden.Dat"} : IO.File.Delete(f) : Next
     End Sub
 
@@ -114,20 +118,20 @@ Public Class ConfigPartsTests
 
     <Fact>
     Public Sub TheTimePickerEntersABellTimeSuggestsTheNextAndTheGroupsToneIsPreviewed()
-        Dim keep = CType(LTGrp.Clone(), String(,,))
+        Dim keep = CType(LTGrp.Clone(), String(,,)), grid = OnUi(Function() Config.LestijdGrid)
         OpenDialog()
         Try
             OnUi(Sub()
                      Config.Tabbladen.SelectedIndex = 3 : Config.LRGrp1.Checked = True
-                     Config.LestijdGrid.CurrentCell = Config.LestijdGrid(2, 0)
+                     grid.CurrentCell = grid(2, 0)
                      Handler("LestijdGrid_CellDoubleClick")
                      Config.Tijdpakker.Text = "08:15"
                      Handler("Tijdpakker_LostFocus")
-                     Config.LestijdGrid.CurrentCell = Config.LestijdGrid(2, 1)
+                     grid.CurrentCell = grid(2, 1)
                      Handler("LestijdGrid_CellDoubleClick")
                  End Sub)
             ' the previous time plus the interval (50)
-            Assert.Equal({"08:15", "08:15", "09:05", "True"}, OnUi(Function() {CStr(Config.LestijdGrid(2, 0).Value), LTGrp(1, 2, 0), Config.Tijdpakker.Text, CStr(Config.Tijdpakker.Visible)}))
+            Assert.Equal({"08:15", "08:15", "09:05", "True"}, OnUi(Function() {CStr(grid(2, 0).Value), LTGrp(1, 2, 0), Config.Tijdpakker.Text, CStr(Config.Tijdpakker.Visible)}))
             OnUi(Sub()
                      Handler("Tijdpakker_LostFocus")
                      Config.LTToon3.Text = Wav
@@ -136,8 +140,10 @@ Public Class ConfigPartsTests
             Assert.Equal({"09:05", "True"}, OnUi(Function() {LTGrp(1, 2, 1), CStr(Program.Main.PlayAudio.IsPlaying())}))
         Finally
             OnUi(Sub()
+                     ' Esc: the picker (still focused under Mono) enters nothing when it loses the focus later
+                     Handler("Tijdpakker_KeyPress", Config.Tijdpakker, New KeyPressEventArgs(Chr(27)))
                      Program.Main.PlayAudio.PlayStop()
-                     Config.LTToon3.Text = ""
+                     Config.LTToon3.Text = "" : grid.CurrentCell = Nothing
                      Array.Copy(keep, LTGrp, keep.Length)
                      Config.LoadArrayToLTGrid()
                      Config.Tabbladen.SelectedIndex = 0
@@ -149,6 +155,7 @@ Public Class ConfigPartsTests
     <Fact>
     Public Sub TheLokalenGridFillsNumbersActivatesAColumnAndMovesARow()
         Dim cells = Function(c As Integer) OnUi(Function() Enumerable.Range(0, 4).Select(Function(r) CStr(Config.ABData(c, r).Value)).ToArray())
+        Dim at = OnUi(Function() Config.ABData.CurrentCellAddress)
         Try
             OnUi(Sub()
                      Config.Tabbladen.SelectedIndex = 1
@@ -166,6 +173,7 @@ Public Class ConfigPartsTests
         Finally
             OnUi(Sub()
                      For Each r As DataGridViewRow In Config.ABData.Rows : r.Cells(0).Value = Format(r.Index + 1, "000") : r.Cells(1).Value = Nothing : r.Cells(2).Value = Nothing : Next
+                     Config.ABData.CurrentCell = If(at.X < 0, Nothing, Config.ABData(at.X, at.Y))
                      Config.Tabbladen.SelectedIndex = 0
                  End Sub)
         End Try
