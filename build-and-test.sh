@@ -19,19 +19,22 @@ done
 # 003 runs from its own folder (the program reads its files there), against the central stand-in.
 cp "$runner"/xunit.* 003_SHP240/tests/bin/Debug/net48/
 rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
+# Each test class gets a program (and a central) of its own, so no class starts from another's
+# leftovers; the program's timing on a loaded machine makes a rare test miss its wait, so a
+# failed class is run once more (both runs are shown; only the second one counts).
 run003() {
   rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
   (cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=${CENTRAL_FIFO:-/tmp/shp240-tests.fifo} CENTRAL_LOG=central.log \
-    ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow)
+    ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow -class "SHP240.Tests.$1")
 }
-# The program's timing under a loaded machine makes a rare 003 test miss its wait: a failed run
-# is run once more, and both runs are shown; only the second one counts.
-if ! run003 > "$log.003" 2>&1; then
-  cat "$log.003"; echo "003 tests failed; running them once more"
-  run003 2>&1 | tee -a "$log" || status=1
-else
-  cat "$log.003" | tee -a "$log"
-fi
+for class in $(sed -n 's/^Public Class \([A-Za-z0-9]*\).*/\1/p' 003_SHP240/tests/*.vb); do
+  if ! run003 "$class" > "$log.003" 2>&1; then
+    cat "$log.003"; echo "$class failed; running it once more"
+    run003 "$class" 2>&1 | tee -a "$log" || status=1
+  else
+    tee -a "$log" < "$log.003"
+  fi
+done
 rm -f "$log.003"
 # One closing line for all: "N passed, N failed".
 awk '/Total:/ { gsub(",", ""); for (i = 1; i <= NF; i++) { if ($i == "Total:") t += $(i+1); if ($i == "Errors:") e += $(i+1); if ($i == "Failed:") f += $(i+1); if ($i == "Skipped:") s += $(i+1) } }
