@@ -18,14 +18,13 @@ for dll in 001_Registration/tests/bin/Debug/net48/*.Tests.dll 002_WAVPlayerRecor
 done
 # 003 runs from its own folder (the program reads its files there), against the central stand-in.
 cp "$runner"/xunit.* 003_SHP240/tests/bin/Debug/net48/
-rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
 # Each test class gets a program (and a central) of its own, so no class starts from another's
 # leftovers; the program's timing on a loaded machine makes a rare test miss its wait, so a
 # failed class is run once more (both runs are shown; only the second one counts).
 run003() {
   rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
   (cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=${CENTRAL_FIFO:-/tmp/shp240-tests.fifo} CENTRAL_LOG=central.log \
-    ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow -class "SHP240.Tests.$1")
+    ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow -noappdomain -class "SHP240.Tests.$1")
 }
 for class in $(sed -n 's/^Public Class \([A-Za-z0-9]*\).*/\1/p' 003_SHP240/tests/*.vb); do
   if ! run003 "$class" > "$log.003" 2>&1; then
