@@ -7,9 +7,11 @@ export MONO_IOMAP=all
 export ALSA_CONFIG_PATH="$PWD/stubs/alsa-null.conf"
 n=70; while [ -e /tmp/.X$n-lock ] || [ -e /tmp/.X11-unix/X$n ]; do n=$((n+1)); done
 Xvfb :$n -screen 0 1280x1024x24 -nolisten tcp -noreset >/dev/null 2>&1 & xvfb=$!
-trap 'kill $xvfb 2>/dev/null' EXIT
 for _ in $(seq 50); do [ -e /tmp/.X11-unix/X$n ] && break; sleep 0.1; done
 export DISPLAY=:$n
+# A window manager, as on a desktop: its close (WM_DELETE_WINDOW) takes another path in Mono than Close().
+openbox >/dev/null 2>&1 & wm=$!
+trap 'kill $wm $xvfb 2>/dev/null' EXIT
 runner="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48"
 log=$(mktemp)
 status=0

@@ -191,7 +191,7 @@ Partial Public Class Configuratie
                 Input(Filenummer, Data)
                 Data = Replace(Data, Chr(129), Chr(Asc(Chr(34))))
                 ABData(Teller2, Teller).Value = Data
-                If ((Teller2 = 0) Or (Teller2 = 2)) And ABData(Teller2, Teller).Value <> "" Then
+                If ((Teller2 = 0) Or (Teller2 = 2)) AndAlso ABData(Teller2, Teller).Value <> "" Then
                     'ABCode volgens conversielijst
                     ABData(Teller2, Teller).Value = Format(Val(ABData(Teller2, Teller).Value), "000")
                 End If

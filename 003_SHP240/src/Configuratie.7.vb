@@ -229,6 +229,12 @@ Partial Public Class Configuratie
         End If
         ABData.Item(kolom, rij).Value = ABGridData(kolom, rij)
     End Sub
+    Private Sub CheckBoxCel_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles ABData.CellValueChanged, LSGrpGrid.CellValueChanged
+        ' Under Mono a check box cell draws and toggles only a Boolean: the "True"/"False" text of
+        ' the files (and of ABGridData) becomes one, and "" (never ticked) stays empty as Nothing.
+        Dim cel As DataGridViewCell = CType(sender, DataGridView).Item(e.ColumnIndex, e.RowIndex)
+        If TypeOf cel Is DataGridViewCheckBoxCell AndAlso TypeOf cel.Value Is String Then cel.Value = If(cel.Value = "", Nothing, CObj(CBool(cel.Value)))
+    End Sub
     Private Sub ConfigDebiteuren_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles ABData.EditingControlShowing
         If ABData.CurrentCell.ColumnIndex = 2 And Not e.Control Is Nothing Then
             Dim txtCel As TextBox = CType(e.Control, TextBox)

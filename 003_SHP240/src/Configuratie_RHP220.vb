@@ -166,7 +166,9 @@ Partial Public Class Configuratie
         End If
 
         Me.Enabled = True
-        ConfigExit.Close()
+        ' Disposed, not closed: under Mono a Close() here leaves the window open when the window
+        ' manager closed the dialog.
+        ConfigExit.Dispose()
     End Sub
 
     Private Sub ABSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -291,18 +293,21 @@ Partial Public Class Configuratie
     End Sub
 
     ''' <summary>
-    ''' Enter commits the time through LostFocus when the picker hides. Esc sets EscFlag so
-    ''' LostFocus discards the entry.
+    ''' Enter commits the time through LostFocus when the picker hides and the focus goes back to the
+    ''' grid. Esc sets EscFlag so LostFocus discards the entry.
     ''' </summary>
     Private Sub Tijdpakker_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tijdpakker.KeyPress
+        ' Under Mono a hidden control keeps the focus: the grid takes it, so LostFocus runs now.
         If e.KeyChar = Chr(13) Then
             e.Handled = True
             Tijdpakker.Visible = False
+            LestijdGrid.Focus()
         End If
         If e.KeyChar = Chr(27) Then 'ESC 
             e.Handled = True
             EscFlag = True
             Tijdpakker.Visible = False
+            LestijdGrid.Focus()
         End If
     End Sub
 

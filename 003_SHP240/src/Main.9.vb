@@ -49,14 +49,24 @@ Partial Class Main
                     WaitDoevents(50)
                     NotifyIcon1.Visible = False
                     NotifyIcon1.Dispose()
-                    Me.Close()
-                    Me.Dispose()
+                    ' Closed once no wait pumps messages: closed inside one (Pollen, WaitDoevents),
+                    ' the wait went on with a disposed form and, under Mono, the program's message
+                    ' loop never ended.
+                    AddHandler Application.Idle, AddressOf CloseWhenIdle
                 End If
             End If
         End If
         If sender.name = "SPKnopInfo" Then
             About.ShowDialog()
         End If
+    End Sub
+
+    Private Sub CloseWhenIdle(ByVal sender As Object, ByVal e As EventArgs)
+        ' Mono raises Idle inside DoEvents and modal dialogs too.
+        If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "DoEvents" Or f.GetMethod().Name = "ShowDialog") Then Exit Sub
+        RemoveHandler Application.Idle, AddressOf CloseWhenIdle
+        Me.Close()
+        Me.Dispose()
     End Sub
 
 

@@ -126,7 +126,8 @@ Public Class ConfigPartsTests
                      grid.CurrentCell = grid(2, 0)
                      Handler("LestijdGrid_CellDoubleClick")
                      Config.Tijdpakker.Text = "08:15"
-                     Handler("Tijdpakker_LostFocus")
+                     ' Enter, as the picker's window gets it, enters the time at once
+                     GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Config.Tijdpakker, {Message.Create(Config.Tijdpakker.Handle, &H102, CType(13, IntPtr), IntPtr.Zero)})
                      grid.CurrentCell = grid(2, 1)
                      Handler("LestijdGrid_CellDoubleClick")
                  End Sub)
@@ -140,7 +141,7 @@ Public Class ConfigPartsTests
             Assert.Equal({"09:05", "True"}, OnUi(Function() {LTGrp(1, 2, 1), CStr(Program.Main.PlayAudio.IsPlaying())}))
         Finally
             OnUi(Sub()
-                     ' Esc: the picker (still focused under Mono) enters nothing when it loses the focus later
+                     ' Esc: the picker enters nothing
                      Handler("Tijdpakker_KeyPress", Config.Tijdpakker, New KeyPressEventArgs(Chr(27)))
                      Program.Main.PlayAudio.PlayStop()
                      Config.LTToon3.Text = "" : grid.CurrentCell = Nothing

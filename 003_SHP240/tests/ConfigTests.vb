@@ -92,6 +92,34 @@ Public Class ConfigTests
         End Try
     End Sub
 
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XOpenDisplay(name As IntPtr) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XInternAtom(display As IntPtr, name As String, onlyIfExists As Boolean) As IntPtr
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XSendEvent(display As IntPtr, window As IntPtr, propagate As Boolean, mask As IntPtr, ev As IntPtr()) As Integer
+    End Function
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XCloseDisplay(display As IntPtr) As Integer
+    End Function
+
+    <Fact>
+    Public Sub ClosedByTheWindowManagerTheWaitWindowGoesToo()
+        OpenDialog()
+        ' what a window manager sends for its close button or Alt+F4: a WM_DELETE_WINDOW client message (an XEvent of 24 longs)
+        Dim hwnd = Type.GetType("System.Windows.Forms.Hwnd, System.Windows.Forms").GetMethod("ObjectFromHandle").Invoke(Nothing, {OnUi(Function() Config.Handle)})
+        Dim x = XOpenDisplay(IntPtr.Zero), window = CType(hwnd.GetType().GetProperty("WholeWindow").GetValue(hwnd), IntPtr)
+        XSendEvent(x, window, False, IntPtr.Zero, {CType(33, IntPtr), IntPtr.Zero, CType(1, IntPtr), x, window, XInternAtom(x, "WM_PROTOCOLS", False), CType(32, IntPtr),
+                   XInternAtom(x, "WM_DELETE_WINDOW", False), IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero,
+                   IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero})
+        XCloseDisplay(x)
+        Assert.True(Shown.AsyncWaitHandle.WaitOne(20000))
+        Assert.False(OnUi(Function() Application.OpenForms.OfType(Of ConfigExit).Any(Function(w) w.Visible)))
+        DeleteFiles()
+    End Sub
+
     <Fact>
     Public Sub ConfigDatBringsBackEverySettingAsSaved()
         Dim before = OnUi(Function() Values())
@@ -171,6 +199,51 @@ Public Class ConfigTests
                      Config.GrpDescrpGrid(1, 1).Value = Nothing : Config.LTDescr2.Text = empty(8) : Config.LTActive2.Checked = CBool(empty(9))
                      Config.LTToon2.Text = "" : Config.LT2R1.Checked = False : ZoemerRel(2, 1) = False : ExtRelArray(2, 2) = False
                      Array.Copy(keep, LTGrp, keep.Length)
+                 End Sub)
+            DeleteFiles()
+        End Try
+    End Sub
+
+    ''' <summary>A left click on the middle of a grid cell, through the grid's own mouse events.</summary>
+    Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
+        Dim r = grid.GetCellDisplayRectangle(grid.Columns(column).Index, row, False)
+        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid,
+                {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TheGridsCheckBoxesHoldTheFilesTicksAndAClickTakesOneOff()
+        Dim cells = Function() OnUi(Function() {Config.ABData("AbActive", 0).Value, Config.ABData("OGR1", 0).Value, Config.LSGrpGrid("GR1", 0).Value})
+        Try
+            ' the files as the program writes them, loaded as at the start
+            OnUi(Sub()
+                     Config.ABData("AbActive", 0).Value = True : Config.ABData("OGR1", 0).Value = True : Config.LSGrpGrid("GR1", 0).Value = True
+                     Config.SaveABGrid() : Config.SaveLSGrpGrid()
+                     Config.LoadABGrid() : Config.LoadLSGrpGrid()
+                 End Sub)
+            Assert.Equal({True, True, True}, cells())        ' Booleans: Mono draws them ticked
+            OpenDialog()
+            OnUi(Sub()
+                     Config.Tabbladen.SelectedIndex = 1
+                     ClickCell(Config.ABData, "AbActive", 0)
+                     Config.Tabbladen.SelectedIndex = 2
+                     ClickCell(Config.LSGrpGrid, "GR1", 0)
+                 End Sub)
+            CloseDialog()
+            OnUi(Sub()
+                     Config.LoadABGrid() : Config.LoadLSGrpGrid()
+                 End Sub)
+            Assert.Equal({False, True, False}, cells())
+        Finally
+            OnUi(Sub()
+                     Config.Tabbladen.SelectedIndex = 0
+                     For Each g In {Config.ABData, Config.LSGrpGrid}
+                         For Each r As DataGridViewRow In g.Rows : For c = 1 To g.ColumnCount - 1 : r.Cells(c).Value = Nothing : Next : Next
+                     Next
+                     ' no current cells, as before the dialog was first shown (see ConfigPartsTests.CloseDialog)
+                     For Each g In {Config.ABData, Config.LSGrpGrid, Config.GrpDescrpGrid} : g.CurrentCell = Nothing : Next
                  End Sub)
             DeleteFiles()
         End Try

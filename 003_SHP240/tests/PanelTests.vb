@@ -279,6 +279,7 @@ Public Class PanelTests
         Dim f = Program.Main
         Dim enterPin = Sub(pin As String)
             Dim dialog = WaitForForm(Of Password)()
+            Assert.True(OnUi(Function() Screen.PrimaryScreen.WorkingArea.Contains(dialog.Bounds)), "the PIN dialog lies on the screen")
             OnUi(Sub()
                 For Each c In If(pin, StrReverse(Format(Now, "HHmm")))
                     Raise(dialog.Controls("Knop" & c), "OnMouseDown")

@@ -11,6 +11,8 @@ Imports System.Threading
 Friend Module Program
     Private Form As SHP240.Main
     Private ReadOnly Ready As New ManualResetEvent(False)
+    ''' <summary>Set when the program's message loop (Application.Run) has ended.</summary>
+    Public ReadOnly Ended As New ManualResetEvent(False)
 
     Public ReadOnly Property Main As SHP240.Main
         Get
@@ -20,6 +22,7 @@ Friend Module Program
                                              Form = SHP240.My.MyProject.Forms.Main
                                              AddHandler Form.Shown, Sub() Ready.Set()
                                              Application.Run(Form)
+                                             Ended.Set()
                                          End Sub)
                     ui.IsBackground = True
                     ui.SetApartmentState(ApartmentState.STA)

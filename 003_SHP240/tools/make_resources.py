@@ -195,8 +195,6 @@ def main_layout():
     put('SPKnopInfo', 4, 1, 100, 45, 'Info', BackColor=silver)
     put('SPKnopConfig', 108, 1, 100, 45, 'Configuratie', BackColor=silver)
     put('OrganisatiePic', 216, 2, 500, 43)
-    put('Datum', 726, 4, 120, 18)
-    put('Tijd', 726, 24, 120, 18)
     put('AtomPicture', 852, 12, 24, 24)
     put('SPKnopMinimaliseer', 1060, 1, 105, 45, 'Minimaliseer', BackColor=silver)
     put('SPKnopAfsluiten', 1170, 1, 106, 45, 'Afsluiten', BackColor=silver)
@@ -252,6 +250,9 @@ def main_layout():
     for k, (name, text, index) in enumerate([('LijnFout', 'Lijnfout', 0), ('ToestelFout', 'Toestelfout', 2),
                                              ('ConfigFout', 'Configfout', 9), ('DataLed', 'Data', 5)]):
         put(name, 646 + k * 156, 602, 150, 36, text, BackColor=silver, ImageAlign=('Align', 'MiddleLeft'), ImageIndex=('Int', index))
+    # Date and time under the LEDs: Password_Load opens the PIN dialog just above Tijd.
+    put('Datum', 700, 680, 120, 18)
+    put('Tijd', 700, 700, 120, 18)
     # Free square of Main.TMPIMG's size (376x376) for a clock; PictureBox67 (unused by the code) holds it.
     put('PictureBox67', 892, 644, 376, 376)
     put('NTPListBox', 700, 940, 150, 56, Visible=hidden)   # list of time servers, filled from "Time servers.txt"

@@ -1,6 +1,6 @@
 #!/usr/bin/env python3
 # Stand-in for the SHP240 intercom central (CPU card 31, telephone card 32, line cards 1..24):
-# speaks the 12-byte frame protocol of 003_SHP240 (see /work/shared/PROTOCOL.md) on a serial line.
+# speaks the 12-byte frame protocol of 003_SHP240 on a serial line.
 # Usage: central.py SERIAL_PATH [COMMAND_FIFO]   -- commands come from stdin and the FIFO:
 #   lift N | hang N (station 1..240), ring PIN (4 digits), hangup, input K on|off (1..4),
 #   cpuinput K on|off (1..2), fault [CARD], value CARD CH V, level V, silent on|off, badack on|off,

@@ -1,0 +1,39 @@
+Imports SHP240
+Imports System.Reflection
+
+''' <summary>Job S17 after S11: Afsluiten while a timer's wait loop pumps messages ends the program (a class of its own: it closes the program).</summary>
+Public Class ClosingTests
+    Private Shared Sub Raise(c As Control, name As String)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub S17ClosingDuringAnAnsweredCallEndsTheMessageLoop()
+        Dim f = Program.Main, errors As New List(Of Exception), pressed As Boolean
+        AddHandler Application.ThreadException, Sub(s, e) errors.Add(e.Exception)
+        OnUi(Sub()
+                 Config.ABData(1, 0).Value = True : Config.ABData(2, 0).Value = "101" : Config.ABData(3, 0).Value = "Lokaal 1"
+                 f.RefreshLokalen()
+             End Sub)
+        Central("lift 1")
+        Assert.True(WaitFor(Function() f.CallerNr1.Text = "101", 10000))
+        OnUi(Sub() GetType(SHP240.Main).GetMethod("CallerPic_click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.CallerPic1, EventArgs.Empty}))
+        Assert.True(OnUi(Function() f.DisconnectComKnop.Enabled), "answered")
+        ' Afsluiten pressed as soon as a message is handled inside Pollen's wait
+        Dim until = Date.Now.AddSeconds(30)
+        While Not pressed And Date.Now < until
+            f.BeginInvoke(Sub()
+                              If pressed OrElse Not Environment.StackTrace.Contains("Pollen") Then Exit Sub
+                              pressed = True
+                              Raise(f.SPKnopAfsluiten, "OnMouseDown")
+                              Raise(f.SPKnopAfsluiten, "OnMouseUp")
+                          End Sub)
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.True(pressed, "pressed inside Pollen")
+        Dim box = WaitForForm(Of MessBox)(15000)
+        OnUi(Sub() box.JaButton.PerformClick())
+        Assert.True(Ended.WaitOne(20000), "message loop ended")
+        Assert.Empty(errors)
+    End Sub
+End Class
