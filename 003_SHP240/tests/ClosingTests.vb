@@ -3,10 +3,6 @@ Imports System.Reflection
 
 ''' <summary>Job S17 after S11: Afsluiten while a timer's wait loop pumps messages ends the program (a class of its own: it closes the program).</summary>
 Public Class ClosingTests
-    Private Shared Sub Raise(c As Control, name As String)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-    End Sub
-
     <Fact>
     Public Sub S17ClosingDuringAnAnsweredCallEndsTheMessageLoop()
         Dim f = Program.Main, errors As New List(Of Exception), pressed As Boolean
@@ -25,8 +21,8 @@ Public Class ClosingTests
             f.BeginInvoke(Sub()
                               If pressed OrElse Not Environment.StackTrace.Contains("Pollen") Then Exit Sub
                               pressed = True
-                              Raise(f.SPKnopAfsluiten, "OnMouseDown")
-                              Raise(f.SPKnopAfsluiten, "OnMouseUp")
+                              PanelTests.Raise(f.SPKnopAfsluiten, "OnMouseDown")
+                              PanelTests.Raise(f.SPKnopAfsluiten, "OnMouseUp")
                           End Sub)
             Threading.Thread.Sleep(50)
         End While

@@ -7,7 +7,7 @@ Public Class PanelTests
     Private Shared ReadOnly Wav As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Geluiden", "Ringtone.WAV")
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    Private Shared Sub Raise(c As Control, name As String)
+    Friend Shared Sub Raise(c As Control, name As String)
         GetType(Control).GetMethod(name, Flags).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
     End Sub
 
