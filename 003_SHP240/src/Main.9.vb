@@ -30,7 +30,7 @@ Partial Class Main
             End If
             If PINOK Or Not Configuratie.PINConfig.Checked Or Configuratie.PIN.Text = "" Then
                 ' The extra configuration controls are offered only when PINTXT is "Service".
-                If PINTXT <> "Service" Then Configuratie.MultiSliderPanel.Visible = False : Configuratie.NTTButton.Visible = False : Configuratie.SecondAlarmTrack.Enabled = False : Configuratie.Label34.Enabled = False : Configuratie.SlowhoopTrack.Enabled = False : Configuratie.Label59.Enabled = False Else : Configuratie.MultiSliderPanel.Visible = True : Configuratie.NTTButton.Visible = True : Configuratie.SecondAlarmTrack.Enabled = True : Configuratie.Label34.Enabled = True : Configuratie.SlowhoopTrack.Enabled = True : Configuratie.Label59.Enabled = True
+                If PINTXT <> "Service" Then Configuratie.MultiSliderPanel.Visible = False : Configuratie.NTTButton.Visible = False : Configuratie.SecondAlarmTrack.Enabled = False : Configuratie.Label34.Enabled = False : Configuratie.SlowhoopTrack.Enabled = False : Configuratie.Label59.Enabled = False Else Configuratie.MultiSliderPanel.Visible = True : Configuratie.NTTButton.Visible = True : Configuratie.SecondAlarmTrack.Enabled = True : Configuratie.Label34.Enabled = True : Configuratie.SlowhoopTrack.Enabled = True : Configuratie.Label59.Enabled = True
                 Configuratie.ShowDialog()
                 ' The view returns to the first page of 30 tiles.
                 PageCounter = 0

@@ -274,29 +274,31 @@ Public Class PanelTests
         Assert.Equal("1", OnUi(Function() f.PaginaNr.Text))
     End Sub
 
+    ''' <summary>Types a PIN (Nothing: the service PIN) on the PIN dialog's keys and presses Enter.</summary>
+    Private Shared Sub EnterPin(pin As String, Optional timeoutMs As Integer = 5000)
+        Dim dialog = WaitForForm(Of Password)(timeoutMs)
+        Assert.True(OnUi(Function() Screen.PrimaryScreen.WorkingArea.Contains(dialog.Bounds)), "the PIN dialog lies on the screen")
+        OnUi(Sub()
+            For Each c In If(pin, StrReverse(Format(Now, "HHmm")))
+                Raise(dialog.Controls("Knop" & c), "OnMouseDown")
+            Next
+            Raise(dialog.Controls("KnopEnter"), "OnMouseDown")
+        End Sub)
+    End Sub
+
     <Fact>
     Public Sub S15APinGuardsMinimiseAndConfiguration()
         Dim f = Program.Main
-        Dim enterPin = Sub(pin As String)
-            Dim dialog = WaitForForm(Of Password)()
-            Assert.True(OnUi(Function() Screen.PrimaryScreen.WorkingArea.Contains(dialog.Bounds)), "the PIN dialog lies on the screen")
-            OnUi(Sub()
-                For Each c In If(pin, StrReverse(Format(Now, "HHmm")))
-                    Raise(dialog.Controls("Knop" & c), "OnMouseDown")
-                Next
-                Raise(dialog.Controls("KnopEnter"), "OnMouseDown")
-            End Sub)
-        End Sub
         OnUi(Sub()
             Config.PIN.Text = "1234"
             Config.PINConfig.Checked = True
             Config.PINMinimize.Checked = True
         End Sub)
         Try
-            Press(f.SPKnopConfig, Sub() enterPin("99"))
+            Press(f.SPKnopConfig, Sub() EnterPin("99"))
             Assert.False(PINOK)
             Assert.False(OnUi(Function() Config.Visible))
-            Press(f.SPKnopMinimaliseer, Sub() enterPin(Nothing))
+            Press(f.SPKnopMinimaliseer, Sub() EnterPin(Nothing))
             Assert.True(PINOK And PINTXT = "Service")
             Assert.True(WaitFor(Function() Not f.Visible))
             Handler("NotifyIcon1_MouseClick")
@@ -308,6 +310,28 @@ Public Class PanelTests
                 f.WindowState = FormWindowState.Normal
             End Sub)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub S15BTheServiceExtrasShowOnlyAfterTheServicePin()
+        Dim f = Program.Main
+        ' Looks at the Service tab of the dialog that opens and closes it.
+        Dim extras = Function() As Boolean()
+            Dim dialog = WaitForForm(Of Configuratie)(10000)
+            Return OnUi(Function()
+                dialog.Tabbladen.SelectedTab = dialog.Service
+                Dim seen = {dialog.NTTButton.Visible, dialog.MultiSliderPanel.Visible, dialog.SecondAlarmTrack.Enabled}
+                dialog.Close()
+                Return seen
+            End Function)
+        End Function
+        Press(f.SPKnopConfig, Sub() Assert.Equal({False, False, False}, extras()))
+        ' Held: the service timer asks for the PIN after 5 s.
+        Dim r = f.BeginInvoke(Sub() Raise(f.SPKnopConfig, "OnMouseDown"))
+        EnterPin(Nothing, 10000)
+        Assert.Equal({True, True, True}, extras())
+        Assert.True(r.AsyncWaitHandle.WaitOne(30000))
+        Assert.True(WaitFor(Function() Not Config.Visible, 20000))
     End Sub
 
     <Fact>
