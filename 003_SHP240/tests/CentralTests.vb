@@ -43,9 +43,9 @@ Public Class CentralTests
         Assert.True(WaitFor(Function() Not Environment.StackTrace.Contains("SerialTimer_Tick"), 15000), "frame handled")
     End Sub
 
-    Private Sub Handler(name As String, ParamArray args() As Object)
+    Friend Shared Sub Handler(name As String, ParamArray args() As Object)
         Dim m = GetType(SHP240.Main).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
-        OnUi(Sub() m.Invoke(F, args))
+        OnUi(Sub() m.Invoke(Program.Main, args))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,5 +1,4 @@
 Imports SHP240
-Imports System.Reflection
 
 ''' <summary>Job S17 after S11: Afsluiten while a timer's wait loop pumps messages ends the program (a class of its own: it closes the program).</summary>
 Public Class ClosingTests
@@ -13,7 +12,7 @@ Public Class ClosingTests
              End Sub)
         Central("lift 1")
         Assert.True(WaitFor(Function() f.CallerNr1.Text = "101", 10000))
-        OnUi(Sub() GetType(SHP240.Main).GetMethod("CallerPic_click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.CallerPic1, EventArgs.Empty}))
+        CentralTests.Handler("CallerPic_click", f.CallerPic1, EventArgs.Empty)
         Assert.True(OnUi(Function() f.DisconnectComKnop.Enabled), "answered")
         ' Afsluiten pressed as soon as a message is handled inside Pollen's wait
         Dim until = Date.Now.AddSeconds(30)
