@@ -236,9 +236,11 @@ Partial Public Class Configuratie
         If TypeOf cel Is DataGridViewCheckBoxCell AndAlso TypeOf cel.Value Is String Then cel.Value = If(cel.Value = "", Nothing, CObj(CBool(cel.Value)))
     End Sub
     Private Sub ConfigDebiteuren_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles ABData.EditingControlShowing
-        If ABData.CurrentCell.ColumnIndex = 2 And Not e.Control Is Nothing Then
+        If (ABData.CurrentCell.ColumnIndex = 2 Or ABData.CurrentCell.ColumnIndex = 27) And Not e.Control Is Nothing Then
             Dim txtCel As TextBox = CType(e.Control, TextBox)
-            CType(e.Control, TextBox).Font = ABData.Font
+            If ABData.CurrentCell.ColumnIndex = 2 Then CType(e.Control, TextBox).Font = ABData.Font
+            ' The grid reuses one editing box: the filter is joined once.
+            RemoveHandler txtCel.KeyPress, AddressOf TextBox_KeyPress
             AddHandler txtCel.KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub
@@ -330,9 +332,17 @@ Partial Public Class Configuratie
     End Sub
     Private Sub RMTextKopieren_Click(sender As Object, e As EventArgs) Handles RMTextKopieren.Click
         If Tabbladen.SelectedIndex = 1 Then
-            My.Computer.Clipboard.SetText(ABData.Item(ABData.CurrentCell.ColumnIndex, ABData.CurrentCell.RowIndex).Value)
+            Try
+                My.Computer.Clipboard.SetText(ABData.Item(ABData.CurrentCell.ColumnIndex, ABData.CurrentCell.RowIndex).Value)
+            Catch ex As Exception
+                My.Computer.Clipboard.Clear()
+            End Try
         Else
-            My.Computer.Clipboard.SetText(LSGrpGrid.Item(LSGrpGrid.CurrentCell.ColumnIndex, LSGrpGrid.CurrentCell.RowIndex).Value)
+            Try
+                My.Computer.Clipboard.SetText(LSGrpGrid.Item(LSGrpGrid.CurrentCell.ColumnIndex, LSGrpGrid.CurrentCell.RowIndex).Value)
+            Catch ex As Exception
+                My.Computer.Clipboard.Clear()
+            End Try
         End If
     End Sub
     Private Sub RMTextPlakken_Click(sender As Object, e As EventArgs) Handles RMTextPlakken.Click

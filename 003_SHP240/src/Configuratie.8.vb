@@ -404,7 +404,7 @@ Start2:
 
     ''' <summary>
     ''' Row 0 and column 0 are not editing targets, so a click there moves the current cell to
-    ''' column 1 of row 1. The Try covers a grid holding only row 0, when that cell does not exist.
+    ''' column 1 of row 1. The Trys cover a grid holding only row 0, when that cell does not exist.
     ''' </summary>
     Private Sub GrpDescrpGrid_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrpDescrpGrid.CellMouseDown
         If e.RowIndex = 0 Then
@@ -418,7 +418,10 @@ Start2:
         End If
         If e.ColumnIndex = 0 Then
             GrpDescrpGrid.EndEdit()
-            GrpDescrpGrid.CurrentCell = GrpDescrpGrid.Item(1, 1)
+            Try
+                GrpDescrpGrid.CurrentCell = GrpDescrpGrid.Item(1, 1)
+            Catch ex As Exception
+            End Try
         End If
 
     End Sub
@@ -430,7 +433,10 @@ Start2:
             End Try
         End If
         If e.ColumnIndex = 0 Then
-            GrpDescrpGrid.CurrentCell = GrpDescrpGrid.Item(1, 1)
+            Try
+                GrpDescrpGrid.CurrentCell = GrpDescrpGrid.Item(1, 1)
+            Catch ex As Exception
+            End Try
         End If
     End Sub
 
@@ -576,8 +582,8 @@ Start2:
             My.Forms.Main.PlayAudio.PlayStop()
             My.Forms.Main.WaitDoevents(100)
             ' Each "Cannot Set Volume" raises the slider one step and tries again. The loop ends
-            ' on success or when the slider reaches GetMax, leaving the slider at the level tried
-            ' last.
+            ' on success, on any other error or when the slider reaches GetMax, leaving the slider
+            ' at the level tried last.
             While True
                 Try
                     ConfigSound.SetVolume(Int(WRTrack.Value))
@@ -585,6 +591,8 @@ Start2:
                 Catch ex As Exception
                     If ex.Message = "Cannot Set Volume" Then
                         WRTrack.Value += 1
+                    Else
+                        Exit While
                     End If
                     If WRTrack.Value >= ConfigSound.GetMax Then Exit While
                 End Try

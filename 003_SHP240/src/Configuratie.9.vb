@@ -18,7 +18,7 @@ Partial Public Class Configuratie
                     SetVolume(Int(GrpTrack.Value))
                     Exit While
                 Catch ex As Exception
-                    If ex.Message = "Cannot Set Volume" Then GrpTrack.Value += 1
+                    If ex.Message = "Cannot Set Volume" Then GrpTrack.Value += 1 Else Exit While
                     ' At GetMax the loop gives up, and playback still starts.
                     If GrpTrack.Value >= GetMax() Then Exit While
                 End Try
@@ -53,7 +53,7 @@ Partial Public Class Configuratie
                     SetVolume(Int(LokTrack.Value))
                     Exit While
                 Catch ex As Exception
-                    If ex.Message = "Cannot Set Volume" Then LokTrack.Value += 1
+                    If ex.Message = "Cannot Set Volume" Then LokTrack.Value += 1 Else Exit While
                     If LokTrack.Value >= GetMax() Then Exit While
                 End Try
             End While
@@ -86,7 +86,7 @@ Partial Public Class Configuratie
                     SetVolume(Int(SecondAlarmTrack.Value))
                     Exit While
                 Catch ex As Exception
-                    If ex.Message = "Cannot Set Volume" Then SecondAlarmTrack.Value += 1
+                    If ex.Message = "Cannot Set Volume" Then SecondAlarmTrack.Value += 1 Else Exit While
                     If SecondAlarmTrack.Value >= GetMax() Then Exit While
                 End Try
             End While
@@ -124,7 +124,7 @@ Partial Public Class Configuratie
                             SetVolume(Int(LT1Track.Value))
                             Exit While
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then LT1Track.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then LT1Track.Value += 1 Else Exit While
                             If LT1Track.Value >= GetMax() Then Exit While
                         End Try
                     End While
@@ -134,7 +134,7 @@ Partial Public Class Configuratie
                             SetVolume(Int(LT2Track.Value))
                             Exit While
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then LT2Track.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then LT2Track.Value += 1 Else Exit While
                             If LT2Track.Value >= GetMax() Then Exit While
                         End Try
                     End While
@@ -144,7 +144,7 @@ Partial Public Class Configuratie
                             SetVolume(Int(LT3Track.Value))
                             Exit While
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then LT3Track.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then LT3Track.Value += 1 Else Exit While
                             If LT3Track.Value >= GetMax() Then Exit While
                         End Try
                     End While
@@ -154,7 +154,7 @@ Partial Public Class Configuratie
                             SetVolume(Int(LT4Track.Value))
                             Exit While
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then LT4Track.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then LT4Track.Value += 1 Else Exit While
                             If LT4Track.Value >= GetMax() Then Exit While
                         End Try
                     End While
@@ -164,7 +164,7 @@ Partial Public Class Configuratie
                             SetVolume(Int(LT5Track.Value))
                             Exit While
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then LT5Track.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then LT5Track.Value += 1 Else Exit While
                             If LT5Track.Value >= GetMax() Then Exit While
                         End Try
                     End While
@@ -174,7 +174,7 @@ Partial Public Class Configuratie
                             SetVolume(Int(LT6Track.Value))
                             Exit While
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then LT6Track.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then LT6Track.Value += 1 Else Exit While
                             If LT6Track.Value >= GetMax() Then Exit While
                         End Try
                     End While

@@ -51,7 +51,7 @@ Partial Public Class Configuratie
         ' shows row i-1 (slot 1 = row 0).
         For i = 1 To 30
             If i <= Val(MaxAB.Text) Then
-                If i + (30 * Variabelen.PageCounter) > ABData.RowCount Or ABData("AbActive", i + (30 * Variabelen.PageCounter) - 1).Value = False Then
+                If i + (30 * Variabelen.PageCounter) > ABData.RowCount OrElse ABData("AbActive", i + (30 * Variabelen.PageCounter) - 1).Value = False Then
                     Main.Controls("Loknr" & Trim(Str(i))).Text = ""
                     Main.Controls("Loknm" & Trim(Str(i))).Text = ""
                     Variabelen.LokImageArray(i).Image = Nothing

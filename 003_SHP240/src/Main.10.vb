@@ -60,7 +60,7 @@ Partial Class Main
                 ActiveGrpNr = GroupAutoOffPos
             Else
                 If sender.name = "DisconnectComKnop" Then
-                    If ActiveGrpPos > 0 Then sender.name = "GroupPic" & Trim(Str(ActiveGrpPos))
+                    If ActiveGrpPos > 0 Then sender = Controls("GroupPic" & Trim(Str(ActiveGrpPos)))
                 End If
             End If
             If Not GroupAutoOff Then

@@ -106,9 +106,9 @@ Partial Class Main
                 GrpSel = GroupAutoOffPos
             Else
                 If sender.name = "DisconnectComKnop" Then
-                    ' Renames the sender to the selected group's tile so the parse below yields
-                    ' that group's number.
-                    If GrSel > 0 Then sender.name = "GroupPic" & Trim(Str(GrSel))
+                    ' The selected group's tile stands in for the sender, so the parse below
+                    ' yields that group's number.
+                    If GrSel > 0 Then sender = Controls("GroupPic" & Trim(Str(GrSel)))
                 End If
             End If
             If Not GroupAutoOff Then
@@ -281,7 +281,7 @@ Partial Class Main
 
                         Catch Ex As Exception
 
-                            If Ex.Message = "Cannot Set Volume" Then EndVol = EndVol + 1
+                            If Ex.Message = "Cannot Set Volume" Then EndVol = EndVol + 1 Else Exit Do
                             If EndVol >= S.GetMax Then Exit Do
 
                             Continue Do
@@ -341,7 +341,7 @@ Partial Class Main
 
                         Catch Ex As Exception
 
-                            If Ex.Message = "Cannot Set Volume" Then EndVol = EndVol + 1
+                            If Ex.Message = "Cannot Set Volume" Then EndVol = EndVol + 1 Else Exit Do
                             If EndVol >= S.GetMax Then Exit Do
 
                             Continue Do

@@ -172,7 +172,7 @@ Partial Friend Class Main
                                     S.SetVolume(LTVolume(LestijdPointer))
                                     Exit Do
                                 Catch ex As System.Exception
-                                    If ex.Message = "Cannot Set Volume" Then LTVolume(LestijdPointer) = LTVolume(LestijdPointer) + 1
+                                    If ex.Message = "Cannot Set Volume" Then LTVolume(LestijdPointer) = LTVolume(LestijdPointer) + 1 Else Exit Do
                                     If LTVolume(LestijdPointer) >= S.GetMax Then
                                         Exit Do
                                     End If
@@ -255,7 +255,7 @@ Partial Friend Class Main
                         S.SetVolume(CallToneVolume)
                         Exit Do
                     Catch ex As System.Exception
-                        If ex.Message = "Cannot Set Volume" Then CallToneVolume = CallToneVolume + 1
+                        If ex.Message = "Cannot Set Volume" Then CallToneVolume = CallToneVolume + 1 Else Exit Do
                         If CallToneVolume >= S.GetMax Then
                             Exit Do
                         End If
@@ -291,13 +291,13 @@ Partial Friend Class Main
         While offset > 30
             offset = offset - 30
         End While
-        Array.Clear(O50V, 0, 240)
+        Array.Clear(O50V, 0, 241)
         ' Calls SendABData once per full ten rows. With RowCount 45, cards 1 to 4 are sent.
         For x = 10 To Configuratie.ABData.RowCount Step 10
             SendABData(x / 10)
             WaitDoevents(50)
         Next
-        Array.Clear(LokSelected, 0, 240)
+        Array.Clear(LokSelected, 0, 241)
         CheckSelected()
         WaitDoevents(50)
         ' Clears indices 0 to 11. Byte 12 is overwritten by the checksum anyway.
@@ -345,7 +345,7 @@ Partial Friend Class Main
                         S.SetVolume(PretoneVolume)
                         Exit Do
                     Catch ex As System.Exception
-                        If ex.Message = "Cannot Set Volume" Then PretoneVolume = PretoneVolume + 1
+                        If ex.Message = "Cannot Set Volume" Then PretoneVolume = PretoneVolume + 1 Else Exit Do
                         If PretoneVolume >= S.GetMax Then
                             Exit Do
                         End If
@@ -369,6 +369,7 @@ Partial Friend Class Main
         WaitDoevents(50)
 
         Dim rc As Integer
+        Array.Clear(SendByte, 0, 13)
         SendByte(1) = &HAA
         SendByte(2) = &H1F
         SendByte(3) = &H57

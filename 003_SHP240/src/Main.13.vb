@@ -194,6 +194,8 @@ Partial Class Main
             Catch ex As Exception
                 If ex.Message = "Cannot Set Volume" Then
                     StartVolume += 1
+                Else
+                    Exit While
                 End If
                 If StartVolume >= S.GetMax Then
                     Exit While
@@ -252,8 +254,8 @@ Partial Class Main
 
     Public Function SystemBusy() As Boolean
         SystemBusy = False
-        ' Stations are checked from index 0 to MaxAB - 1, and groups from 0 to MaxAB / 5.
-        For AB As Integer = 0 To Val(Configuratie.MaxAB.Text) - 1
+        ' Stations are checked from 1 to MaxAB, and groups from 0 to MaxAB / 5.
+        For AB As Integer = 1 To Val(Configuratie.MaxAB.Text)
             If O50V(AB) = True Then SystemBusy = True
             If OToestel(AB) = True Then SystemBusy = True
         Next
@@ -374,6 +376,8 @@ Partial Class Main
                             ' Raising the slider keeps the step-up, so later alarms start at the
                             ' accepted volume.
                             Configuratie.SecondAlarmTrack.Value += 1
+                        Else
+                            Exit While
                         End If
                         If Configuratie.SecondAlarmTrack.Value >= S.GetMax Then
                             Exit While
@@ -382,9 +386,10 @@ Partial Class Main
                 End While
                 WaitDoevents(100)
                 ' The file loops until My.Computer.Audio.Stop is called. A failure here is
-                ' swallowed, so the timer is still configured.
+                ' shown, and the timer is still configured.
                 My.Computer.Audio.Play(Configuratie.SecondAlarm.Text, AudioPlayMode.BackgroundLoop)
             Catch
+                If Not MessBox.Visible = True Then MessageboxShow("Het is niet mogelijk om het alarmsignaal hoorbaar te maken" & vbCrLf & "Mogelijk kan het bestand niet gevonden worden.", False, True, False)
             End Try
             If Configuratie.Alarm2TimerActief.Checked = True Then
                 ' Seconds to milliseconds, for example 30 becomes 30000.

@@ -121,7 +121,7 @@ Partial Class Main
             SerCardBits.SetMixerTo50V = True
             SerCardBits.CpuSend()
 
-            ' Errors here are swallowed, and the routing and flags above stay in alarm state.
+            ' An error here is shown, and the routing and flags above stay in alarm state.
             Try
                 WaitDoevents(100)
                 ' Each "Cannot Set Volume" raises the stored SlowhoopTrack value by one, and the
@@ -134,6 +134,8 @@ Partial Class Main
                         Select Case exc.Message
                             Case "Cannot Set Volume"
                                 Configuratie.SlowhoopTrack.Value += 1
+                            Case Else
+                                Exit Do
                         End Select
                         If Configuratie.SlowhoopTrack.Value >= S.GetMax Then Exit Do
                     End Try
@@ -142,6 +144,7 @@ Partial Class Main
                 ' The sound loops until Audio.Stop runs on the next press.
                 My.Computer.Audio.Play(My.Resources.SlowWhoop, AudioPlayMode.BackgroundLoop)
             Catch
+                If Not MessBox.Visible = True Then MessageboxShow("Het is niet mogelijk om het ontruimingssignaal hoorbaar te maken", False, True, False)
             End Try
 
 

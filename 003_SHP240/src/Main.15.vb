@@ -62,7 +62,7 @@ Partial Friend Class Main
                 ' A failing row only skips its own slot; the rest of the page is still drawn.
                 Try
                     ToestelNr = CInt(Configuratie.ABData(0, Index).Value)
-                    If I <= Val(Configuratie.MaxAB.Text) And Configuratie.ABData(1, Index).Value = True Then
+                    If Index < Val(Configuratie.MaxAB.Text) And Configuratie.ABData(1, Index).Value = True Then
                         Me.Controls("Loknr" & Trim(Str(I))).Text = CStr(Configuratie.ABData(2, Index).Value)
                         If OToestel(ToestelNr) Then
                             Me.Controls("Loknr" & Trim(Str(I))).BackColor = Color.Yellow
@@ -374,7 +374,7 @@ Retry:
             Catch ex As Exception
                 ' The volume is raised one step at a time until SetVolume accepts it, or until
                 ' S.GetMax is reached.
-                If ex.Message = "Cannot Set Volume" Then TelVolume += 1
+                If ex.Message = "Cannot Set Volume" Then TelVolume += 1 Else Exit Do
                 If TelVolume >= S.GetMax Then Exit Do
                 Continue Do
             End Try

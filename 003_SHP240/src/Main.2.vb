@@ -249,6 +249,7 @@ Partial Friend Class Main
                 SerialPort1.Read(RecieveDataByte, 1, 1)
 
             Catch
+                Return ""
             End Try
         Loop While (Not RecieveDataByte(1) = 170)
 
@@ -269,7 +270,7 @@ Partial Friend Class Main
         Try
             SerialPort1.Read(RecieveDataByte, 2, 11)
         Catch
-
+            Return ""
         End Try
         Return "OK"
     End Function

@@ -375,8 +375,8 @@ Partial Friend Class Main
 
         If (OToestellenCount + MuteToestellenCount) = 1 And SerCardBits.SetToestel1 = False And SerCardBits.SetToestel2 = False Then
             ' With exactly one station active and neither Toestel output set, the cards are reset.
-            Array.Clear(OToestel, 0, 240)
-            Array.Clear(ToestelMute, 0, 240)
+            Array.Clear(OToestel, 0, 241)
+            Array.Clear(ToestelMute, 0, 241)
             Array.Clear(O50V, 0, 241)
             OToestellenCount = 0
             MuteToestellenCount = 0

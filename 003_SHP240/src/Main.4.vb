@@ -136,6 +136,8 @@ Partial Class Main
                                 Catch ex As Exception
                                     If ex.Message = "Cannot Set Volume" Then
                                         Configuratie.TelefoonTrack.Value += 1
+                                    Else
+                                        Exit Do
                                     End If
                                     If Configuratie.TelefoonTrack.Value >= S.GetMax() Then Exit Do
                                 End Try
@@ -200,6 +202,8 @@ Partial Class Main
                             Catch ex As Exception
                                 If ex.Message = "Cannot Set Volume" Then
                                     TelVol = TelVol + 1
+                                Else
+                                    Exit Do
                                 End If
                                 If TelVol >= S.GetMax() Then Exit Do
                             End Try

@@ -221,7 +221,7 @@ Partial Friend Class Main
                     TelefoonFlag = False
                     TelMutePic.Visible = False
                 Else
-                    sender.name = "GroupPic" & Trim(Str(Group))
+                    sender = Controls("GroupPic" & Trim(Str(Group)))
                     Group_MouseDown(sender, Nothing)
                     Group_MouseUp(sender, Nothing)
                 End If

@@ -174,7 +174,7 @@ Partial Class Main
                         Try
                             S.SetVolume(Int(Configuratie.SlowhoopTrack.Value))
                         Catch ex As Exception
-                            If ex.Message = "Cannot Set Volume" Then Configuratie.SlowhoopTrack.Value += 1
+                            If ex.Message = "Cannot Set Volume" Then Configuratie.SlowhoopTrack.Value += 1 Else Exit Do
                             If Configuratie.SlowhoopTrack.Value >= S.GetMax Then Exit Do
                             Continue Do
                         End Try

@@ -445,14 +445,14 @@ Partial Friend Class Main
                 S.SetMuted(False)
                 PlayAudio.PlayStop()
                 WaitDoevents(100)
-                ' On "Cannot Set Volume" the setting is raised by one. The loop ends on success or
-                ' when the setting reaches S.GetMax.
+                ' On "Cannot Set Volume" the setting is raised by one. The loop ends on success, on
+                ' any other error or when the setting reaches S.GetMax.
                 Do
                     Try
                         S.SetVolume(Configuratie.WRTrack.Value)
                         Exit Do
                     Catch ex As Exception
-                        If ex.Message = "Cannot Set Volume" Then Configuratie.WRTrack.Value += 1
+                        If ex.Message = "Cannot Set Volume" Then Configuratie.WRTrack.Value += 1 Else Exit Do
                         If Configuratie.WRTrack.Value >= S.GetMax Then Exit Do
                     End Try
                 Loop

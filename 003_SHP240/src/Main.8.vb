@@ -116,8 +116,11 @@ Opnieuw:
                 ' A station whose auto-answer timer is running is queued instead of dialled, and
                 ' the auto-answer search above is run again.
                 If AutoAnswerTimer(BellerLokaal) > 0 Then
-                    ReDim WachtrijArray(WachtrijArray.Length)
-                    WachtrijArray(WachtrijArray.Length - 1) = BellerLokaal
+                    ' The queue holds configuration rows: the station's row is queued.
+                    ReDim Preserve WachtrijArray(WachtrijArray.Length)
+                    For Count2 = 0 To Configuratie.ABData.RowCount - 1
+                        If Val(Configuratie.ABData.Item(0, Count2).Value) = BellerLokaal Then WachtrijArray(WachtrijArray.Length - 1) = Count2
+                    Next
                     AutoAnswerPos = BellerLokaal
                     BellerLokaal = 0
                     GoTo Opnieuw
@@ -198,7 +201,7 @@ Opnieuw:
         SPKnopConfig.Height = 45
         Password.ShowDialog()
 
-        If PINOK And PINTXT = "Service" Then
+        If PINOK Then
             If PINTXT <> "Service" Then
                 Configuratie.MultiSliderPanel.Visible = False
                 Configuratie.NTTButton.Visible = False
@@ -385,7 +388,7 @@ Opnieuw:
                 Try
                     S.SetVolume(Counter)
                 Catch ex As Exception
-                    If ex.Message = "Cannot Set Volume" Then Counter = Counter + 1
+                    If ex.Message = "Cannot Set Volume" Then Counter = Counter + 1 Else Exit While
                     If Counter >= S.GetMax() Then
                         Exit While
                     End If

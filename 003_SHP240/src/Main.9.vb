@@ -81,6 +81,7 @@ Partial Class Main
 
         ' When a station is selected or busy, the click is not dropped yet. It still reaches the
         ' blocking messages below and ends at the TempExit check.
+        TempExit = False
         If Array.IndexOf(LokSelected, True) <> -1 Then
             TempExit = True
         ElseIf Array.IndexOf(O50V, True) <> -1 Then
@@ -140,12 +141,12 @@ Partial Class Main
 
         ' All stations are released and every full group of ten rows is resent before the new one
         ' is switched. 240 rows gives groups 1 to 24.
-        Array.Clear(O50V, 0, 240)
+        Array.Clear(O50V, 0, 241)
         For DatabaseCounter As Integer = 10 To Configuratie.ABData.RowCount Step 10
             SendABData(DatabaseCounter / 10)
         Next
 
-        Array.Clear(LokSelected, 0, 240)
+        Array.Clear(LokSelected, 0, 241)
         CheckSelected()
 
         WaitDoevents(50)
@@ -294,10 +295,10 @@ Partial Class Main
             Catch ex As Exception
                 ColorCallerName = "CallerInp1"
 
-                If WachtrijArray.Length > 0 Then ColorStartAutoAnsWachtrijWaarde = WachtrijArray(AutoAnswerClick)
+                If WachtrijArray.Length > 0 And AutoAnswerClick <> -1 Then ColorStartAutoAnsWachtrijWaarde = WachtrijArray(AutoAnswerClick)
                 If AutoAnswerClick <> -1 Then
                     ColorCallerName = "CallerPic" + Trim(STR(AutoAnswerClick + 1))
-                    AutoAnswerTimer(ColorStartAutoAnsWachtrijWaarde) = -1
+                    AutoAnswerTimer(Val(Configuratie.ABData(0, ColorStartAutoAnsWachtrijWaarde).Value)) = -1
                     AutoAnswerClick = -1
                 End If
             End Try

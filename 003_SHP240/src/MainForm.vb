@@ -27,8 +27,8 @@ Partial Class Main
         ' First we need to get the "Master" volume
         MainVolume = Mixer.GetVolume()
         ' Retries until the mixer accepts a level. On "Cannot Set Volume" the level is raised by
-        ' one step. The loop ends at the first successful set, or once MainVolume reaches the
-        ' mixer maximum.
+        ' one step. The loop ends at the first successful set, on any other error, or once
+        ' MainVolume reaches the mixer maximum.
         Do
             Try
                 Mixer.SetVolume(MainVolume)
@@ -36,6 +36,8 @@ Partial Class Main
             Catch e As Exception
                 If e.Message = "Cannot Set Volume" Then
                     MainVolume = MainVolume + 1
+                Else
+                    Exit Do
                 End If
                 If MainVolume >= Mixer.GetMax() Then
                     Exit Do

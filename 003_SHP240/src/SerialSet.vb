@@ -447,7 +447,7 @@ Public Class SerialSet
     End Sub
 
     Public Sub ClrAllSpeech()
-        Main.SerialTimer.Enabled = True
+        Main.SerialTimer.Enabled = False
         If PolStatus Then
             Main.Pollen(False)
             Main.WaitDoevents(50)

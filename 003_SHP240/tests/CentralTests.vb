@@ -104,6 +104,35 @@ Public Class CentralTests
     End Sub
 
     <Fact>
+    Public Sub AClassroomCalledJustBeforeIsAnsweredWhenItLiftsAndTheQueueStays()
+        Rooms(3)
+        OnUi(Sub()
+                 Config.AutoAnswerCheck.Checked = True : Config.MaxTel.Checked = True : Config.Calloutactive.Checked = True
+                 Config.ABData("Telefoon", 1).Value = "0123"
+                 DagNachtFlag = True
+                 AutoAnswerSeconds = 60 ' two calls take longer than the 10 s here
+             End Sub)
+        Try
+            Station("lift", 3)
+            For Each tile In {F.LokPic1, F.LokPic2}
+                Handler("Classroom_MouseDown", tile, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                Assert.True(WaitFor(Function() LastClassroomClick = -1 AndAlso Not CallTonePlaying, 10000), "called")
+            Next
+            ' station 2 has a number to call out to, but was just called: it is answered, and 3 keeps waiting
+            Station("lift", 2)
+            Assert.True(WaitFor(Function() OToestel(2) AndAlso F.CallerNr1.Text = "103", 10000), "answered, queue kept")
+            Assert.True(OnUi(Function() AutoAnswerTimer(1) > 0), "station 1's countdown runs on")
+        Finally
+            OnUi(Sub()
+                     Config.AutoAnswerCheck.Checked = False : Config.MaxTel.Checked = False : Config.Calloutactive.Checked = False
+                     Config.ABData("Telefoon", 1).Value = Nothing
+                     DagNachtFlag = False
+                     AutoAnswerSeconds = 10
+                 End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AnIncomingCallWithTheRightPinRingsUntilTheCallerHangsUp()
         OnUi(Sub() Config.CallinPIN.Text = "1234")
         Central("ring 1234")
@@ -195,6 +224,21 @@ Public Class CentralTests
     End Sub
 
     <Fact>
+    Public Sub ALineThatFailsWhileAFrameIsReadGivesNoFrame()
+        Dim received = GetType(SHP240.Main).GetField("RecieveDataByte", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Idle()
+        Assert.Equal("", OnUi(Function()
+                                  CType(received.GetValue(F), Byte())(1) = 170
+                                  F.SerialPort1.Close()
+                                  Try
+                                      Return F.RecieveData()
+                                  Finally
+                                      F.SerialPort1.Open()
+                                  End Try
+                              End Function))
+    End Sub
+
+    <Fact>
     Public Sub TheQueueKeepsArrivalOrderShowsSixAndListsMissedCalls()
         Rooms(7)
         OnUi(Sub() Config.GemOprCheck.Checked = True)
@@ -267,6 +311,17 @@ Public Class CentralTests
             Central("badack off") : Central("silent off") : Threading.Thread.Sleep(200)
             SendCard1()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub APreToneEndsWithARoutingFrameOfTheCpuCardsOwnBits()
+        Dim work = GetType(SHP240.Main).GetMethod("PreTone_DoWork", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Licensed(Function()
+                     SerCardBits.TelDefault()
+                     Return work.Invoke(F, {Nothing, Nothing})
+                 End Function)
+        Dim frame = ReadCentralLog().Split({vbLf}, StringSplitOptions.None).Last(Function(l) l.StartsWith("< AA 1F 57"))
+        Assert.Matches("^< AA 1F 57 00 00 .. .. .. .. 00 ", frame)
     End Sub
 
     Private Shared Function ReadCentralLog() As String

@@ -181,6 +181,31 @@ Public Class ConfigPartsTests
     End Sub
 
     <Fact>
+    Public Sub CopyingAnEmptyCellEmptiesTheClipboardAndAClickOnTheOnlyGroupsNumberIsHarmless()
+        Dim groups = OnUi(Function() Config.GrpDescrpGrid.RowCount), click = New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Try
+            OnUi(Sub()
+                     For Each copy In New Action() {Sub() Config.LTKopieren.PerformClick(), Sub() Config.RMTextKopieren.PerformClick()}
+                         My.Computer.Clipboard.SetText("x")
+                         Config.LestijdGrid.CurrentCell = Config.LestijdGrid(2, Config.LestijdGrid.RowCount - 1)
+                         Config.Tabbladen.SelectedIndex = 1 : Config.ABData.CurrentCell = Config.ABData(27, 5)
+                         copy()
+                         Assert.False(My.Computer.Clipboard.ContainsText())
+                     Next
+                     Config.GrpDescrpGrid.RowCount = 1
+                     Handler("GrpDescrpGrid_CellMouseDown", Nothing, click)
+                     Handler("GrpDescrpGrid_CellMouseUp", Nothing, click)
+                 End Sub)
+        Finally
+            OnUi(Sub()
+                     Config.GrpDescrpGrid.RowCount = groups
+                     For Each g In {Config.ABData, Config.GrpDescrpGrid, Config.LestijdGrid} : g.CurrentCell = Nothing : Next
+                     Config.Tabbladen.SelectedIndex = 0
+                 End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheRelayColumnsOfTheLsGroupsActLikeRadioButtons()
         Try
             OnUi(Sub()

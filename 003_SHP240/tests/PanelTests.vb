@@ -128,6 +128,7 @@ Public Class PanelTests
             Press(f.DisconnectComKnop)
             Assert.False(OmroepFlag Or GrpSelected(1))
             Assert.False(OnUi(Function() f.DisconnectComKnop.Enabled))
+            Assert.Equal("DisconnectComKnop", OnUi(Function() f.DisconnectComKnop.Name))
         Finally
             OnUi(Sub() Config.Talk_Button.Checked = True)
             Group1(False)
@@ -148,7 +149,11 @@ Public Class PanelTests
                 Assert.Contains("lestijdsignaal", Answer("OkButton"))
             End Sub)
             Assert.False(OmroepFlag Or GrpSelected(1))
+            ' the last classroom in a call keeps the system busy too
+            OToestel(Val(Config.MaxAB.Text)) = True
+            Assert.True(OnUi(Function() f.SystemBusy()))
         Finally
+            OToestel(Val(Config.MaxAB.Text)) = False
             NoodFlag = False
             LestijdFlag = False
             Group1(False)
@@ -332,6 +337,16 @@ Public Class PanelTests
         Assert.Equal({True, True, True}, extras())
         Assert.True(r.AsyncWaitHandle.WaitOne(30000))
         Assert.True(WaitFor(Function() Not Config.Visible, 20000))
+        ' Held with the ordinary PIN: the configuration opens without the extras.
+        OnUi(Sub() Config.PIN.Text = "1234")
+        Try
+            f.BeginInvoke(Sub() Raise(f.SPKnopConfig, "OnMouseDown"))
+            EnterPin("1234", 10000)
+            Assert.Equal({False, False, False}, extras())
+            Assert.True(WaitFor(Function() Not Config.Visible, 20000))
+        Finally
+            OnUi(Sub() Config.PIN.Text = "")
+        End Try
     End Sub
 
     <Fact>
