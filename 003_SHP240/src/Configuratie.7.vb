@@ -20,7 +20,9 @@ Partial Public Class Configuratie
                 End If
             End If
             ' The row count must be set before the loop below reads GrpDescrpGrid row a-1 for
-            ' every shown group.
+            ' every shown group. A current cell in a dropped row is let go first: Mono keeps it
+            ' and the next click in the grid then throws.
+            If GrpDescrpGrid.CurrentCellAddress.Y >= Val(MaxGrp.Text) Then GrpDescrpGrid.CurrentCell = Nothing
             GrpDescrpGrid.RowCount = Val(MaxGrp.Text)
             ' 15 is the group limit. Columns OGR1..OGR15, GR1..GR15 and the Groupnm1..Groupnm15
             ' labels on Main must all exist.

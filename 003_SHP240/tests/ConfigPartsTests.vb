@@ -181,8 +181,7 @@ Public Class ConfigPartsTests
     End Sub
 
     <Fact>
-    Public Sub CopyingAnEmptyCellEmptiesTheClipboardAndAClickOnTheOnlyGroupsNumberIsHarmless()
-        Dim groups = OnUi(Function() Config.GrpDescrpGrid.RowCount), click = New DataGridViewCellMouseEventArgs(0, 0, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    Public Sub CopyingAnEmptyCellEmptiesTheClipboard()
         Try
             OnUi(Sub()
                      For Each copy In New Action() {Sub() Config.LTKopieren.PerformClick(), Sub() Config.RMTextKopieren.PerformClick()}
@@ -192,14 +191,10 @@ Public Class ConfigPartsTests
                          copy()
                          Assert.False(My.Computer.Clipboard.ContainsText())
                      Next
-                     Config.GrpDescrpGrid.RowCount = 1
-                     Handler("GrpDescrpGrid_CellMouseDown", Nothing, click)
-                     Handler("GrpDescrpGrid_CellMouseUp", Nothing, click)
                  End Sub)
         Finally
             OnUi(Sub()
-                     Config.GrpDescrpGrid.RowCount = groups
-                     For Each g In {Config.ABData, Config.GrpDescrpGrid, Config.LestijdGrid} : g.CurrentCell = Nothing : Next
+                     For Each g In {Config.ABData, Config.LestijdGrid} : g.CurrentCell = Nothing : Next
                      Config.Tabbladen.SelectedIndex = 0
                  End Sub)
         End Try

@@ -282,6 +282,13 @@ Public Class ConfigTests
             Program.Main.BeginInvoke(Sub() Config.MaxGrp.Text = "3")
             Answer("No")
             Assert.True(WaitFor(Function() Config.MaxGrp.Text = "5" AndAlso Config.GrpDescrpGrid.RowCount = 5))
+            ' shrunk to one group while a dropped row is current; then the group's number is clicked
+            OnUi(Sub() Config.GrpDescrpGrid.CurrentCell = Config.GrpDescrpGrid(1, 3))
+            Program.Main.BeginInvoke(Sub() Config.MaxGrp.Text = "1")
+            Answer("Yes")
+            Assert.True(WaitFor(Function() Config.GrpDescrpGrid.RowCount = 1))
+            OnUi(Sub() ClickCell(Config.GrpDescrpGrid, "GrNrs", 0))
+            OnUi(Sub() Config.MaxGrp.Text = "5")
             Program.Main.BeginInvoke(Sub() Config.MaxAB.Text = "30")
             Answer("Yes")
             Assert.True(WaitFor(Function() Config.ABData.RowCount = 30 AndAlso Config.LSGrpGrid.RowCount = 6 AndAlso LastPage = 0))
