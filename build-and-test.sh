@@ -24,11 +24,11 @@ cp "$runner"/xunit.* 003_SHP240/tests/bin/Debug/net48/
 # leftovers; the program's timing on a loaded machine makes a rare test miss its wait, so a
 # failed class is run once more (both runs are shown; only the second one counts). Mono can
 # crash in libgdiplus while the UI thread is aborted at the end and then spin: a class that has
-# not ended after 10 minutes is stopped and counts as failed.
+# not ended after 7 minutes is stopped and counts as failed.
 run003() {
   rm -f 003_SHP240/tests/bin/Debug/net48/*.Dat 003_SHP240/tests/bin/Debug/net48/Reg.cob
   (cd 003_SHP240/tests/bin/Debug/net48 && CENTRAL_FIFO=${CENTRAL_FIFO:-/tmp/shp240-tests.fifo} CENTRAL_LOG=central.log \
-    timeout -k 10 600 ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow -noappdomain -class "SHP240.Tests.$1")
+    timeout -k 10 420 ../../../../../stubs/central/run-with-central.sh mono xunit.console.exe SHP240.Tests.dll -noshadow -noappdomain -class "SHP240.Tests.$1")
 }
 for class in $(sed -n 's/^Public Class \([A-Za-z0-9]*\).*/\1/p' 003_SHP240/tests/*.vb); do
   if ! run003 "$class" > "$log.003" 2>&1; then
