@@ -1,5 +1,5 @@
-// The interop types the two existing files use but do not declare: the coclass interfaces cWave and
-// ISubclass (each with its default interface's id) and the event interface __cWave_Event.
+// The coclass interfaces cWave and ISubclass (each with its default interface's id) and the event
+// interface __cWave_Event.
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
