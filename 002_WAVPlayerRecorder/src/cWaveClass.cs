@@ -7,9 +7,9 @@ namespace WAV_Player_Recorder
     /// member's DispId and marshalling must match the type library or calls bind to the wrong
     /// member.
     /// </summary>
-    [TypeLibType((short) 32)]
-    [ComSourceInterfaces("WAV_Player_Recorder.__cWave\x0\0")]
-    [ClassInterface((short) 0)]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ComSourceInterfaces("WAV_Player_Recorder.__cWave\0\0")]
+    [ClassInterface(ClassInterfaceType.None)]
     [Guid("CCD8321C-9F12-4D95-8F2B-AFC772F3F87B")]
     [ComImport]
     public class cWaveClass : _cWave, cWave, __cWave_Event, _ISubclass
@@ -73,7 +73,7 @@ namespace WAV_Player_Recorder
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string WaveInErrText([In] int ErrNum);
         [DispId(0x6003002b), MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern int RecordStart([In] int DeviceIndex, [In, MarshalAs(UnmanagedType.BStr)] string sFileName, [Out, In] ref WaveFormat InputFormat, [Out, In, Optional, DefaultParameterValue(0x1f40)] ref int BufferSize);
+        public virtual extern int RecordStart([In] int DeviceIndex, [In, MarshalAs(UnmanagedType.BStr)] string sFileName, [Out, In] ref WaveFormat InputFormat, [Out, In, Optional, DefaultParameterValue(8000)] ref int BufferSize);
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003002c)]
         public virtual extern int RecordStop();
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030035)]
