@@ -1,4 +1,4 @@
-' Tests of 001_Registration's window "CD code invoer" (jobs R1 and R2) and of CreateKey's formats.
+' Tests of 001_Registration's window "CD code invoer" and of CreateKey's formats.
 ' No test computes or holds a valid CD code: the accepted path is followed through the code only.
 Public Class MainTests
     Private Const RegKey As String = "HKEY_CLASSES_ROOT\SHP240\Registration"
