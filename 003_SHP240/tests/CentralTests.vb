@@ -4,8 +4,8 @@ Imports System.Reflection
 Imports System.Linq
 
 ''' <summary>
-''' Jobs from the central (S11, S12, S9/S10/S5 by input, configuration fault) in demo mode; S19 in
-''' calls of the test's own with DemoMode off. Classrooms are set up as the Lokalen tab would.
+''' Jobs from the central (classroom calls, incoming calls, evacuation, external alarm and bell by
+''' input, configuration fault) in demo mode; the sending side in calls of the test's own with DemoMode off. Classrooms are set up as the Lokalen tab would.
 ''' </summary>
 Public Class CentralTests
     Implements IDisposable

@@ -3,7 +3,7 @@ Imports System.Globalization
 Imports SHP240
 
 ''' <summary>
-''' Job S18: the clock sync by NTP from the servers in the list (Main.NTPListBox, read from
+''' The clock sync by NTP from the servers in the list (Main.NTPListBox, read from
 ''' Time servers.txt), started by the clock picture in the configuration in clock mode Internet.
 ''' The time-server stand-in (stubs/ntp/ntpserver.py) is started on 127.0.0.1:123; where another
 ''' one is bound there already, that one answers from this machine's clock as well.

@@ -1,9 +1,9 @@
 Imports SHP240
 
-''' <summary>Job S17 after S11: Afsluiten while a timer's wait loop pumps messages ends the program (a class of its own: it closes the program).</summary>
+''' <summary>Afsluiten during an answered call: Afsluiten while a timer's wait loop pumps messages ends the program (a class of its own: it closes the program).</summary>
 Public Class ClosingTests
     <Fact>
-    Public Sub S17ClosingDuringAnAnsweredCallEndsTheMessageLoop()
+    Public Sub ClosingDuringAnAnsweredCallEndsTheMessageLoop()
         Dim f = Program.Main, errors As New List(Of Exception), pressed As Boolean
         AddHandler Application.ThreadException, Sub(s, e) errors.Add(e.Exception)
         OnUi(Sub()

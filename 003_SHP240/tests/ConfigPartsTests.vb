@@ -1,7 +1,7 @@
 Imports SHP240
 Imports System.Reflection
 
-''' <summary>Job S14, the configuration dialog's parts: Service tab against the central stand-in, tones, bell times, grids.</summary>
+''' <summary>The configuration dialog's parts: Service tab against the central stand-in, tones, bell times, grids.</summary>
 Public Class ConfigPartsTests
     Private Shared ReadOnly Wav As String = IO.Path.Combine(Application.StartupPath, "Geluiden", "Ringtone.WAV")
     Private Shared Shown As IAsyncResult

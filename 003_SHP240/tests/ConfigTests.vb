@@ -1,7 +1,7 @@
 Imports SHP240
 Imports System.ComponentModel
 
-''' <summary>Job S14: the configuration dialog, its four files and its grids.</summary>
+''' <summary>The configuration dialog, its four files and its grids.</summary>
 Public Class ConfigTests
     Private Shared ReadOnly Files As String() = {"Config.Dat", "ABData.Dat", "LsGrpData.Dat", "Lestijden.Dat"}
 

@@ -2,7 +2,7 @@ Imports SHP240
 Imports System.Reflection
 Imports System.Drawing
 
-''' <summary>Jobs S2-S17: the main panel's own buttons, pressed as a user presses them, in demo mode.</summary>
+''' <summary>The main panel's own buttons, pressed as a user presses them, in demo mode.</summary>
 Public Class PanelTests
     Private Shared ReadOnly Wav As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Geluiden", "Ringtone.WAV")
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
@@ -67,7 +67,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S2GroupAnnouncementTurnsTheGroupRedEnablesTalkAndPlaysThePreTone()
+    Public Sub GroupAnnouncementTurnsTheGroupRedEnablesTalkAndPlaysThePreTone()
         Dim f = Program.Main
         Group1(True)
         OnUi(Sub()
@@ -93,7 +93,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S2AnAnnouncementGoesOffAfterItsTimeWithoutTalking()
+    Public Sub AnAnnouncementGoesOffAfterItsTimeWithoutTalking()
         Dim f = Program.Main
         Group1(True)
         Try
@@ -108,7 +108,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S3TalkIsPushToTalkOrToggleAndDisconnectEndsTheAnnouncement()
+    Public Sub TalkIsPushToTalkOrToggleAndDisconnectEndsTheAnnouncement()
         Dim f = Program.Main
         Group1(True)
         OnUi(Sub() Config.Talk_Button.Checked = False)
@@ -161,7 +161,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S4MusicGoesOnAndOffWithItsLed()
+    Public Sub MusicGoesOnAndOffWithItsLed()
         Dim f = Program.Main
         OnUi(Sub() f.MuziekComKnop.Enabled = True)
         Try
@@ -177,7 +177,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S5TheBellButtonPlaysTheChosenGroupsWavToItsEnd()
+    Public Sub TheBellButtonPlaysTheChosenGroupsWavToItsEnd()
         Dim f = Program.Main
         OnUi(Sub() Config.LTToon1.Text = Wav)
         Try
@@ -194,7 +194,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S5TheScheduleRingsTheBellAtAMinuteLestijdenHolds()
+    Public Sub TheScheduleRingsTheBellAtAMinuteLestijdenHolds()
         Dim f = Program.Main
         Dim day = (Weekday(Now, FirstDayOfWeek.Monday) - 1)
         Dim active = OnUi(Function() Config.LTActive1.Checked)
@@ -216,7 +216,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S8EmergencyDisablesTheOtherButtonsUntilItIsOff()
+    Public Sub EmergencyDisablesTheOtherButtonsUntilItIsOff()
         Dim f = Program.Main
         Dim others = Function() OnUi(Function() f.LestijdComKnop.Enabled Or f.OntruimingComKnop.Enabled Or f.DagNachtComKnop.Enabled)
         Press(f.NoodComKnop)
@@ -233,7 +233,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S9EvacuationAsksFirstNeeChangesNothingJaStartsItAndAPressStopsIt()
+    Public Sub EvacuationAsksFirstNeeChangesNothingJaStartsItAndAPressStopsIt()
         Dim f = Program.Main
         Press(f.OntruimingComKnop, Sub() Assert.StartsWith("U gaat een alarm signaal activeren", Answer("NoButton")))
         Assert.False(OntruimingFlag)
@@ -249,7 +249,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S7TelephoneShowsTheDialledDigitsAndS6DayNightToggles()
+    Public Sub TelephoneShowsTheDialledDigitsAndDayNightToggles()
         Dim f = Program.Main
         OnUi(Sub() f.TelefoonComKnop.Enabled = True)
         Try
@@ -271,7 +271,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S13PagesTurnBetweenTheFirstAndLastPage()
+    Public Sub PagesTurnBetweenTheFirstAndLastPage()
         Dim f = Program.Main
         OnUi(Sub() f.RightPage.PerformClick())
         Assert.Equal("2", OnUi(Function() f.PaginaNr.Text))
@@ -292,7 +292,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S15APinGuardsMinimiseAndConfiguration()
+    Public Sub PinGuardsMinimiseAndConfiguration()
         Dim f = Program.Main
         OnUi(Sub()
             Config.PIN.Text = "1234"
@@ -318,7 +318,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S15BTheServiceExtrasShowOnlyAfterTheServicePin()
+    Public Sub TheServiceExtrasShowOnlyAfterTheServicePin()
         Dim f = Program.Main
         ' Looks at the Service tab of the dialog that opens and closes it.
         Dim extras = Function() As Boolean()
@@ -350,7 +350,7 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub S16AboutShowsAndS17CloseAsksFirst()
+    Public Sub AboutShowsAndCloseAsksFirst()
         Dim f = Program.Main
         Press(f.SPKnopInfo, Sub()
             Dim about = WaitForForm(Of About)()

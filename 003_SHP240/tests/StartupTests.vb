@@ -1,7 +1,7 @@
 Imports SHP240
 Imports Microsoft.Win32
 
-''' <summary>Job S1: the start-up of the program and its licence check.</summary>
+''' <summary>The start-up of the program and its licence check.</summary>
 Public Class StartupTests
     Private Const RegKey As String = "HKEY_CLASSES_ROOT\SHP240\Registration"
 
