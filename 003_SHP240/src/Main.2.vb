@@ -22,7 +22,7 @@ Partial Friend Class Main
     Public Function SendData() As String
         Dim Index As Integer
         Dim x As Integer
-        Dim RecieveByteAck As Integer
+        Dim VorigeReSendCounter As Integer
         Dim RecieveByte(2) As Byte
 
         If DemoMode Then
@@ -34,7 +34,7 @@ Partial Friend Class Main
         End If
 
         x = 0
-        RecieveByteAck = 0
+        VorigeReSendCounter = 0
 
         While True
             Try
@@ -71,8 +71,8 @@ Partial Friend Class Main
                 ' The first timer tick changes ReSendCounter, which is noted and looped once more;
                 ' the next pass then returns "BAD". The timeout is therefore one timer interval.
                 Do While SerialPort1.BytesToRead < 2
-                    If RecieveByteAck <> ReSendCounter Then
-                        RecieveByteAck = ReSendCounter
+                    If VorigeReSendCounter <> ReSendCounter Then
+                        VorigeReSendCounter = ReSendCounter
                         Continue While
                     Else
                         If ReSendCounter > 0 Then
@@ -123,17 +123,15 @@ Partial Friend Class Main
 
     End Function
     Public Sub SendABData(KaartAdres As Integer)
-        Dim Onum As String = 0
+        Dim Onum As String
         Dim Index As Integer
         Dim sum As Integer
 
-        Dim TStartime As Date
         Dim TStoptime As Date
 
         SendBusy = True
 
-        TStartime = Now
-        TStoptime = TStartime.AddMilliseconds(100)
+        TStoptime = Now.AddMilliseconds(100)
 
         ' Waits at most 100 ms for a pending poll, pumping messages so an incoming "P" or "Q"
         ' frame can clear Waitforpol.

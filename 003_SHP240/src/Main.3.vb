@@ -194,21 +194,20 @@ Partial Friend Class Main
                 ' A station above MaxAB still sets HookchangeFlag but is otherwise ignored.
                 If ToestelArrayNummer > Val(Configuratie.MaxAB.Text) Then Continue For
 
-                Dim ablijnss As Integer = -1
+                Dim AbRij As Integer = -1
                 For i = 0 To (Configuratie.ABData.RowCount - 1)
-                    If Val(Configuratie.ABData.Item(0, i).Value) = Val(ToestelArrayNummer) Then
-                        ablijnss = i
+                    If Val(Configuratie.ABData.Item(0, i).Value) = ToestelArrayNummer Then
+                        AbRij = i
                         Exit For
                     End If
                 Next
 
 
-                If Haak(10 * (CardAdres - 1) + AudioBord) And Configuratie.ABData.Item("AbActive", ablijnss).Value = False Then Continue For
+                If Haak(10 * (CardAdres - 1) + AudioBord) And Configuratie.ABData.Item("AbActive", AbRij).Value = False Then Continue For
 
                 ' The rows are shown 30 per page. For example, row 65 gives 65 / 30 = 2.17, Int
                 ' gives 2, and PageCounter becomes 1 before RightPage_Click.
-                Dim pageindex As Single = (ablijnss / 30)
-                PageCounter = Int(pageindex) - 1
+                PageCounter = Int(AbRij / 30) - 1
                 RightPage_Click(Nothing, Nothing)
 
 
@@ -220,7 +219,7 @@ Partial Friend Class Main
                     If DisplayNummer.Text = "Inbellen actief" And DagNachtFlag Then
                         BellerAanname = ToestelArrayNummer
                         GoTo lblskip
-                    ElseIf Configuratie.MaxTel.Checked = True And (SystemBusy() = False) And Configuratie.ABData.Item("Telefoon", ablijnss).Value <> "" And DagNachtFlag And Configuratie.Calloutactive.Checked = True Then
+                    ElseIf Configuratie.MaxTel.Checked = True And (SystemBusy() = False) And Configuratie.ABData.Item("Telefoon", AbRij).Value <> "" And DagNachtFlag And Configuratie.Calloutactive.Checked = True Then
                         BellerLokaal = ToestelArrayNummer
                         GoTo lblskip
                     End If
@@ -229,7 +228,7 @@ Partial Friend Class Main
 
                     ' The queue holds the configuration row index, not the station number.
                     ReDim Preserve WachtrijArray(UBound(WachtrijArray) + 1)
-                    WachtrijArray(WachtrijArray.Length - 1) = ablijnss
+                    WachtrijArray(WachtrijArray.Length - 1) = AbRij
 
                     WachrrijFlag = True
 
@@ -252,7 +251,7 @@ Partial Friend Class Main
 
                     ' A station that hangs up while still queued was never answered, so it is
                     ' logged as a missed call.
-                    j = Array.IndexOf(WachtrijArray, ablijnss)
+                    j = Array.IndexOf(WachtrijArray, AbRij)
 
                     If j = -1 Then
 
@@ -352,7 +351,7 @@ Partial Friend Class Main
 
             SerCardBits.SetRelais1 = False
             SerCardBits.CpuSend()
-            If Not Microsoft.VisualBasic.Left(DisplayNummer.Text, WH_KEYBOARD_LL) = "Niet actief" And ToestelCount = 0 And SerCardBits.SetToestel1 = False Then
+            If Not Microsoft.VisualBasic.Left(DisplayNummer.Text, 13) = "Niet actief" And ToestelCount = 0 And SerCardBits.SetToestel1 = False Then
                 DisplayNummer.Text = "Niet actief"
                 SpreekComKnop.Enabled = False
                 DisconnectComKnop.Enabled = False
@@ -430,10 +429,7 @@ lblskip:
         ' This is a 150 ms wait that keeps pumping window messages, so the form stays responsive
         ' before the next poll.
         Try
-            Dim currenttime As DateTime
-            Dim nexttime As DateTime
-            currenttime = Now
-            nexttime = currenttime.AddMilliseconds(150)
+            Dim nexttime As DateTime = Now.AddMilliseconds(150)
             Do While nexttime > Now
                 Application.DoEvents()
             Loop

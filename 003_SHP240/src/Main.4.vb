@@ -14,9 +14,9 @@ Partial Class Main
         Dim InputPort As Byte = 0
         Dim TelCPU As Boolean = False
         Dim PIN As String = "" : Dim TelVol As Integer = 0
-        Dim toestel As Boolean
+        Dim IsNTTAntwoord As Boolean
         Dim CntAB As Integer
-        Dim SnRow As Integer
+        Dim ToestelNr As Integer
 #If Not Disable_All_ExceptionCatching Then
         Try
 #End If
@@ -25,12 +25,12 @@ Partial Class Main
             ' Pollen(True) at the end.
             If RecieveDataByte(2) <> 32 Then Exit Sub
             If RecieveDataByte(3) = 65 Then
-                toestel = True
+                IsNTTAntwoord = True
                 For index As Integer = 5 To 10
                     ' The frame counts as the NTT reply only when bytes 5 to 10 are all 48.
-                    If RecieveDataByte(index) <> 48 Then toestel = False
+                    If RecieveDataByte(index) <> 48 Then IsNTTAntwoord = False
                 Next
-                If toestel = True And Configuratie.NTTPanel.Visible = False Then
+                If IsNTTAntwoord = True And Configuratie.NTTPanel.Visible = False Then
                     SerCardBits.SetNTTActive = True
                 ElseIf Configuratie.NTTPanel.Visible Then
                     NTTSet = RecieveDataByte(4)
@@ -222,8 +222,8 @@ Partial Class Main
                 CntAB = 0
                 ' Counts the stations still connected or muted before anything is cleared. With
                 ' two or more, the speech line and DisconnectFlag are kept below.
-                For SnRow = 1 To Val(Configuratie.MaxAB.Text)
-                    If OToestel(SnRow) Or ToestelMute(SnRow) Then CntAB = CntAB + 1
+                For ToestelNr = 1 To Val(Configuratie.MaxAB.Text)
+                    If OToestel(ToestelNr) Or ToestelMute(ToestelNr) Then CntAB = CntAB + 1
                 Next
                 TelefoonFlag = False
                 My.Computer.Audio.Stop()
@@ -242,14 +242,14 @@ Partial Class Main
                 End If
                 If Microsoft.VisualBasic.Left(DisplayNummer.Text, 13) = "Ingesprek met" Then
                     Pollen(False)
-                    For SnRow = 1 To CInt(Configuratie.MaxAB.Text)
-                        If OToestel(SnRow) = False Then Continue For
-                        OToestel(SnRow) = False
-                        OnlineTabel(SnRow) = -1
+                    For ToestelNr = 1 To CInt(Configuratie.MaxAB.Text)
+                        If OToestel(ToestelNr) = False Then Continue For
+                        OToestel(ToestelNr) = False
+                        OnlineTabel(ToestelNr) = -1
 
                         RefreshLokalen()
                         ' Stations are sent in blocks of ten: station 25 goes in block 3.
-                        SendABData(Int((SnRow - 1) / 10) + 1)
+                        SendABData(Int((ToestelNr - 1) / 10) + 1)
                         DisplayNummer.Text = "Niet actief"
                         WaitDoevents(50)
                     Next
@@ -538,7 +538,7 @@ Partial Class Main
 
     Public Sub Pollen(ByVal [Status] As Boolean)
         Dim CheckSom As String = 0
-        Dim StartTime, CheckTime As Date
+        Dim CheckTime As Date
         Dim x As Integer = 0
         Dim i As Integer = 6
 
@@ -584,9 +584,7 @@ Partial Class Main
             End Try
             If Status = False Then Exit Do
 
-            StartTime = Now()
-
-            CheckTime = StartTime.AddMilliseconds(300)
+            CheckTime = Now().AddMilliseconds(300)
             While CheckTime > Now()
                 If PolFlag Then Exit Do
                 Application.DoEvents()

@@ -3,7 +3,6 @@ Partial Friend Class Main
 
     Friend WithEvents TelMutePic As PictureBox
 
-    Private Const WH_KEYBOARD_LL As Integer = 13
     Friend WithEvents PlayAudio As AxWAV_Player_Recorder.AxcWave
     Dim O50V_Occupied As Boolean
     Friend WithEvents Alarm2Timer As Timer
@@ -137,7 +136,7 @@ Partial Friend Class Main
 
     Private Sub DisconnectKnop_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DisconnectComKnop.MouseUp
         Dim Group As Integer = 0
-        Dim AOPointer As Integer
+        Dim ABPointer As Integer
         Dim ToestelOpen As Integer = 0
         Dim ToestelMuteOpen As Integer = 0
 
@@ -163,9 +162,9 @@ Partial Friend Class Main
                     If SerCardBits.SetToestel1 = True Then
                         SerCardBits.SetToestel1 = False
                         SerCardBits.CpuSend()
-                        For AOPointer = 1 To Val(Configuratie.MaxAB.Text)
-                            If OToestel(AOPointer) = True Then ToestelOpen = ToestelOpen + 1
-                            If ToestelMute(AOPointer) = True Then ToestelMuteOpen = ToestelMuteOpen + 1
+                        For ABPointer = 1 To Val(Configuratie.MaxAB.Text)
+                            If OToestel(ABPointer) = True Then ToestelOpen = ToestelOpen + 1
+                            If ToestelMute(ABPointer) = True Then ToestelMuteOpen = ToestelMuteOpen + 1
                         Next
                         If TelefoonFlag = True And SerCardBits.SetTelOffHook = True Then ToestelOpen = ToestelOpen + 1
                         ' Full reset happens only when exactly one open, muted or off-hook

@@ -23,8 +23,7 @@ Partial Class Main
                 ' The confirmation is asked only when switching the alarm on with TelInput(1)
                 ' False. Answering "Nee" leaves every flag and output unchanged.
                 If Not OntruimingFlag And Not TelInput(1) Then
-                    Dim Result As String = MessageboxShow("U gaat een alarm signaal activeren" & vbNewLine & "Wilt u doorgaan?", True, False, True)
-                    If Result = "Nee" Then Exit Sub
+                    If MessageboxShow("U gaat een alarm signaal activeren" & vbNewLine & "Wilt u doorgaan?", True, False, True) = "Nee" Then Exit Sub
                 End If
 
                 'If the Lestijd, Muziek, Omroep, or Tel is active, disable then
@@ -115,25 +114,25 @@ Partial Class Main
                     ' Groups are counted as MaxAB / 5, rounded by CInt, so 240 boards give 48
                     ' groups. Group n is read from grid row n - 1. OGroup must hold at least 49
                     ' entries.
-                    For Abs1 = 1 To CInt(Val(Configuratie.MaxAB.Text) / 5)
-                        If Configuratie.LSGrpGrid.Item("GRActive", Abs1 - 1).Value = "True" Then
-                            OGroup(Abs1) = True
+                    For GroepNr = 1 To CInt(Val(Configuratie.MaxAB.Text) / 5)
+                        If Configuratie.LSGrpGrid.Item("GRActive", GroepNr - 1).Value = "True" Then
+                            OGroup(GroepNr) = True
                         End If
-                        If OGroup(Abs1) And ExtRelArray(1, Abs1) Then
+                        If OGroup(GroepNr) And ExtRelArray(1, GroepNr) Then
                             GroupAb1Sel = True
                         End If
-                        If OGroup(Abs1) And ExtRelArray(2, Abs1) Then
+                        If OGroup(GroepNr) And ExtRelArray(2, GroepNr) Then
                             GroupAb2Sel = True
                         End If
                     Next
                     'For all selected announcement boards in the ABdata gridview
                     'the corresponding data row is read to see if enough 50V outputs are available
                     Dim ROW As Integer = -1
-                    For Abs1 = 1 To CInt(Val(Configuratie.MaxAB.Text))
+                    For AbNr = 1 To CInt(Val(Configuratie.MaxAB.Text))
                         ' The ABData row is found by the board number in column 0, so rows need
                         ' not be in board order.
                         For ROW = 0 To Configuratie.ABData.RowCount - 1
-                            If Configuratie.ABData.Item(0, ROW).Value = Abs1 Then Exit For
+                            If Configuratie.ABData.Item(0, ROW).Value = AbNr Then Exit For
                         Next
                         ' Only active boards for which Haak returns False get a 50V output.
                         If Configuratie.ABData.Item("AbActive", ROW).Value = "True" And Not Haak(Configuratie.ABData.Item(0, ROW).Value) Then
@@ -172,7 +171,7 @@ Partial Class Main
                     ' Configuratie.SlowhoopTrack afterwards.
                     Do
                         Try
-                            S.SetVolume(Int(Configuratie.SlowhoopTrack.Value))
+                            S.SetVolume(Configuratie.SlowhoopTrack.Value)
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then Configuratie.SlowhoopTrack.Value += 1 Else Exit Do
                             If Configuratie.SlowhoopTrack.Value >= S.GetMax Then Exit Do
@@ -243,16 +242,16 @@ Partial Class Main
         If ForgetFirstClick Then
             ForgetFirstClick = False
         Else
-            Dim MaxAanwezig As Integer
+            Dim VorigeLTKeuze As Integer
             ' Records the currently selected tone (0 if none, the last checked if several). It is
             ' restored after the dialog and after the playlist is built, so a choice made in the
             ' dialog applies only to this play.
-            If Configuratie.LTDef1.Checked = True Then MaxAanwezig = 1
-            If Configuratie.LTDef2.Checked = True Then MaxAanwezig = 2
-            If Configuratie.LTDef3.Checked = True Then MaxAanwezig = 3
-            If Configuratie.LTDef4.Checked = True Then MaxAanwezig = 4
-            If Configuratie.LTDef5.Checked = True Then MaxAanwezig = 5
-            If Configuratie.LTDef6.Checked = True Then MaxAanwezig = 6
+            If Configuratie.LTDef1.Checked = True Then VorigeLTKeuze = 1
+            If Configuratie.LTDef2.Checked = True Then VorigeLTKeuze = 2
+            If Configuratie.LTDef3.Checked = True Then VorigeLTKeuze = 3
+            If Configuratie.LTDef4.Checked = True Then VorigeLTKeuze = 4
+            If Configuratie.LTDef5.Checked = True Then VorigeLTKeuze = 5
+            If Configuratie.LTDef6.Checked = True Then VorigeLTKeuze = 6
             If Playing Then
                 PlayAudio.PlayStop()
                 Playing = False
@@ -282,12 +281,12 @@ Partial Class Main
                     If LTchoice.Tag = "LT6" Then Configuratie.LTDef6.Checked = True
                     ' On "Exit" the earlier selection is restored and nothing is played.
                     If LTchoice.Tag = "Exit" Then
-                        If MaxAanwezig = 1 Then Configuratie.LTDef1.Checked = True
-                        If MaxAanwezig = 2 Then Configuratie.LTDef2.Checked = True
-                        If MaxAanwezig = 3 Then Configuratie.LTDef3.Checked = True
-                        If MaxAanwezig = 4 Then Configuratie.LTDef4.Checked = True
-                        If MaxAanwezig = 5 Then Configuratie.LTDef5.Checked = True
-                        If MaxAanwezig = 6 Then Configuratie.LTDef6.Checked = True
+                        If VorigeLTKeuze = 1 Then Configuratie.LTDef1.Checked = True
+                        If VorigeLTKeuze = 2 Then Configuratie.LTDef2.Checked = True
+                        If VorigeLTKeuze = 3 Then Configuratie.LTDef3.Checked = True
+                        If VorigeLTKeuze = 4 Then Configuratie.LTDef4.Checked = True
+                        If VorigeLTKeuze = 5 Then Configuratie.LTDef5.Checked = True
+                        If VorigeLTKeuze = 6 Then Configuratie.LTDef6.Checked = True
                         Exit Sub
                     End If
                 End If
@@ -297,34 +296,34 @@ Partial Class Main
                 If Configuratie.LTDef1.Checked Then
                     LTPlayList(1) = Configuratie.LTToon1.Text
                     ' An empty tone text for a checked slot cancels playback.
-                    If LTPlayList(1) = "" Then LestijdFlag = 0 : Exit Sub
+                    If LTPlayList(1) = "" Then LestijdFlag = False : Exit Sub
                 End If
                 If Configuratie.LTDef2.Checked Then
                     LTPlayList(2) = Configuratie.LTToon2.Text
-                    If LTPlayList(2) = "" Then LestijdFlag = 0 : Exit Sub
+                    If LTPlayList(2) = "" Then LestijdFlag = False : Exit Sub
                 End If
                 If Configuratie.LTDef3.Checked Then
                     LTPlayList(3) = Configuratie.LTToon3.Text
-                    If LTPlayList(3) = "" Then LestijdFlag = 0 : Exit Sub
+                    If LTPlayList(3) = "" Then LestijdFlag = False : Exit Sub
                 End If
                 If Configuratie.LTDef4.Checked Then
                     LTPlayList(4) = Configuratie.LTToon4.Text
-                    If LTPlayList(4) = "" Then LestijdFlag = 0 : Exit Sub
+                    If LTPlayList(4) = "" Then LestijdFlag = False : Exit Sub
                 End If
                 If Configuratie.LTDef5.Checked Then
                     LTPlayList(5) = Configuratie.LTToon5.Text
-                    If LTPlayList(5) = "" Then LestijdFlag = 0 : Exit Sub
+                    If LTPlayList(5) = "" Then LestijdFlag = False : Exit Sub
                 End If
                 If Configuratie.LTDef6.Checked Then
                     LTPlayList(6) = Configuratie.LTToon6.Text
-                    If LTPlayList(6) = "" Then LestijdFlag = 0 : Exit Sub
+                    If LTPlayList(6) = "" Then LestijdFlag = False : Exit Sub
                 End If
-                If MaxAanwezig = 1 Then Configuratie.LTDef1.Checked = True
-                If MaxAanwezig = 2 Then Configuratie.LTDef2.Checked = True
-                If MaxAanwezig = 3 Then Configuratie.LTDef3.Checked = True
-                If MaxAanwezig = 4 Then Configuratie.LTDef4.Checked = True
-                If MaxAanwezig = 5 Then Configuratie.LTDef5.Checked = True
-                If MaxAanwezig = 6 Then Configuratie.LTDef6.Checked = True
+                If VorigeLTKeuze = 1 Then Configuratie.LTDef1.Checked = True
+                If VorigeLTKeuze = 2 Then Configuratie.LTDef2.Checked = True
+                If VorigeLTKeuze = 3 Then Configuratie.LTDef3.Checked = True
+                If VorigeLTKeuze = 4 Then Configuratie.LTDef4.Checked = True
+                If VorigeLTKeuze = 5 Then Configuratie.LTDef5.Checked = True
+                If VorigeLTKeuze = 6 Then Configuratie.LTDef6.Checked = True
                 MaxKaarten = CInt(Val(Configuratie.MaxAB.Text) / 10)
                 ' RunWorkerAsync throws if the worker is already busy.
                 If PlayLestijd.IsBusy = False Then
@@ -394,11 +393,11 @@ Partial Class Main
                 'Telefoon = ON
                 'Send the telephone data & turn the telephone on
                 WaitDoevents(50)
-                Variabelen.SerCardBits.SetToestel1 = 1
+                Variabelen.SerCardBits.SetToestel1 = True
                 Variabelen.SerCardBits.SetPcToMixer = True
                 Variabelen.SerCardBits.SetMixerToAudio = True
                 Variabelen.SerCardBits.CpuSend()
-                Variabelen.SerCardBits.SetTelOffHook = 1
+                Variabelen.SerCardBits.SetTelOffHook = True
                 Variabelen.SerCardBits.SetTelAudioToAudio = True
                 Variabelen.SerCardBits.TelSend()
                 DisconnectComKnop.Enabled = True

@@ -12,7 +12,7 @@ Partial Class Main
         ' als MainFormeerst geladen wordt moet de naam van de Sound cards verkregen worden
         Dim GrpBoxMinLeft, GrpBoxMaxLeft, i, p, extent As Integer
         Dim ctrl As Control
-        Dim nr As Boolean
+        Dim GroepGebruikt As Boolean
         Soundcards() 'in Module Alvasx ;Soundcards.vb
         CheckForIllegalCrossThreadCalls = False  'anders kun je niet werken met multithreaded
         ' Cleared again at the end of this method.
@@ -300,18 +300,16 @@ Partial Class Main
         ' One loudspeaker-group row per five rows of ABData, e.g. MaxAB 60 gives 12 rows.
         Configuratie.LSGrpGrid.RowCount = Val(Configuratie.MaxAB.Text) / 5
 
-        Dim s1 As String
-        Dim s2() As String
+        Dim TijdServers() As String
 
         ' Create array
 
-        s1 = My.Computer.FileSystem.ReadAllText(Application.StartupPath + "\Time servers.txt")
         ' A trailing line break in the file adds an empty last entry to the list.
-        s2 = Split(s1, vbCrLf)
+        TijdServers = Split(My.Computer.FileSystem.ReadAllText(Application.StartupPath + "\Time servers.txt"), vbCrLf)
         ' Display results.
         Dim f As Integer
-        For f = 0 To s2.Length - 1
-            NTPListBox.Items.Add(s2(f))
+        For f = 0 To TijdServers.Length - 1
+            NTPListBox.Items.Add(TijdServers(f))
         Next
 
         Array.Clear(LTBitPatternClass, 0, 241)
@@ -379,23 +377,23 @@ Partial Class Main
         For i = 1 To 15
             ' A group is shown only if at least one ABData row (OGRn) or LSGrpGrid row (GRn) uses
             ' it and it is within MaxGrp. This overrides the names set in the loop above.
-            nr = False
+            GroepGebruikt = False
             For p = 0 To Val(Configuratie.MaxAB.Text) - 1
                 If Configuratie.ABData.Item("OGR" & Trim(Str(i)), p).Value = True Then
-                    nr = True
+                    GroepGebruikt = True
 
                 End If
             Next p
             For p = 0 To Val(Configuratie.MaxAB.Text) / 5 - 1
 
                 If Configuratie.LSGrpGrid.Item("GR" & Trim(Str(i)), p).Value = True Then
-                    nr = True
+                    GroepGebruikt = True
                 End If
 
             Next p
 
 
-            If nr = False Or i > Val(Configuratie.MaxGrp.Text) Then
+            If GroepGebruikt = False Or i > Val(Configuratie.MaxGrp.Text) Then
 
                 GrpImageArray(i).Image = Nothing
                 Controls("Groupnm" & Trim(Str(i))).Text = ""
@@ -426,7 +424,7 @@ Partial Class Main
             SerialPort1.Open()
             ' Reads and discards whatever is already waiting in the receive buffer (Mono's ReadExisting
             ' times out on an empty one).
-            Dim response As String = If(SerialPort1.BytesToRead > 0, SerialPort1.ReadExisting(), "")
+            If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
         Catch ex As Exception
             SplashScreen.Close()
 
