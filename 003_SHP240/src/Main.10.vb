@@ -5,8 +5,8 @@ Partial Class Main
 
     Private Sub Group_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If ForgetFirstClick Then Exit Sub
-        Dim i, j, k As Integer
-        Dim GroupAlsSendAoFound As Boolean
+        Dim i, k As Integer
+        Dim GroepHeeftUitgang As Boolean
         Dim ActiveGrpPos As Integer = 0
         If LestijdFlag Then
             Call MessageboxShow("Functie geblokkeerd!" & vbCrLf & "Wacht tot het lestijdsignaal klaar is.", False, True, False)
@@ -29,7 +29,6 @@ Partial Class Main
         If SendBusy Then Exit Sub
 
         Dim TempGroupPos As Integer = 0
-        Dim ActiveGrpNr As Integer = 0
         ' Announcements started from the phone path ("TelAO", "AO2eTst") must pass this check;
         ' every other source is refused while the phone is off hook.
         If TempSender <> "TelAO" And TempSender <> "AO2eTst" And SerCardBits.SetTelOffHook Then
@@ -53,11 +52,9 @@ Partial Class Main
         ' Phone-started announcements always go to group 1.
         If TempSender = "TelAO" Or TempSender = "AO2eTst" Then
             TempGroupPos = 1
-            ActiveGrpNr = 1
         Else
             If GroupAutoOff Then
                 TempGroupPos = GroupAutoOffPos
-                ActiveGrpNr = GroupAutoOffPos
             Else
                 If sender.name = "DisconnectComKnop" Then
                     If ActiveGrpPos > 0 Then sender = Controls("GroupPic" & Trim(Str(ActiveGrpPos)))
@@ -67,24 +64,23 @@ Partial Class Main
                 ' The group number is the text after the 8-character "GroupPic" prefix, e.g.
                 ' GroupPic12 gives 12. A name with no digits there gives 0.
                 TempGroupPos = Val(Mid(sender.name, 9))
-                ActiveGrpNr = Val(Mid(sender.name, 9))
             End If
         End If
-        GroupAlsSendAoFound = False
+        GroepHeeftUitgang = False
         ' The group counts only if at least one output routes to it, in ABData or in LSGrpGrid;
         ' otherwise the click is ignored.
         For k = 0 To (Val(Configuratie.MaxAB.Text) - 1)
             If Configuratie.ABData.Item("OGR" & Trim(Str(TempGroupPos)), k).Value = True Then
-                GroupAlsSendAoFound = True
+                GroepHeeftUitgang = True
             End If
         Next
         ' LSGrpGrid has one row per five outputs, e.g. MaxAB 20 scans rows 0 to 3.
         For k = 0 To ((Val(Configuratie.MaxAB.Text) / 5) - 1)
             If Configuratie.LSGrpGrid.Item("GR" & Trim(Str(TempGroupPos)), k).Value = True Then
-                GroupAlsSendAoFound = True
+                GroepHeeftUitgang = True
             End If
         Next
-        If GroupAlsSendAoFound = False Then Exit Sub
+        If GroepHeeftUitgang = False Then Exit Sub
         If TempGroupPos > Val(Configuratie.MaxGrp.Text) Or CallTonePlaying Then Exit Sub
 
         For i = 1 To 15

@@ -24,10 +24,9 @@ Partial Class Main
 #End Region
 
     Sub Group_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim CounterA, GrSel, GrpSel, GrNr, AOutNr As Integer
-        Dim GrActive, LstActive As Boolean
-        Dim EndVol As Integer
-        Dim ForeignAudioAO As Integer
+        Dim CounterA, ActiefGrp, GrNr, AOutNr As Integer
+        Dim GrActive As Boolean
+        Dim StartVolume As Integer
         Dim ForeignRelay3, ForeignRelay4 As Boolean
         If NoodFlag Or OntruimingFlag Or Alarm2Flag Then Exit Sub
         ' Swallows exactly one click and clears the flag, so the next click is handled normally.
@@ -36,7 +35,7 @@ Partial Class Main
             Exit Sub
         End If
         CallButtonDelay.Enabled = False
-        GrSel = 0
+        ActiefGrp = 0
         If LestijdFlag Then
             Call MessageboxShow("Functie geblokkeerd!" & vbNewLine & "Wacht tot het lestijdsignaal klaar is.", False, True, False)
             Exit Sub
@@ -60,11 +59,9 @@ Partial Class Main
 
         GrActive = False
         GrNr = 0
-        GrpSel = 0
         AOutNr = 0
         ForeignRelay3 = False
         ForeignRelay4 = False
-        ForeignAudioAO = -1
 
 
         ' Telephone-started calls (TelAO, AO2eTst) may pass while the line is off hook; every
@@ -77,8 +74,8 @@ Partial Class Main
         '////////////////////////GROUP SELECT///////////////////////////////
         For CounterA = 1 To 15
 
-            ' GrSel ends as the highest selected group in 1 to 15, or 0 if none is selected.
-            If GrpSelected(CounterA) Then GrSel = CounterA
+            ' ActiefGrp ends as the highest selected group in 1 to 15, or 0 if none is selected.
+            If GrpSelected(CounterA) Then ActiefGrp = CounterA
         Next
 
         '////////////////////////Organisatie TONE///////////////////////
@@ -86,7 +83,7 @@ Partial Class Main
             ' When a group is already selected, a tap on any other GroupPic tile is ignored. The
             ' group number is the name after its 8th character, e.g. "GroupPic12" gives 12. The
             ' Try covers senders without a Name member.
-            If (Not GrSel = 0) And Strings.Left(sender.name, 8) = "GroupPic" And Not (Mid(sender.name, 9) = Trim(Str(GrSel))) Then
+            If (Not ActiefGrp = 0) And Strings.Left(sender.name, 8) = "GroupPic" And Not (Mid(sender.name, 9) = Trim(Str(ActiefGrp))) Then
                 Exit Sub
 
             End If
@@ -98,24 +95,21 @@ Partial Class Main
         ' Telephone-started calls always route group 1.
         If TempSender = "TelAO" Or TempSender = "AO2eTst" Then
             GrNr = 1
-            GrpSel = 1
 
         Else
             If GroupAutoOff Then
                 GrNr = GroupAutoOffPos
-                GrpSel = GroupAutoOffPos
             Else
                 If sender.name = "DisconnectComKnop" Then
                     ' The selected group's tile stands in for the sender, so the parse below
                     ' yields that group's number.
-                    If GrSel > 0 Then sender = Controls("GroupPic" & Trim(Str(GrSel)))
+                    If ActiefGrp > 0 Then sender = Controls("GroupPic" & Trim(Str(ActiefGrp)))
                 End If
             End If
             If Not GroupAutoOff Then
                 ' A name with no number after the 8th character parses as 0, which selects group
                 ' 0.
                 GrNr = Val(Mid(sender.name, 9))
-                GrpSel = Val(Mid(sender.name, 9))
             End If
         End If
 
@@ -144,22 +138,18 @@ Partial Class Main
 
         Array.Clear(O50V, 1, 240)
 
-        If (GrpSelected(GrpSel) And OmroepFlag) Then                                   ' group is selected, uitrustingsadres is known and line is free
+        If (GrpSelected(GrNr) And OmroepFlag) Then                                   ' group is selected, uitrustingsadres is known and line is free
 
             For CounterA = 1 To Val(Configuratie.MaxAB.Text) / 5                        ' try to find an active uitrustingsadres in calltable
-                If Configuratie.LSGrpGrid("GR" & Trim(Str(GrpSel)), CounterA - 1).Value = "True" Then
-                    LstActive = False
+                If Configuratie.LSGrpGrid("GR" & Trim(Str(GrNr)), CounterA - 1).Value = "True" Then
 
                     If Configuratie.LSGrpGrid("GRActive", CounterA - 1).Value = "True" Then
                         OGroup(CounterA) = True
 
                         ' ExtRelArray row 1 drives telephone relay 3, and row 2 drives relay 4.
-                        LstActive = OGroup(CounterA) And ExtRelArray(1, CounterA)
+                        If OGroup(CounterA) And ExtRelArray(1, CounterA) Then ForeignRelay3 = True
 
-                        If LstActive Then ForeignRelay3 = True
-
-                        LstActive = OGroup(CounterA) And ExtRelArray(2, CounterA)
-                        If LstActive Then ForeignRelay4 = True
+                        If OGroup(CounterA) And ExtRelArray(2, CounterA) Then ForeignRelay4 = True
 
 
                     End If
@@ -184,7 +174,7 @@ Partial Class Main
             SerCardBits.TelSend()
 
             For CounterA = 1 To Val(Configuratie.MaxAB.Text)                                           ' try to find an active output in selected group
-                If Configuratie.ABData("OGR" & Trim(Str(GrpSel)), CounterA - 1).Value = "True" Then
+                If Configuratie.ABData("OGR" & Trim(Str(GrNr)), CounterA - 1).Value = "True" Then
                     ' The output number comes from column 0 of the row, not from the row index.
                     AOutNr = Configuratie.ABData(0, CounterA - 1).Value
                     If Configuratie.ABData("AbActive", CounterA - 1).Value = "True" Then
@@ -273,16 +263,16 @@ Partial Class Main
 
                     ' The beep starts at one fifth of the maximum volume, e.g. GetMax 100 gives
                     ' 20. It steps up by one on "Cannot Set Volume" and stops at the maximum.
-                    EndVol = S.GetMax / 5
+                    StartVolume = S.GetMax / 5
 
                     Do
                         Try
-                            S.SetVolume(EndVol)
+                            S.SetVolume(StartVolume)
 
                         Catch Ex As Exception
 
-                            If Ex.Message = "Cannot Set Volume" Then EndVol = EndVol + 1 Else Exit Do
-                            If EndVol >= S.GetMax Then Exit Do
+                            If Ex.Message = "Cannot Set Volume" Then StartVolume = StartVolume + 1 Else Exit Do
+                            If StartVolume >= S.GetMax Then Exit Do
 
                             Continue Do
                         End Try
@@ -333,16 +323,16 @@ Partial Class Main
                         SerCardBits.SetTelRelais4 = False
                     End If
 
-                    EndVol = S.GetMax / 5
+                    StartVolume = S.GetMax / 5
 
                     Do
                         Try
-                            S.SetVolume(EndVol)
+                            S.SetVolume(StartVolume)
 
                         Catch Ex As Exception
 
-                            If Ex.Message = "Cannot Set Volume" Then EndVol = EndVol + 1 Else Exit Do
-                            If EndVol >= S.GetMax Then Exit Do
+                            If Ex.Message = "Cannot Set Volume" Then StartVolume = StartVolume + 1 Else Exit Do
+                            If StartVolume >= S.GetMax Then Exit Do
 
                             Continue Do
                         End Try

@@ -22,11 +22,11 @@ Partial Friend Class Main
         ' Toestel and mixer switch states from before playback, put back after the last group.
         ' Index 0 is unused.
         Dim LtBitsToestel(6) As Boolean
-        Dim zoem1, zoem2 As Boolean
+        Dim ExtRel3Aan, ExtRel4Aan As Boolean
         Dim x, i, k As Integer
 
-        zoem1 = False
-        zoem2 = False
+        ExtRel3Aan = False
+        ExtRel4Aan = False
         LtBitsToestel(1) = SerCardBits.SetToestel1
         LtBitsToestel(2) = SerCardBits.SetToestel2
         LtBitsToestel(3) = SerCardBits.SetToestelToMixer
@@ -51,9 +51,9 @@ Partial Friend Class Main
         Array.Clear(OGroup, 0, 49)
         WaitDoevents(50)
         SerCardBits.ClrAllMixer()
-        ' Clearing WH_KEYBOARD_LL (13) entries zeroes SendByte(0) through SendByte(12), so unused
+        ' Clearing all 13 entries zeroes SendByte(0) through SendByte(12), so unused
         ' bytes add nothing to the checksum.
-        Array.Clear(SendByte, 0, WH_KEYBOARD_LL)
+        Array.Clear(SendByte, 0, 13)
         SendByte(1) = &HAA
         SendByte(2) = &H1F
         SendByte(3) = &H57
@@ -79,8 +79,8 @@ Partial Friend Class Main
         ' Plays up to six period groups in turn. A group with an empty playlist entry is skipped.
         For x = 1 To 6
             LestijdPointer = x
-            zoem1 = False
-            zoem2 = False
+            ExtRel3Aan = False
+            ExtRel4Aan = False
             If Not LTPlayList(x) = "" Then
                 ' Outputs are cleared per group, so one group's classrooms and groups never carry
                 ' over to the next.
@@ -88,37 +88,37 @@ Partial Friend Class Main
                 Array.Clear(OGroup, 0, 49)
 
                 For i = 1 To 240
-                    ' A classroom is fed only when its pattern holds "True", its handset is not
+                    ' A classroom is fed only when its pattern bit is set, its handset is not
                     ' off the hook and it is not muted.
-                    If LTBitPatternClass(x, i) = "True" And Haak(i) = False And ToestelMute(i) = False Then
+                    If LTBitPatternClass(x, i) = True And Haak(i) = False And ToestelMute(i) = False Then
                         O50V(i) = True
                     End If
                 Next i
 
                 For k = 1 To 48
-                    If LTBitPatterngroup(x, k) = "True" Then
+                    If LTBitPatterngroup(x, k) = True Then
                         OGroup(k) = True
                     End If
-                    ' zoem1 and zoem2 become True if any selected group is marked in row 1 or row
+                    ' ExtRel3Aan and ExtRel4Aan become True if any selected group is marked in row 1 or row
                     ' 2 of ExtRelArray.
                     If OGroup(k) And ExtRelArray(1, k) Then
-                        zoem1 = True
+                        ExtRel3Aan = True
                     End If
                     If OGroup(k) And ExtRelArray(2, k) Then
-                        zoem2 = True
+                        ExtRel4Aan = True
                     End If
                 Next k
                 WaitDoevents(50)
                 ' Buzzer and telephone relays are switched only while the telephone button is
                 ' enabled. Otherwise they keep their current state.
                 If TelefoonComKnop.Enabled Then
-                    If zoem1 Then SerCardBits.SetTelRelais3 = True Else SerCardBits.SetTelRelais3 = False
-                    If zoem2 Then SerCardBits.SetTelRelais4 = True Else SerCardBits.SetTelRelais4 = False
+                    If ExtRel3Aan Then SerCardBits.SetTelRelais3 = True Else SerCardBits.SetTelRelais3 = False
+                    If ExtRel4Aan Then SerCardBits.SetTelRelais4 = True Else SerCardBits.SetTelRelais4 = False
                     If ZoemerRel(x, 1) Then SerCardBits.SetZoemerRelais1 = True Else SerCardBits.SetZoemerRelais1 = False
                     If ZoemerRel(x, 2) Then SerCardBits.SetZoemerRelais2 = True Else SerCardBits.SetZoemerRelais2 = False
                     SerCardBits.SetTelRelais1 = True
                     WaitDoevents(50)
-                    Array.Clear(SendByte, 0, WH_KEYBOARD_LL)
+                    Array.Clear(SendByte, 0, 13)
                     SendByte(1) = &HAA
                     ' In a &H20 frame, bytes 4 to 7 carry TelD1Bits to TelD4Bits.
                     SendByte(2) = &H20
@@ -144,7 +144,7 @@ Partial Friend Class Main
                 SerCardBits.ClrAllMixer()
                 SerCardBits.SetMixerTo50V = True
                 SerCardBits.SetPcToMixer = True
-                Array.Clear(SendByte, 0, WH_KEYBOARD_LL)
+                Array.Clear(SendByte, 0, 13)
                 SendByte(1) = &HAA
                 SendByte(2) = &H1F
                 SendByte(3) = &H57
@@ -208,7 +208,7 @@ Partial Friend Class Main
         SerCardBits.SetPcToMixer = LtBitsToestel(4)
         SerCardBits.SetMixerTo50V = LtBitsToestel(5)
         SerCardBits.SetMixerToAudio = LtBitsToestel(6)
-        Array.Clear(SendByte, 0, WH_KEYBOARD_LL)
+        Array.Clear(SendByte, 0, 13)
         SendByte(1) = &HAA
         SendByte(2) = &H1F
         SendByte(3) = &H57
@@ -241,9 +241,7 @@ Partial Friend Class Main
 
     Private Sub Calltone_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Calltone.DoWork
 
-        Dim x As Integer
         Control.CheckForIllegalCrossThreadCalls = False
-        x = Val(Mid(CurCallTone, 7))
         LestijdComKnop.Enabled = False
         CallTonePlaying = True
         If Not CalltoneFLname = "" Then
@@ -399,7 +397,7 @@ Partial Friend Class Main
             SerCardBits.ClrAllMixer()
             SerCardBits.SetMixerTo50V = True
             SerCardBits.SetAudioToMixer = True
-            Array.Clear(SendByte, 0, WH_KEYBOARD_LL)
+            Array.Clear(SendByte, 0, 13)
             SendByte(1) = &HAA
             SendByte(2) = &H1F
             SendByte(3) = &H57
@@ -416,7 +414,7 @@ Partial Friend Class Main
 
         Pollen(False)
         WaitDoevents(50)
-        Array.Clear(SendByte, 0, WH_KEYBOARD_LL)
+        Array.Clear(SendByte, 0, 13)
         ' The buzzer relays and TelRelais1, set per group during playback, are all switched off
         ' here.
         SerCardBits.SetZoemerRelais1 = False

@@ -369,7 +369,7 @@ Partial Class Main
                 WaitDoevents(100)
                 While True
                     Try
-                        S.SetVolume(Int(Configuratie.SecondAlarmTrack.Value))
+                        S.SetVolume(Configuratie.SecondAlarmTrack.Value)
                         Exit While
                     Catch ex As Exception
                         If ex.Message = "Cannot Set Volume" Then

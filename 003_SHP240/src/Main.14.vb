@@ -128,7 +128,7 @@ Partial Class Main
                 ' loop stops at S.GetMax.
                 Do 'LU400 Blijven proberen op volume te zetten als de Wav file nog bezig is met laden
                     Try
-                        S.SetVolume(Int(Configuratie.SlowhoopTrack.Value))
+                        S.SetVolume(Configuratie.SlowhoopTrack.Value)
                         Exit Do
                     Catch exc As Exception
                         Select Case exc.Message

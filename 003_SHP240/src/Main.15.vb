@@ -27,7 +27,6 @@ Partial Friend Class Main
         TekstFont = New Font("Arial", 24, FontStyle.Regular, GraphicsUnit.Pixel)
         TekstBrush = New SolidBrush(Color.Black)
         SchaduwBrush = New SolidBrush(Color.LightGray)
-        Dim TekstBreedte As Single = 0
         Tekst = Configuratie.Organisatie.Text
         OrganisatiePic.Image = Bmp
         If DemoMode Then
@@ -37,7 +36,6 @@ Partial Friend Class Main
         End If
         ' Centres the text in the picture box width.
         XPos = (OrganisatiePic.Width - G.MeasureString(Tekst, TekstFont).Width) / 2
-        TekstBreedte = G.MeasureString(Tekst, TekstFont).Width
         ' The shadow is drawn first, 2 pixels right and 1 down, so the real text ends up on top of
         ' it.
         G.DrawString(Tekst, TekstFont, SchaduwBrush, XPos + 2, 9)
@@ -101,7 +99,7 @@ Partial Friend Class Main
         Catch ex As Exception
         End Try
         ' PageCounter is zero-based; the label shows it from 1.
-        PaginaNr.Text = CStr(CDbl(PageCounter.ToString()) + 1)
+        PaginaNr.Text = CStr(PageCounter + 1)
         CheckSelected()
     End Sub
 
@@ -300,7 +298,6 @@ Retry:
 
     Private Sub CheckConTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckConTimer.Tick
         Dim TimeOutCounter As Integer
-        Dim CurTijd As Date
         Dim ComTime As Date
 
         If DemoMode Then Exit Sub
@@ -314,8 +311,7 @@ Retry:
         If Not BusyFlag And Not Configuratie.Visible And Not LestijdFlag Then
 Retry:
             Pollen(True)
-            CurTijd = Now
-            ComTime = CurTijd.AddMilliseconds(2000)
+            ComTime = Now.AddMilliseconds(2000)
             Do While ComTime > Now
                 Application.DoEvents()
                 If PolFlag Or IsNoPol Then
@@ -325,7 +321,7 @@ Retry:
             Loop
             TimeOutCounter = TimeOutCounter - 1
             If TimeOutCounter > 0 Then GoTo Retry
-            MessageboxShow("Er is een communicatie probleem." & Chr(13) & Chr(10) & "Sluit het programma en controleer de communicatie poort.", False, True, False)
+            MessageboxShow("Er is een communicatie probleem." & vbCrLf & "Sluit het programma en controleer de communicatie poort.", False, True, False)
         End If
         CheckConTimer.Enabled = True
     End Sub
@@ -370,7 +366,7 @@ Retry:
         WaitDoevents(100)
         Do
             Try
-                S.SetVolume(Int(TelVolume))
+                S.SetVolume(TelVolume)
             Catch ex As Exception
                 ' The volume is raised one step at a time until SetVolume accepts it, or until
                 ' S.GetMax is reached.

@@ -215,7 +215,7 @@ Partial Friend Class Main
                 ' Schedule slots are read from slot 0 up to the first empty one. Entries after a
                 ' gap are never checked.
                 For s As Integer = 0 To 99
-                    If LTGrp(kt, DayOfWeek - 1, s) = Nothing OrElse LTGrp(kt, DayOfWeek - 1, s).ToString = "" Then
+                    If LTGrp(kt, DayOfWeek - 1, s) = Nothing OrElse LTGrp(kt, DayOfWeek - 1, s) = "" Then
                         Exit For
                     ElseIf LTGrp(kt, DayOfWeek - 1, s) = Format(Now, "HH:mm") Then
                         Dim StartTone As Boolean = False
@@ -431,11 +431,11 @@ Partial Friend Class Main
         Next
         If GeenHaakTel = True Then Exit Sub 'als geen enkel toestel van de haak is; einde, anders doorgaan
 
-        Dim Dir As String
+        Dim WachtrijToon As String
         If Configuratie.WRTbestand.Text = "" Then
-            Dir = Application.StartupPath & "\alarm.wav"
+            WachtrijToon = Application.StartupPath & "\alarm.wav"
         Else
-            Dir = Configuratie.WRTbestand.Text
+            WachtrijToon = Configuratie.WRTbestand.Text
         End If
 
         If Configuratie.WRTactive.Checked = True Then
@@ -457,7 +457,7 @@ Partial Friend Class Main
                     End Try
                 Loop
                 WaitDoevents(50)
-                PlayAudio.PlayStart(Dir, Configuratie.SoundcardComboBox.SelectedIndex, 16000)
+                PlayAudio.PlayStart(WachtrijToon, Configuratie.SoundcardComboBox.SelectedIndex, 16000)
             Catch ex As Exception
                 ' The dialog is skipped while a message box is already shown, so repeated ticks do
                 ' not stack dialogs.
@@ -468,8 +468,8 @@ Partial Friend Class Main
 
     Private Sub OffHookTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OffHookTimer.Tick
         OffHookFlag = False
-        Dim Index1 As Integer = 0
-        Dim Index2 As Integer = -1
+        Dim WachtrijPos As Integer = 0
+        Dim Rij As Integer = -1
 
         For t As Integer = 1 To Configuratie.ABData.RowCount - 1
 
@@ -480,22 +480,22 @@ Partial Friend Class Main
             ' Rows are looked up by handset number in column 0, so the grid order does not matter.
             For i As Integer = 0 To Configuratie.ABData.RowCount - 1
                 If Configuratie.ABData.Item(0, i).Value = t Then
-                    Index2 = i
+                    Rij = i
                     Exit For
                 End If
             Next
 
             ' An entry that stays at zero matches again on every tick, keeping OffHookFlag set and
             ' calling RefreshLokalen each time.
-            If OffHookTabel(t) = 0 And Configuratie.ABData.Item("AbActive", Index2).Value = True Then
+            If OffHookTabel(t) = 0 And Configuratie.ABData.Item("AbActive", Rij).Value = True Then
                 OffHookFlag = True
-                Index1 = -1
-                Index1 = Array.IndexOf(WachtrijArray, Index2)
-                If Index1 <> -1 Then
+                WachtrijPos = -1
+                WachtrijPos = Array.IndexOf(WachtrijArray, Rij)
+                If WachtrijPos <> -1 Then
                     ' -1 is sorted to the end and cut off. Removing 7 from {3,7,5}: {3,-1,5} ->
                     ' {-1,3,5} -> {5,3,-1} -> {5,3} -> {3,5}. The queue holds configuration rows and
                     ' is left in ascending row order, not arrival order.
-                    WachtrijArray(Index1) = -1
+                    WachtrijArray(WachtrijPos) = -1
                     Array.Sort(WachtrijArray)
                     Array.Reverse(WachtrijArray)
                     ReDim Preserve WachtrijArray(WachtrijArray.Length - 2)
@@ -509,7 +509,7 @@ Partial Friend Class Main
 
     Private Sub OnlineTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnlineTimer.Tick
         OnlineFlag = False
-        Dim Index1 As Integer = -1
+        Dim Rij As Integer = -1
         For t As Integer = 1 To Configuratie.ABData.RowCount - 1
             If OnlineTabel(t) > 0 Then
                 ' The count runs down only while the handset is off hook. Hanging up sets -1,
@@ -522,12 +522,12 @@ Partial Friend Class Main
             End If
             For i As Integer = 0 To Configuratie.ABData.RowCount - 1
                 If Configuratie.ABData.Item(0, i).Value = t Then
-                    Index1 = i
+                    Rij = i
                     Exit For
                 End If
             Next
 
-            If OnlineTabel(t) = 0 And Configuratie.ABData.Item("AbActive", Index1).Value = True Then
+            If OnlineTabel(t) = 0 And Configuratie.ABData.Item("AbActive", Rij).Value = True Then
                 OnlineFlag = True
                 OToestel(t) = False
                 O50V(t) = False

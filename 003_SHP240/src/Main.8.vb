@@ -10,9 +10,9 @@ Partial Class Main
 
     Private Sub DataLedReset_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataLedReset.Tick
 
-        Dim Count1 As Integer
-        Dim Count2 As Integer
-        Dim Count3 As Integer
+        Dim KaartNr As Integer
+        Dim AannameRij As Integer
+        Dim BellerRij As Integer
         Dim BellerLokaalTemp As Integer
         Dim Counter As Integer
 
@@ -73,8 +73,8 @@ Opnieuw:
 
                 ' AB data goes out per group of ten stations, so a MaxAB of 240 sends groups 1 to
                 ' 24.
-                For Count1 = 1 To Val(Configuratie.MaxAB.Text) / 10
-                    SendABData(Count1)
+                For KaartNr = 1 To Val(Configuratie.MaxAB.Text) / 10
+                    SendABData(KaartNr)
                 Next
                 WaitDoevents(50)
                 OToestel(BellerAanname) = True
@@ -85,14 +85,14 @@ Opnieuw:
                 ' station 23 gives Int(2.2) + 1 = 3.
                 SendABData(Int((BellerAanname - 1) / 10) + 1)
                 WaitDoevents(50)
-                Count2 = -1
+                AannameRij = -1
                 ' The ABData row is found by matching column 0 to the station number.
-                For Count2 = 0 To Configuratie.ABData.RowCount - 1
-                    If Val(Configuratie.ABData.Item(0, Count2).Value) = BellerAanname Then
+                For AannameRij = 0 To Configuratie.ABData.RowCount - 1
+                    If Val(Configuratie.ABData.Item(0, AannameRij).Value) = BellerAanname Then
                         Exit For
                     End If
                 Next
-                .DisplayNummer.Text = "Ingesprek met lokaal " + Configuratie.ABData.Item("Lok_nr", Count2).Value + "(" + Trim(Str(BellerAanname)) + ")"
+                .DisplayNummer.Text = "Ingesprek met lokaal " + Configuratie.ABData.Item("Lok_nr", AannameRij).Value + "(" + Trim(Str(BellerAanname)) + ")"
 
                 BellerAanname = 0
                 SerCardBits.ClrAllMixer()
@@ -118,8 +118,8 @@ Opnieuw:
                 If AutoAnswerTimer(BellerLokaal) > 0 Then
                     ' The queue holds configuration rows: the station's row is queued.
                     ReDim Preserve WachtrijArray(WachtrijArray.Length)
-                    For Count2 = 0 To Configuratie.ABData.RowCount - 1
-                        If Val(Configuratie.ABData.Item(0, Count2).Value) = BellerLokaal Then WachtrijArray(WachtrijArray.Length - 1) = Count2
+                    For AannameRij = 0 To Configuratie.ABData.RowCount - 1
+                        If Val(Configuratie.ABData.Item(0, AannameRij).Value) = BellerLokaal Then WachtrijArray(WachtrijArray.Length - 1) = AannameRij
                     Next
                     AutoAnswerPos = BellerLokaal
                     BellerLokaal = 0
@@ -152,13 +152,13 @@ Opnieuw:
                 TelefoonFlag = True
                 DisconnectFlag = True
                 .DisconnectComKnop.Enabled = True
-                Count3 = -1
-                For Count3 = 0 To Configuratie.ABData.RowCount - 1
-                    If Val(Configuratie.ABData.Item(0, Count3).Value) = BellerLokaalTemp Then
+                BellerRij = -1
+                For BellerRij = 0 To Configuratie.ABData.RowCount - 1
+                    If Val(Configuratie.ABData.Item(0, BellerRij).Value) = BellerLokaalTemp Then
                         Exit For
                     End If
                 Next
-                .DisplayNummer.Text = "Lokaal " + Configuratie.ABData.Item("Lok_nr", Count3).Value + "(" + Trim(Str(BellerLokaalTemp)) + ") belt"
+                .DisplayNummer.Text = "Lokaal " + Configuratie.ABData.Item("Lok_nr", BellerRij).Value + "(" + Trim(Str(BellerLokaalTemp)) + ") belt"
 
                 SerCardBits.ClrAllMixer()
                 SerCardBits.SetPcToMixer = True
@@ -171,7 +171,7 @@ Opnieuw:
                 WaitDoevents(50)
                 ' DTMF is routed from the PC through the mixer to the phone line only while the
                 ' number is dialled.
-                DialTelNumber(Configuratie.ABData.Item("Telefoon", Count3).Value)
+                DialTelNumber(Configuratie.ABData.Item("Telefoon", BellerRij).Value)
                 SerCardBits.SetPcToMixer = False
                 SerCardBits.CpuSend()
                 Pollen(True)
@@ -359,7 +359,7 @@ Opnieuw:
 
 
     Private Sub TelKnoppen_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim Counter As Integer
+        Dim StartVolume As Integer
 
         ' Pressed look; MouseUp undoes exactly +2 top and -3 height, so both handlers must change
         ' together.
@@ -380,16 +380,16 @@ Opnieuw:
         Me.RingtoneAbort = True
 
         If InStr(sender.name, "KnopTelNum") <> 0 Then
-            Counter = 0
+            StartVolume = 0
             ' Volume starts at 75% of the maximum, for example 75 when GetMax returns 100, and
             ' steps up by one while the mixer refuses the value, stopping at the maximum.
-            Counter = S.GetMax() * 0.75
+            StartVolume = S.GetMax() * 0.75
             While True
                 Try
-                    S.SetVolume(Counter)
+                    S.SetVolume(StartVolume)
                 Catch ex As Exception
-                    If ex.Message = "Cannot Set Volume" Then Counter = Counter + 1 Else Exit While
-                    If Counter >= S.GetMax() Then
+                    If ex.Message = "Cannot Set Volume" Then StartVolume = StartVolume + 1 Else Exit While
+                    If StartVolume >= S.GetMax() Then
                         Exit While
                     End If
                     Continue While

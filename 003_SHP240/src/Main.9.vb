@@ -72,8 +72,8 @@ Partial Class Main
 
     Private Sub Classroom_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
-        Dim ColorWithStartABNr As Integer
-        Dim ColorStartABNr As Integer
+        Dim TegelNr As Integer
+        Dim ToestelNr As Integer
 
         ' MouseDown ignores the click while ForgetFirstClick is set. MouseUp clears it, so exactly
         ' one whole click is swallowed.
@@ -88,27 +88,27 @@ Partial Class Main
             TempExit = True
         Else
             Dim LoknmRed As Boolean = False
-            For ColorStartABNr = 1 To 30
-                If Controls("Loknm" + Trim(STR(ColorStartABNr))).BackColor = Color.Red Then LoknmRed = True : Exit For
+            For t As Integer = 1 To 30
+                If Controls("Loknm" + Trim(STR(t))).BackColor = Color.Red Then LoknmRed = True : Exit For
             Next
             If LoknmRed Then
                 TempExit = True
             ElseIf Calltone.IsBusy Then
                 TempExit = True
             Else
-                ColorWithStartABNr = 0
+                TegelNr = 0
                 If Strings.Left(sender.name, 6) = "LokPic" Then
-                    ColorWithStartABNr = Val(Mid(sender.name, 7))
+                    TegelNr = Val(Mid(sender.name, 7))
                 Else
-                    ColorWithStartABNr = Val(Mid(sender.name, 8))
+                    TegelNr = Val(Mid(sender.name, 8))
                 End If
 
                 ' ABData row is tile + 30 * page - 1, and column 0 holds the station number.
                 ' Example: tile 5 on page 2 reads row 64.
-                ColorStartABNr = Configuratie.ABData(0, (ColorWithStartABNr) + 30 * PageCounter - 1).Value
-                If (ColorWithStartABNr + 30 * PageCounter) > Val(Configuratie.MaxAB.Text) Then Exit Sub
-                If Configuratie.ABData.Item(1, (ColorWithStartABNr) + 30 * PageCounter - 1).Value = False Then Exit Sub
-                If Haak(ColorStartABNr) Then Exit Sub
+                ToestelNr = Configuratie.ABData(0, (TegelNr) + 30 * PageCounter - 1).Value
+                If (TegelNr + 30 * PageCounter) > Val(Configuratie.MaxAB.Text) Then Exit Sub
+                If Configuratie.ABData.Item(1, (TegelNr) + 30 * PageCounter - 1).Value = False Then Exit Sub
+                If Haak(ToestelNr) Then Exit Sub
 
                 If e.Button <> MouseButtons.Left Then Exit Sub
             End If
@@ -127,15 +127,15 @@ Partial Class Main
 
         Pollen(False)
 
-        Dim Roepnummer As Integer = 0
+        Dim KaartNr As Integer = 0
 
-        Controls("Loknm" + Trim(STR(ColorWithStartABNr))).BackColor = Color.Red
-        Controls("Loknm" + Trim(STR(ColorWithStartABNr))).ForeColor = Color.Black
+        Controls("Loknm" + Trim(STR(TegelNr))).BackColor = Color.Red
+        Controls("Loknm" + Trim(STR(TegelNr))).ForeColor = Color.Black
 
         Application.DoEvents()
 
         ' An auto-answer countdown is armed for this station; -1 leaves it off.
-        If Configuratie.AutoAnswerCheck.Checked Then AutoAnswerTimer(ColorStartABNr) = AutoAnswerSeconds Else AutoAnswerTimer(ColorStartABNr) = -1
+        If Configuratie.AutoAnswerCheck.Checked Then AutoAnswerTimer(ToestelNr) = AutoAnswerSeconds Else AutoAnswerTimer(ToestelNr) = -1
 
         RefreshLokalen()
 
@@ -163,31 +163,31 @@ Partial Class Main
         SendByte(5) = TelD2Bits And &H7
         SendByte(6) = TelD3Bits
         SendByte(7) = TelD4Bits
-        ' ColorWithStartABNr is reused here for the checksum, so the tile number is no longer
-        ' available after this line. Bytes 8 to 10 count as zero because SendByte was cleared
-        ' above.
-        ColorWithStartABNr = Val(SendByte(2)) + Val(SendByte(3)) + Val(SendByte(4)) + Val(SendByte(5)) + Val(SendByte(6)) + Val(SendByte(7)) + Val(SendByte(8)) + Val(SendByte(9)) + Val(SendByte(10))
+        ' Controlesom holds the frame checksum. Bytes 8 to 10 count as zero because SendByte was
+        ' cleared above.
+        Dim Controlesom As Integer
+        Controlesom = Val(SendByte(2)) + Val(SendByte(3)) + Val(SendByte(4)) + Val(SendByte(5)) + Val(SendByte(6)) + Val(SendByte(7)) + Val(SendByte(8)) + Val(SendByte(9)) + Val(SendByte(10))
 
         ' Only the low 8 bits of the sum are kept and sent as two nibbles, each ORed with &H30.
         ' Example: a sum of &H1A3 keeps &HA3, so byte 11 is &H33 and byte 12 is &H3A.
-        ColorWithStartABNr = ColorWithStartABNr And &HFF
-        SendByte(11) = (ColorWithStartABNr And &HF) Or &H30
-        SendByte(12) = ((ColorWithStartABNr >> 4) And &HF) Or &H30
+        Controlesom = Controlesom And &HFF
+        SendByte(11) = (Controlesom And &HF) Or &H30
+        SendByte(12) = ((Controlesom >> 4) And &HF) Or &H30
 
         If SendData() = "BAD" Then TXerror = True
         WaitDoevents(50)
 
-        O50V(ColorStartABNr) = True
-        LokSelected(ColorStartABNr) = True
+        O50V(ToestelNr) = True
+        LokSelected(ToestelNr) = True
         CheckSelected()
 
         ' This is the group of ten that holds the station, rounding up. Station 23 gives 3, and
         ' station 30 also gives 3.
-        If (ColorStartABNr Mod 10) <> 0 Then Roepnummer = (Int(ColorStartABNr / 10)) + 1 Else Roepnummer = Int(ColorStartABNr / 10)
-        LastClassroomClick = ColorStartABNr
+        If (ToestelNr Mod 10) <> 0 Then KaartNr = (Int(ToestelNr / 10)) + 1 Else KaartNr = Int(ToestelNr / 10)
+        LastClassroomClick = ToestelNr
         WaitDoevents(50)
 
-        SendABData(Roepnummer)
+        SendABData(KaartNr)
         WaitDoevents(50)
 
         SerCardBits.SetMixerTo50V = True : SerCardBits.SetPcToMixer = True
@@ -210,43 +210,43 @@ Partial Class Main
 
     Sub Classroom_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
-        Dim ColorPreLokaal As Integer
-        Dim ColorWithStartABNr As Integer
-        Dim ColorStartABNr As Integer
+        Dim TegelNr As Integer
+        Dim LokPos As Integer
+        Dim ToestelNr As Integer
 
         If NoodFlag Or OntruimingFlag Or Alarm2Flag Then Exit Sub
         If ForgetFirstClick Then ForgetFirstClick = False : Exit Sub
 
-        ColorPreLokaal = 0 : ColorWithStartABNr = 0
+        TegelNr = 0 : LokPos = 0
 
         'Lokalen label
         If Strings.Left(sender.name, 6) = "LokPic" Then
-            ColorWithStartABNr = Val(Mid(sender.name, 7)) + 30 * PageCounter
+            LokPos = Val(Mid(sender.name, 7)) + 30 * PageCounter
         Else
-            ColorWithStartABNr = Val(Mid(sender.name, 8)) + 30 * PageCounter
+            LokPos = Val(Mid(sender.name, 8)) + 30 * PageCounter
         End If
 
-        ColorStartABNr = Configuratie.ABData(0, ColorWithStartABNr - 1).Value
+        ToestelNr = Configuratie.ABData(0, LokPos - 1).Value
 
         ' Maps the absolute number back to a tile from 1 to 30. Example: 64 gives 4, and 60 gives
         ' 30.
-        If ColorWithStartABNr Mod 30 <> 0 Then
-            ColorPreLokaal = ColorWithStartABNr Mod 30
+        If LokPos Mod 30 <> 0 Then
+            TegelNr = LokPos Mod 30
         Else
-            ColorPreLokaal = 30
+            TegelNr = 30
         End If
 
-        If Controls("MutePic" + Trim(STR(ColorPreLokaal))).Visible = True Then
-            Controls("MutePic" + Trim(STR(ColorPreLokaal))).Visible = False
+        If Controls("MutePic" + Trim(STR(TegelNr))).Visible = True Then
+            Controls("MutePic" + Trim(STR(TegelNr))).Visible = False
             ' With the mute icon shown, a click hides it and the station follows Haak: True sets
             ' both OToestel and ToestelMute, False clears both.
-            If Haak(ColorStartABNr) Then
-                OToestel(ColorStartABNr) = True : ToestelMute(ColorStartABNr) = True
-                SendABData((Int((ColorStartABNr - 1) / 10)) + 1)
+            If Haak(ToestelNr) Then
+                OToestel(ToestelNr) = True : ToestelMute(ToestelNr) = True
+                SendABData((Int((ToestelNr - 1) / 10)) + 1)
                 WaitDoevents(50)
             Else
-                OToestel(ColorStartABNr) = False : ToestelMute(ColorStartABNr) = False
-                SendABData((Int((ColorStartABNr - 1) / 10)) + 1)
+                OToestel(ToestelNr) = False : ToestelMute(ToestelNr) = False
+                SendABData((Int((ToestelNr - 1) / 10)) + 1)
                 WaitDoevents(50)
             End If
             ' Leaving here is needed because the block below would show the mute icon again in the
@@ -256,10 +256,10 @@ Partial Class Main
 
         ' Only a station with OToestel set can be muted. This clears OToestel and sets
         ' ToestelMute.
-        If OToestel(ColorStartABNr) = True Then
-            Controls("MutePic" + Trim(STR(ColorPreLokaal))).Visible = True
-            OToestel(ColorStartABNr) = False : ToestelMute(ColorStartABNr) = True
-            SendABData((Int((ColorStartABNr - 1) / 10)) + 1)
+        If OToestel(ToestelNr) = True Then
+            Controls("MutePic" + Trim(STR(TegelNr))).Visible = True
+            OToestel(ToestelNr) = False : ToestelMute(ToestelNr) = True
+            SendABData((Int((ToestelNr - 1) / 10)) + 1)
             WaitDoevents(50)
         End If
     End Sub
@@ -282,34 +282,34 @@ Partial Class Main
 
         If ForgetFirstClick Then ForgetFirstClick = False : Exit Sub
 
-        Dim BarrArray As Integer = 0
-        Dim ColorCallerName As String = ""
-        Dim ColorStartAutoAnsWachtrijWaarde As Integer = 0
-        Dim ColorStartAutoAnsWachtrijArrayPlaats As Integer = 0
+        Dim AantalAan As Integer = 0
+        Dim CallerNaam As String = ""
+        Dim WachtrijRij As Integer = 0
+        Dim WachtrijPlaats As Integer = 0
         If TempSender = "Inp2eTst" Then
-            ColorCallerName = "CallerInp1"
+            CallerNaam = "CallerInp1"
             TempSender = ""
         Else
             Try
-                If Strings.Left(sender.name, 9) = "CallerPic" Then ColorCallerName = sender.name
+                If Strings.Left(sender.name, 9) = "CallerPic" Then CallerNaam = sender.name
             Catch ex As Exception
-                ColorCallerName = "CallerInp1"
+                CallerNaam = "CallerInp1"
 
-                If WachtrijArray.Length > 0 And AutoAnswerClick <> -1 Then ColorStartAutoAnsWachtrijWaarde = WachtrijArray(AutoAnswerClick)
+                If WachtrijArray.Length > 0 And AutoAnswerClick <> -1 Then WachtrijRij = WachtrijArray(AutoAnswerClick)
                 If AutoAnswerClick <> -1 Then
-                    ColorCallerName = "CallerPic" + Trim(STR(AutoAnswerClick + 1))
-                    AutoAnswerTimer(Val(Configuratie.ABData(0, ColorStartAutoAnsWachtrijWaarde).Value)) = -1
+                    CallerNaam = "CallerPic" + Trim(STR(AutoAnswerClick + 1))
+                    AutoAnswerTimer(Val(Configuratie.ABData(0, WachtrijRij).Value)) = -1
                     AutoAnswerClick = -1
                 End If
             End Try
         End If
 
         For i As Integer = 1 To Val(Configuratie.MaxAB.Text)
-            If OToestel(i) Then BarrArray += 1
+            If OToestel(i) Then AantalAan += 1
         Next
 
         ' The call is refused while more than one station has OToestel set.
-        If BarrArray > 1 Then Exit Sub
+        If AantalAan > 1 Then Exit Sub
 
         If WachtrijArray.Length = 0 Then Exit Sub
 
@@ -320,23 +320,23 @@ Partial Class Main
 
         ' The queue slot comes from the digits after the ninth character. CallerPic3 uses slot 2,
         ' and CallerInp1 uses slot 1.
-        If Val(Mid(ColorCallerName, 10)) <= WachtrijArray.Length Then
-            ' From here BarrArray holds the ABData row of the queued caller, not the count.
-            BarrArray = WachtrijArray(Val(Mid(ColorCallerName, 10)) - 1) 'volgende
-            OToestel(Val(Configuratie.ABData(0, BarrArray).Value)) = True
+        If Val(Mid(CallerNaam, 10)) <= WachtrijArray.Length Then
+            ' Rij holds the ABData row of the queued caller.
+            Dim Rij As Integer = WachtrijArray(Val(Mid(CallerNaam, 10)) - 1) 'volgende
+            OToestel(Val(Configuratie.ABData(0, Rij).Value)) = True
             '
             'Online minuten
             '
-            OnlineTabel(Val(Configuratie.ABData(0, BarrArray).Value)) = OnlineMinutes
+            OnlineTabel(Val(Configuratie.ABData(0, Rij).Value)) = OnlineMinutes
 
             ' The entry is removed by setting it to -1, sorting so -1 comes first, reversing so it
             ' is last, dropping the last slot and reversing back. Example: {7,3,12} without 3
             ' becomes {-1,7,12}, then {12,7,-1}, then {12,7}, then {7,12}. The remaining entries
             ' end up in ascending order, and only the first match is removed. A single entry
             ' shrinks to an empty array.
-            ColorStartAutoAnsWachtrijArrayPlaats = Array.IndexOf(WachtrijArray, BarrArray)
-            If ColorStartAutoAnsWachtrijArrayPlaats <> -1 Then
-                WachtrijArray(ColorStartAutoAnsWachtrijArrayPlaats) = -1
+            WachtrijPlaats = Array.IndexOf(WachtrijArray, Rij)
+            If WachtrijPlaats <> -1 Then
+                WachtrijArray(WachtrijPlaats) = -1
 
                 Array.Sort(WachtrijArray)
                 Array.Reverse(WachtrijArray)
@@ -347,10 +347,10 @@ Partial Class Main
 
             HookChange()
 
-            OffHookTabel(Val(Configuratie.ABData(0, BarrArray).Value)) = -1
+            OffHookTabel(Val(Configuratie.ABData(0, Rij).Value)) = -1
             Pollen(False)
 
-            SendABData(Int((Val(Configuratie.ABData(0, BarrArray).Value) - 1) / 10) + 1)
+            SendABData(Int((Val(Configuratie.ABData(0, Rij).Value) - 1) / 10) + 1)
 
             SerCardBits.ClrAllMixer()
 
@@ -359,7 +359,7 @@ Partial Class Main
             SerCardBits.SetRelais1 = False
 
             ' CallerInp1 is routed to SetToestel2; every other caller goes to SetToestel1.
-            If ColorCallerName <> "CallerInp1" Then
+            If CallerNaam <> "CallerInp1" Then
                 SerCardBits.SetToestel1 = True
             Else
                 SerCardBits.SetToestel2 = True
