@@ -4,7 +4,7 @@ Partial Public Class Configuratie
     '------------------------------------------------------------------------------
     ' Verwerken Sorteren ABData grid
     '------------------------------------------------------------------------------
-    Private Sub SorterenLokNummer_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SorteerOpLokNummer(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Bubble sort on column 2 that restarts at the top after every swap. Values compare
         ' through Val, so non-numeric text counts as 0. An empty cell becomes "9999" first so it
         ' sorts last, and is emptied again afterwards.
@@ -37,7 +37,7 @@ Partial Public Class Configuratie
     '----------------------------------------------------------------------
     ' Verwerken Sorteren ABData grid omschrijving
     '-----------------------------------------------------------------------
-    Private Sub SorterenLokOmschrijving_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SorteerOpLokOmschrijving(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' Same restart bubble sort on column 3, compared as text. An empty description gets a
         ' placeholder that compares high, so the row sorts last. The placeholder is cleared
@@ -75,8 +75,8 @@ Partial Public Class Configuratie
     '------------------------------------------------------------------------------
     Private Sub ABData_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ABData.Sorted
 
-10:     If ABData.SortedColumn.Index = 2 Then SorterenLokNummer_Click(sender, Nothing)
-20:     If ABData.SortedColumn.Index = 3 Then SorterenLokOmschrijving_Click(sender, Nothing)
+10:     If ABData.SortedColumn.Index = 2 Then SorteerOpLokNummer(sender, Nothing)
+20:     If ABData.SortedColumn.Index = 3 Then SorteerOpLokOmschrijving(sender, Nothing)
 
     End Sub
 
@@ -139,7 +139,7 @@ Partial Public Class Configuratie
     ''' These bounds must match the checks in the move handlers. Otherwise an enabled item would do
     ''' nothing.
     ''' </summary>
-    Private Sub RMABText_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles RMGrid.Opening, RMCheckBox.Opening
+    Private Sub RMGridCheckBox_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles RMGrid.Opening, RMCheckBox.Opening
         ' omhoog verplaatsen als mogelijk uitschakelen
         If ABData.CurrentRow.Index = 0 Then
             ABDataRegelOmhoog.Enabled = False

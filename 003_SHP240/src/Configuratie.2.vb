@@ -8,7 +8,7 @@ Partial Public Class Configuratie
 
     Private WithEvents ConfigSound As New Sound
 
-    ' instance variables for the new default routine
+    ' clipboard for one day column of LestijdGrid, and the Esc flag of Tijdpakker
     Dim LTDagClipbord(0) As String
     Dim EscFlag As Boolean = False
 
@@ -23,7 +23,7 @@ Partial Public Class Configuratie
 
     Private ScanLoop As Boolean = False
 
-    Private TempData(255) As Integer ' for Rij 2 channel
+    Private NTTTelling(255) As Integer ' NTT histogram: hits per measured value 0..255
 
     Public Sub New()
         InitializeComponent()

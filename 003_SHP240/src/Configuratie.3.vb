@@ -208,11 +208,11 @@ Partial Public Class Configuratie
                 Input(W_File, m) '30 fetch variable for Shortline
                 ShortLine = m
                 ' The pointers sit at their value in pixels from the ruler's left edge plus 6. For
-                ' example, OpenLine 40 with Ruler.Left 100 puts PointerLow at 146. CInt throws on
-                ' text that is not numeric, which ends the load.
-                PointerLow.Left = CInt(OpenLine) + Ruler.Left + 6
-                PointerMiddle.Left = CInt(HookTreshHold) + Ruler.Left + 6
-                PointerHigh.Left = CInt(ShortLine) + Ruler.Left + 6
+                ' example, OpenLine 40 with Ruler.Left 100 puts PointerLow at 146. The assignments
+                ' above throw on text that is not numeric, which ends the load.
+                PointerLow.Left = OpenLine + Ruler.Left + 6
+                PointerMiddle.Left = HookTreshHold + Ruler.Left + 6
+                PointerHigh.Left = ShortLine + Ruler.Left + 6
                 Input(W_File, m) '31 fetch variable for Hardware_Version
                 If m = "#FALSE#" Then
                     Toestel2.Checked = False

@@ -12,7 +12,6 @@ Partial Public Class Configuratie
     Public Sub SaveConfig()
         Dim Filenummer As Integer
         Dim Data As String
-        Dim TempStr As String
         Dim Teller, Teller4, Teller5 As Integer
         If StartUpFlag = True Then Exit Sub
         Data = ""
@@ -21,7 +20,7 @@ Partial Public Class Configuratie
         'Save 0 Talk knop
         Write(Filenummer, Talk_Button.Checked)
         'Save 1 Organisatie text
-        Data = Replace(Organisatie.Text, Chr(Asc(Chr(34))), Chr(129))  '34 = " 129=ü      
+        Data = Replace(Organisatie.Text, Chr(34), Chr(129))  '34 = " 129=ü      
         If Data = vbNullString Then Data = ""
         Write(Filenummer, Data)
         'Save 2 Locatie protocol
@@ -33,7 +32,7 @@ Partial Public Class Configuratie
         If LTDef6.Checked = True Then Write(Filenummer, "6")
         If Not (LTDef1.Checked Or LTDef2.Checked Or LTDef3.Checked Or LTDef4.Checked Or LTDef5.Checked Or LTDef6.Checked) Then Write(Filenummer, "0")
         'Save 3 Call Toon
-        Data = Replace(CallTone.Text, Chr(Asc(Chr(34))), Chr(129))
+        Data = Replace(CallTone.Text, Chr(34), Chr(129))
         If Data = vbNullString Then Data = ""
         Write(Filenummer, Data)
         'Save 4 AB 3 digitgetal 
@@ -60,8 +59,7 @@ Partial Public Class Configuratie
         Next
         Write(Filenummer, Data)
         'Save 13 RS uitlees COM poort
-        TempStr = RSPort.Text
-        Write(Filenummer, TempStr)
+        Write(Filenummer, RSPort.Text)
         'Save 14 WavRecorder aan/uit
         Write(Filenummer, WRTactive.Checked)
         'Save 15 WavRecorder interval
@@ -189,7 +187,7 @@ Partial Public Class Configuratie
         For Teller = 0 To ABData.RowCount - 1
             For Teller2 = 0 To ABData.Columns.Count - 1
                 Input(Filenummer, Data)
-                Data = Replace(Data, Chr(129), Chr(Asc(Chr(34))))
+                Data = Replace(Data, Chr(129), Chr(34))
                 ABData(Teller2, Teller).Value = Data
                 If ((Teller2 = 0) Or (Teller2 = 2)) AndAlso ABData(Teller2, Teller).Value <> "" Then
                     'ABCode volgens conversielijst
@@ -212,7 +210,7 @@ Partial Public Class Configuratie
         Write(Filenummer, ABData.RowCount)
         For Teller = 0 To ABData.RowCount - 1
             For Teller2 = 0 To ABData.Columns.Count - 1
-                Data = Replace(ABData(Teller2, Teller).Value, Chr(Asc(Chr(34))), Chr(129))   '34 = " 129=ü
+                Data = Replace(ABData(Teller2, Teller).Value, Chr(34), Chr(129))   '34 = " 129=ü
                 If Data = vbNullString Then Data = ""
                 Write(Filenummer, Data)
             Next
@@ -237,13 +235,13 @@ Partial Public Class Configuratie
         '500 LSaanwezig * 500 LT bepaalt opslag
         For Teller = 0 To GrpDescrpGrid.RowCount - 1
             Input(Filenummer, Data)
-            Data = Replace(Data, Chr(129), Chr(Asc(Chr(34))))
+            Data = Replace(Data, Chr(129), Chr(34))
             GrpDescrpGrid(1, Teller).Value = Data
         Next
         For Teller = 0 To LSGrpGrid.RowCount - 1
             For Teller2 = 0 To LSGrpGrid.Columns.Count - 1
                 Input(Filenummer, Data)
-                Data = Replace(Data, Chr(129), Chr(Asc(Chr(34))))
+                Data = Replace(Data, Chr(129), Chr(34))
                 LSGrpGrid(Teller2, Teller).Value = Data
             Next
         Next
@@ -265,13 +263,13 @@ Partial Public Class Configuratie
 
         Write(Filenummer, LSGrpGrid.RowCount)
         For Teller = 0 To GrpDescrpGrid.RowCount - 1
-            Data = Replace(GrpDescrpGrid(1, Teller).Value, Chr(Asc(Chr(34))), Chr(129))   '34 = " 129=ü
+            Data = Replace(GrpDescrpGrid(1, Teller).Value, Chr(34), Chr(129))   '34 = " 129=ü
             If Data = vbNullString Then Data = ""
             Write(Filenummer, Data)
         Next
         For Teller = 0 To LSGrpGrid.RowCount - 1
             For Teller2 = 0 To LSGrpGrid.Columns.Count - 1
-                Data = Replace(LSGrpGrid(Teller2, Teller).Value, Chr(Asc(Chr(34))), Chr(129))   '34 = " 129=ü
+                Data = Replace(LSGrpGrid(Teller2, Teller).Value, Chr(34), Chr(129))   '34 = " 129=ü
                 If Data = vbNullString Then Data = ""
                 Write(Filenummer, Data)
             Next

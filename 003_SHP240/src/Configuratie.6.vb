@@ -249,7 +249,7 @@ Partial Public Class Configuratie
     Private Sub Organisatie_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Organisatie.KeyPress
         ' Marking Enter as handled stops the text box from processing the key. Focus then moves to
         ' Label22.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
             Label22.Focus()
         End If

@@ -237,10 +237,10 @@ Partial Public Class Configuratie
         Dim cel As DataGridViewCell = CType(sender, DataGridView).Item(e.ColumnIndex, e.RowIndex)
         If TypeOf cel Is DataGridViewCheckBoxCell AndAlso TypeOf cel.Value Is String Then cel.Value = If(cel.Value = "", Nothing, CObj(CBool(cel.Value)))
     End Sub
-    Private Sub ConfigDebiteuren_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles ABData.EditingControlShowing
+    Private Sub ABData_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles ABData.EditingControlShowing
         If (ABData.CurrentCell.ColumnIndex = 2 Or ABData.CurrentCell.ColumnIndex = 27) And Not e.Control Is Nothing Then
             Dim txtCel As TextBox = CType(e.Control, TextBox)
-            If ABData.CurrentCell.ColumnIndex = 2 Then CType(e.Control, TextBox).Font = ABData.Font
+            If ABData.CurrentCell.ColumnIndex = 2 Then txtCel.Font = ABData.Font
             ' The grid reuses one editing box: the filter is joined once.
             RemoveHandler txtCel.KeyPress, AddressOf TextBox_KeyPress
             AddHandler txtCel.KeyPress, AddressOf TextBox_KeyPress

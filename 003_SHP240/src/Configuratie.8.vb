@@ -6,10 +6,10 @@ Partial Public Class Configuratie
 
     Private Sub ScanOneCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScanOneCard.Click
         Dim CardNr As Integer = 0
-        Dim RowImage As Integer
-        Dim NoResult As Integer = 0
+        Dim GridRij As Integer
+        Dim Controlesom As Integer = 0
         Dim Teller As Integer = 0
-        Dim DataCorrect As Boolean = False
+        Dim Herhaling As Boolean = False
         ' The same button starts and stops a scan; the "Stop" caption exists only while an
         ' autoscan runs.
         If ScanOneCard.Text = "Stop" Then
@@ -53,11 +53,11 @@ Start2:
             ' Bytes 11 and 12 carry its low and high nibble, each ORed with &H30, so a sum of &H5A
             ' is sent as &H3A then &H35. Nibbles above 9 give &H3A to &H3F, not the letters A to
             ' F.
-            NoResult = Val(SendByte(2)) + Val(SendByte(3)) + Val(SendByte(4)) + Val(SendByte(5)) + Val(SendByte(6)) + Val(SendByte(7)) + Val(SendByte(8)) + Val(SendByte(9)) + Val(SendByte(10))
-            NoResult = NoResult And &HFF
-            SendByte(11) = (NoResult And &HF) Or &H30
-            SendByte(12) = ((NoResult >> 4) And &HF) Or &H30
-            NoResult = &H0
+            Controlesom = Val(SendByte(2)) + Val(SendByte(3)) + Val(SendByte(4)) + Val(SendByte(5)) + Val(SendByte(6)) + Val(SendByte(7)) + Val(SendByte(8)) + Val(SendByte(9)) + Val(SendByte(10))
+            Controlesom = Controlesom And &HFF
+            SendByte(11) = (Controlesom And &HF) Or &H30
+            SendByte(12) = ((Controlesom >> 4) And &HF) Or &H30
+            Controlesom = &H0
             Application.DoEvents()
             ' A send reported as "BAD" only raises TXerror; the scan carries on with the same
             ' steps.
@@ -70,17 +70,17 @@ Start2:
             ' x 75 ms = 0.9 s, and about 1.8 s for 24 requests when every column needs its retry.
             My.Forms.Main.WaitDoevents(75)
             ' Each column gets one retry. If the slot is still -100 after the wait, Teller and
-            ' Column step back so the For loop sends the same request again, and DataCorrect=True
-            ' marks that pass as the retry. The retry pass resets DataCorrect, so its result is
+            ' Column step back so the For loop sends the same request again, and Herhaling=True
+            ' marks that pass as the retry. The retry pass resets Herhaling, so its result is
             ' evaluated even if it is still -100. A column is never sent more than twice.
-            If DataCorrect = False Then
+            If Herhaling = False Then
                 If AnalogDigital(Teller) = -100 Then
                     Teller = Teller - 1
                     Column = Column - 1
-                    DataCorrect = True
+                    Herhaling = True
                 End If
             Else
-                DataCorrect = False
+                Herhaling = False
             End If
             Application.DoEvents()
             ' If the grid has no row for this card, the exception is thrown before ConfigError is
@@ -88,14 +88,14 @@ Start2:
             Try
                 ' Evaluation is skipped only on a first pass that got no reply, because the retry
                 ' pass will evaluate that slot.
-                If DataCorrect = False Then
+                If Herhaling = False Then
                     If Column <= 10 Then
                         ' Columns 1 to 10 map to ten ABData rows per card, counted from zero: card
                         ' 2, column 4 is row 13.
-                        RowImage = (Column - 1) + 10 * (CardAddress.Value - 1)
+                        GridRij = (Column - 1) + 10 * (CardAddress.Value - 1)
                         ' A slot is flagged only when its line is marked active. Below OpenLine
                         ' counts as open and above ShortLine as short.
-                        If (AnalogDigital(Teller) < OpenLine Or AnalogDigital(Teller) > ShortLine) And ABData.Item("AbActive", RowImage).Value = True Then
+                        If (AnalogDigital(Teller) < OpenLine Or AnalogDigital(Teller) > ShortLine) And ABData.Item("AbActive", GridRij).Value = True Then
                             ConfigError(Teller) = True
                         Else
                             ConfigError(Teller) = False
@@ -103,8 +103,8 @@ Start2:
                     Else
                         ' Columns 11 and 12 map to two LSGrpGrid rows per card: card 2, column 12
                         ' is row 3.
-                        RowImage = (Column - 11) + 2 * (CardAddress.Value - 1)
-                        If (AnalogDigital(Teller) < OpenLine Or AnalogDigital(Teller) > ShortLine) And LSGrpGrid.Item("GRActive", RowImage).Value = True Then
+                        GridRij = (Column - 11) + 2 * (CardAddress.Value - 1)
+                        If (AnalogDigital(Teller) < OpenLine Or AnalogDigital(Teller) > ShortLine) And LSGrpGrid.Item("GRActive", GridRij).Value = True Then
                             ConfigError(Teller) = True
                         Else
                             ConfigError(Teller) = False
@@ -136,12 +136,12 @@ Start2:
     ''' the next repaint of a box erases the picture until this is called again.
     ''' </summary>
     Sub Rackpaint()
-        Dim couleurCredit As Font = New Font("Arial", 8)
-        Dim couleurCredit2 As Font = New Font("Microsoft Sans Serif", 7)
-        Dim Monbrosse As New System.Drawing.SolidBrush(Color.Black)
-        Dim Monbrosse2 As New System.Drawing.SolidBrush(Color.Blue)
-        Dim Bouton As Integer = 0
-        Dim otherGraphic As Graphics
+        Dim WaardeFont As Font = New Font("Arial", 8)
+        Dim KopFont As Font = New Font("Microsoft Sans Serif", 7)
+        Dim WaardeBrush As New System.Drawing.SolidBrush(Color.Black)
+        Dim KopBrush As New System.Drawing.SolidBrush(Color.Blue)
+        Dim SlotNr As Integer = 0
+        Dim Tekenvlak As Graphics
         Dim buttonPen As Pen = New Pen(System.Drawing.Color.Black, 1)
         Dim Ycord As Integer
         Dim Xcord As Integer
@@ -153,21 +153,21 @@ Start2:
         '
         ' Fill pictures
         '
-        Bouton = 11
+        SlotNr = 11
         ' Starting at slot 11 puts each card's slots 11 and 12 in the two rows above the gap, and
         ' slots 1 to 10 below it.
         PictureBox1.Refresh()
-        otherGraphic = PictureBox1.CreateGraphics()
-        otherGraphic.DrawString("CPU", couleurCredit2, Monbrosse2, 45, 6)
-        otherGraphic.DrawString("TEL", couleurCredit2, Monbrosse2, 81, 6)
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 117, 6)
-        otherGraphic.DrawString("AB6", couleurCredit2, Monbrosse2, 153, 6)
-        otherGraphic.DrawString("AB5", couleurCredit2, Monbrosse2, 189, 6)
-        otherGraphic.DrawString("AB4", couleurCredit2, Monbrosse2, 225, 6)
-        otherGraphic.DrawString("AB3", couleurCredit2, Monbrosse2, 261, 6)
-        otherGraphic.DrawString("AB2", couleurCredit2, Monbrosse2, 297, 6)
-        otherGraphic.DrawString("AB1", couleurCredit2, Monbrosse2, 333, 6)
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 369, 6)
+        Tekenvlak = PictureBox1.CreateGraphics()
+        Tekenvlak.DrawString("CPU", KopFont, KopBrush, 45, 6)
+        Tekenvlak.DrawString("TEL", KopFont, KopBrush, 81, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 117, 6)
+        Tekenvlak.DrawString("AB6", KopFont, KopBrush, 153, 6)
+        Tekenvlak.DrawString("AB5", KopFont, KopBrush, 189, 6)
+        Tekenvlak.DrawString("AB4", KopFont, KopBrush, 225, 6)
+        Tekenvlak.DrawString("AB3", KopFont, KopBrush, 261, 6)
+        Tekenvlak.DrawString("AB2", KopFont, KopBrush, 297, 6)
+        Tekenvlak.DrawString("AB1", KopFont, KopBrush, 333, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 369, 6)
 
         ' New Speaker/Relays Layout
         For m = 330 To 150 Step -36
@@ -182,57 +182,57 @@ Start2:
                 ' HookTreshHold is green, up to ShortLine is lime, and above ShortLine is red.
                 ' They assume OpenLine <= HookTreshHold <= ShortLine, which the sliders keep. Any
                 ' other negative value gets no fill and no number.
-                If AnalogDigital(Bouton) >= 0 And AnalogDigital(Bouton) <= OpenLine Then  'Open
-                    otherGraphic.FillRectangle(Brushes.White, Rec)
+                If AnalogDigital(SlotNr) >= 0 And AnalogDigital(SlotNr) <= OpenLine Then  'Open
+                    Tekenvlak.FillRectangle(Brushes.White, Rec)
                 End If
-                If AnalogDigital(Bouton) > OpenLine And AnalogDigital(Bouton) <= HookTreshHold Then ' Hook
-                    otherGraphic.FillRectangle(Brushes.Green, Rec)
+                If AnalogDigital(SlotNr) > OpenLine And AnalogDigital(SlotNr) <= HookTreshHold Then ' Hook
+                    Tekenvlak.FillRectangle(Brushes.Green, Rec)
                 End If
-                If AnalogDigital(Bouton) > HookTreshHold And AnalogDigital(Bouton) <= ShortLine Then 'Short Relay
-                    otherGraphic.FillRectangle(Brushes.Lime, Rec)
+                If AnalogDigital(SlotNr) > HookTreshHold And AnalogDigital(SlotNr) <= ShortLine Then 'Short Relay
+                    Tekenvlak.FillRectangle(Brushes.Lime, Rec)
                 End If
-                If AnalogDigital(Bouton) > ShortLine Then   'Short Speaker
-                    otherGraphic.FillRectangle(Brushes.Red, Rec)
-                End If
-
-                If AnalogDigital(Bouton) = -100 Then        'No Reply
-                    otherGraphic.FillRectangle(Brushes.Black, Rec)
+                If AnalogDigital(SlotNr) > ShortLine Then   'Short Speaker
+                    Tekenvlak.FillRectangle(Brushes.Red, Rec)
                 End If
 
-                otherGraphic.DrawRectangle(buttonPen, Rec)
-                If AnalogDigital(Bouton) >= 0 Then
-                    otherGraphic.DrawString(RSet(AnalogDigital(Bouton), 3), couleurCredit, Monbrosse, m + 9, n - 2)
+                If AnalogDigital(SlotNr) = -100 Then        'No Reply
+                    Tekenvlak.FillRectangle(Brushes.Black, Rec)
+                End If
+
+                Tekenvlak.DrawRectangle(buttonPen, Rec)
+                If AnalogDigital(SlotNr) >= 0 Then
+                    Tekenvlak.DrawString(RSet(AnalogDigital(SlotNr), 3), WaardeFont, WaardeBrush, m + 9, n - 2)
 
                 End If
 
                 ' After slot 12 of a card the index wraps back to that card's slot 1. After slot
                 ' 10 it stands at 11 again, and adding 12 lands on slot 11 of the next card: 11,
                 ' 23, 35. The wrap values must match each box's card range.
-                Bouton = Bouton + 1
-                If Bouton = 13 Then Bouton = 1
-                If Bouton = 25 Then Bouton = 13
-                If Bouton = 37 Then Bouton = 25
-                If Bouton = 49 Then Bouton = 37
-                If Bouton = 61 Then Bouton = 49
-                If Bouton = 73 Then Bouton = 61
+                SlotNr = SlotNr + 1
+                If SlotNr = 13 Then SlotNr = 1
+                If SlotNr = 25 Then SlotNr = 13
+                If SlotNr = 37 Then SlotNr = 25
+                If SlotNr = 49 Then SlotNr = 37
+                If SlotNr = 61 Then SlotNr = 49
+                If SlotNr = 73 Then SlotNr = 61
             Next
-            Bouton = Bouton + 12
+            SlotNr = SlotNr + 12
         Next
 
         ' New VAST 501 Layout
-        Bouton = 83
+        SlotNr = 83
         ' Boxes 2, 3 and 4 start at 83, 155 and 227, which are slot 11 of cards 7, 13 and 19.
         PictureBox2.Refresh()
-        otherGraphic = PictureBox2.CreateGraphics()
+        Tekenvlak = PictureBox2.CreateGraphics()
 
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 117, 6)
-        otherGraphic.DrawString("AB6", couleurCredit2, Monbrosse2, 153, 6)
-        otherGraphic.DrawString("AB5", couleurCredit2, Monbrosse2, 189, 6)
-        otherGraphic.DrawString("AB4", couleurCredit2, Monbrosse2, 225, 6)
-        otherGraphic.DrawString("AB3", couleurCredit2, Monbrosse2, 261, 6)
-        otherGraphic.DrawString("AB2", couleurCredit2, Monbrosse2, 297, 6)
-        otherGraphic.DrawString("AB1", couleurCredit2, Monbrosse2, 333, 6)
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 369, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 117, 6)
+        Tekenvlak.DrawString("AB6", KopFont, KopBrush, 153, 6)
+        Tekenvlak.DrawString("AB5", KopFont, KopBrush, 189, 6)
+        Tekenvlak.DrawString("AB4", KopFont, KopBrush, 225, 6)
+        Tekenvlak.DrawString("AB3", KopFont, KopBrush, 261, 6)
+        Tekenvlak.DrawString("AB2", KopFont, KopBrush, 297, 6)
+        Tekenvlak.DrawString("AB1", KopFont, KopBrush, 333, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 369, 6)
 
 
         For l = 330 To 150 Step -36
@@ -241,52 +241,52 @@ Start2:
                     k += 11 'Hier tussen in springen
                 End If
                 Dim Rec As System.Drawing.Rectangle = New Rectangle(l, k, 8, 8)
-                If AnalogDigital(Bouton) >= 0 And AnalogDigital(Bouton) <= OpenLine Then  'Open
-                    otherGraphic.FillRectangle(Brushes.White, Rec)
+                If AnalogDigital(SlotNr) >= 0 And AnalogDigital(SlotNr) <= OpenLine Then  'Open
+                    Tekenvlak.FillRectangle(Brushes.White, Rec)
                 End If
-                If AnalogDigital(Bouton) > OpenLine And AnalogDigital(Bouton) <= HookTreshHold Then ' Hook
-                    otherGraphic.FillRectangle(Brushes.Green, Rec)
+                If AnalogDigital(SlotNr) > OpenLine And AnalogDigital(SlotNr) <= HookTreshHold Then ' Hook
+                    Tekenvlak.FillRectangle(Brushes.Green, Rec)
                 End If
-                If AnalogDigital(Bouton) > HookTreshHold And AnalogDigital(Bouton) <= ShortLine Then 'Short Relay
-                    otherGraphic.FillRectangle(Brushes.Lime, Rec)
+                If AnalogDigital(SlotNr) > HookTreshHold And AnalogDigital(SlotNr) <= ShortLine Then 'Short Relay
+                    Tekenvlak.FillRectangle(Brushes.Lime, Rec)
                 End If
-                If AnalogDigital(Bouton) > ShortLine Then   'Short Speaker
-                    otherGraphic.FillRectangle(Brushes.Red, Rec)
-                End If
-
-                If AnalogDigital(Bouton) = -100 Then        'No Reply
-                    otherGraphic.FillRectangle(Brushes.Black, Rec)
+                If AnalogDigital(SlotNr) > ShortLine Then   'Short Speaker
+                    Tekenvlak.FillRectangle(Brushes.Red, Rec)
                 End If
 
-                otherGraphic.DrawRectangle(buttonPen, Rec)
-                If AnalogDigital(Bouton) >= 0 Then
-                    otherGraphic.DrawString(RSet(AnalogDigital(Bouton), 3), couleurCredit, Monbrosse, l + 9, k - 2)
+                If AnalogDigital(SlotNr) = -100 Then        'No Reply
+                    Tekenvlak.FillRectangle(Brushes.Black, Rec)
                 End If
 
-                Bouton = Bouton + 1
-                If Bouton = 85 Then Bouton = 73
-                If Bouton = 97 Then Bouton = 85
-                If Bouton = 109 Then Bouton = 97
-                If Bouton = 121 Then Bouton = 109
-                If Bouton = 133 Then Bouton = 121
-                If Bouton = 145 Then Bouton = 133
+                Tekenvlak.DrawRectangle(buttonPen, Rec)
+                If AnalogDigital(SlotNr) >= 0 Then
+                    Tekenvlak.DrawString(RSet(AnalogDigital(SlotNr), 3), WaardeFont, WaardeBrush, l + 9, k - 2)
+                End If
+
+                SlotNr = SlotNr + 1
+                If SlotNr = 85 Then SlotNr = 73
+                If SlotNr = 97 Then SlotNr = 85
+                If SlotNr = 109 Then SlotNr = 97
+                If SlotNr = 121 Then SlotNr = 109
+                If SlotNr = 133 Then SlotNr = 121
+                If SlotNr = 145 Then SlotNr = 133
             Next
-            Bouton = Bouton + 12
+            SlotNr = SlotNr + 12
         Next
 
         ' New telphone module
-        Bouton = 155
+        SlotNr = 155
         PictureBox3.Refresh()
-        otherGraphic = PictureBox3.CreateGraphics()
+        Tekenvlak = PictureBox3.CreateGraphics()
 
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 117, 6)
-        otherGraphic.DrawString("AB6", couleurCredit2, Monbrosse2, 153, 6)
-        otherGraphic.DrawString("AB5", couleurCredit2, Monbrosse2, 189, 6)
-        otherGraphic.DrawString("AB4", couleurCredit2, Monbrosse2, 225, 6)
-        otherGraphic.DrawString("AB3", couleurCredit2, Monbrosse2, 261, 6)
-        otherGraphic.DrawString("AB2", couleurCredit2, Monbrosse2, 297, 6)
-        otherGraphic.DrawString("AB1", couleurCredit2, Monbrosse2, 333, 6)
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 369, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 117, 6)
+        Tekenvlak.DrawString("AB6", KopFont, KopBrush, 153, 6)
+        Tekenvlak.DrawString("AB5", KopFont, KopBrush, 189, 6)
+        Tekenvlak.DrawString("AB4", KopFont, KopBrush, 225, 6)
+        Tekenvlak.DrawString("AB3", KopFont, KopBrush, 261, 6)
+        Tekenvlak.DrawString("AB2", KopFont, KopBrush, 297, 6)
+        Tekenvlak.DrawString("AB1", KopFont, KopBrush, 333, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 369, 6)
 
 
         For m = 330 To 150 Step -36
@@ -295,54 +295,54 @@ Start2:
                     n += 11 'Hier tussen in springen
                 End If
                 Dim Rec As System.Drawing.Rectangle = New Rectangle(m, n, 8, 8)
-                If AnalogDigital(Bouton) >= 0 And AnalogDigital(Bouton) <= OpenLine Then  'Open
-                    otherGraphic.FillRectangle(Brushes.White, Rec)
+                If AnalogDigital(SlotNr) >= 0 And AnalogDigital(SlotNr) <= OpenLine Then  'Open
+                    Tekenvlak.FillRectangle(Brushes.White, Rec)
                 End If
-                If AnalogDigital(Bouton) > OpenLine And AnalogDigital(Bouton) <= HookTreshHold Then ' Hook
-                    otherGraphic.FillRectangle(Brushes.Green, Rec)
+                If AnalogDigital(SlotNr) > OpenLine And AnalogDigital(SlotNr) <= HookTreshHold Then ' Hook
+                    Tekenvlak.FillRectangle(Brushes.Green, Rec)
                 End If
-                If AnalogDigital(Bouton) > HookTreshHold And AnalogDigital(Bouton) <= ShortLine Then 'Short Relay
-                    otherGraphic.FillRectangle(Brushes.Lime, Rec)
+                If AnalogDigital(SlotNr) > HookTreshHold And AnalogDigital(SlotNr) <= ShortLine Then 'Short Relay
+                    Tekenvlak.FillRectangle(Brushes.Lime, Rec)
                 End If
-                If AnalogDigital(Bouton) > ShortLine Then   'Short Speaker
-                    otherGraphic.FillRectangle(Brushes.Red, Rec)
-                End If
-
-                If AnalogDigital(Bouton) = -100 Then        'No Reply
-                    otherGraphic.FillRectangle(Brushes.Black, Rec)
+                If AnalogDigital(SlotNr) > ShortLine Then   'Short Speaker
+                    Tekenvlak.FillRectangle(Brushes.Red, Rec)
                 End If
 
-                otherGraphic.DrawRectangle(buttonPen, Rec)
-                If AnalogDigital(Bouton) >= 0 Then
-                    otherGraphic.DrawString(RSet(AnalogDigital(Bouton), 3), couleurCredit, Monbrosse, m + 9, n - 2)
+                If AnalogDigital(SlotNr) = -100 Then        'No Reply
+                    Tekenvlak.FillRectangle(Brushes.Black, Rec)
+                End If
+
+                Tekenvlak.DrawRectangle(buttonPen, Rec)
+                If AnalogDigital(SlotNr) >= 0 Then
+                    Tekenvlak.DrawString(RSet(AnalogDigital(SlotNr), 3), WaardeFont, WaardeBrush, m + 9, n - 2)
                 End If
 
 
-                Bouton = Bouton + 1
-                If Bouton = 157 Then Bouton = 145
-                If Bouton = 169 Then Bouton = 157
-                If Bouton = 181 Then Bouton = 169
-                If Bouton = 193 Then Bouton = 181
-                If Bouton = 205 Then Bouton = 193
-                If Bouton = 217 Then Bouton = 205
+                SlotNr = SlotNr + 1
+                If SlotNr = 157 Then SlotNr = 145
+                If SlotNr = 169 Then SlotNr = 157
+                If SlotNr = 181 Then SlotNr = 169
+                If SlotNr = 193 Then SlotNr = 181
+                If SlotNr = 205 Then SlotNr = 193
+                If SlotNr = 217 Then SlotNr = 205
             Next
-            Bouton = Bouton + 12
+            SlotNr = SlotNr + 12
         Next
 
 
         ' New Amplifiers Layout
-        Bouton = 227
+        SlotNr = 227
         PictureBox4.Refresh()
-        otherGraphic = PictureBox4.CreateGraphics()
+        Tekenvlak = PictureBox4.CreateGraphics()
 
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 117, 6)
-        otherGraphic.DrawString("AB6", couleurCredit2, Monbrosse2, 153, 6)
-        otherGraphic.DrawString("AB5", couleurCredit2, Monbrosse2, 189, 6)
-        otherGraphic.DrawString("AB4", couleurCredit2, Monbrosse2, 225, 6)
-        otherGraphic.DrawString("AB3", couleurCredit2, Monbrosse2, 261, 6)
-        otherGraphic.DrawString("AB2", couleurCredit2, Monbrosse2, 297, 6)
-        otherGraphic.DrawString("AB1", couleurCredit2, Monbrosse2, 333, 6)
-        otherGraphic.DrawString("AMP", couleurCredit2, Monbrosse2, 369, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 117, 6)
+        Tekenvlak.DrawString("AB6", KopFont, KopBrush, 153, 6)
+        Tekenvlak.DrawString("AB5", KopFont, KopBrush, 189, 6)
+        Tekenvlak.DrawString("AB4", KopFont, KopBrush, 225, 6)
+        Tekenvlak.DrawString("AB3", KopFont, KopBrush, 261, 6)
+        Tekenvlak.DrawString("AB2", KopFont, KopBrush, 297, 6)
+        Tekenvlak.DrawString("AB1", KopFont, KopBrush, 333, 6)
+        Tekenvlak.DrawString("AMP", KopFont, KopBrush, 369, 6)
 
 
         For Xcord = 330 To 150 Step -36
@@ -351,38 +351,38 @@ Start2:
                     Ycord += 11 'Hier tussen in springen
                 End If
                 Dim Rec As System.Drawing.Rectangle = New Rectangle(Xcord, Ycord, 8, 8)
-                If AnalogDigital(Bouton) >= 0 And AnalogDigital(Bouton) <= OpenLine Then  'Open
-                    otherGraphic.FillRectangle(Brushes.White, Rec)
+                If AnalogDigital(SlotNr) >= 0 And AnalogDigital(SlotNr) <= OpenLine Then  'Open
+                    Tekenvlak.FillRectangle(Brushes.White, Rec)
                 End If
-                If AnalogDigital(Bouton) > OpenLine And AnalogDigital(Bouton) <= HookTreshHold Then ' Hook
-                    otherGraphic.FillRectangle(Brushes.Green, Rec)
+                If AnalogDigital(SlotNr) > OpenLine And AnalogDigital(SlotNr) <= HookTreshHold Then ' Hook
+                    Tekenvlak.FillRectangle(Brushes.Green, Rec)
                 End If
-                If AnalogDigital(Bouton) > HookTreshHold And AnalogDigital(Bouton) <= ShortLine Then 'Short Relay
-                    otherGraphic.FillRectangle(Brushes.Lime, Rec)
+                If AnalogDigital(SlotNr) > HookTreshHold And AnalogDigital(SlotNr) <= ShortLine Then 'Short Relay
+                    Tekenvlak.FillRectangle(Brushes.Lime, Rec)
                 End If
-                If AnalogDigital(Bouton) > ShortLine Then   'Short Speaker
-                    otherGraphic.FillRectangle(Brushes.Red, Rec)
-                End If
-
-                If AnalogDigital(Bouton) = -100 Then        'No Reply
-                    otherGraphic.FillRectangle(Brushes.Black, Rec)
+                If AnalogDigital(SlotNr) > ShortLine Then   'Short Speaker
+                    Tekenvlak.FillRectangle(Brushes.Red, Rec)
                 End If
 
-                otherGraphic.DrawRectangle(buttonPen, Rec)
-                If AnalogDigital(Bouton) >= 0 Then
-                    otherGraphic.DrawString(RSet(AnalogDigital(Bouton), 3), couleurCredit, Monbrosse, Xcord + 9, Ycord - 2)
+                If AnalogDigital(SlotNr) = -100 Then        'No Reply
+                    Tekenvlak.FillRectangle(Brushes.Black, Rec)
+                End If
+
+                Tekenvlak.DrawRectangle(buttonPen, Rec)
+                If AnalogDigital(SlotNr) >= 0 Then
+                    Tekenvlak.DrawString(RSet(AnalogDigital(SlotNr), 3), WaardeFont, WaardeBrush, Xcord + 9, Ycord - 2)
                 End If
 
 
-                Bouton = Bouton + 1
-                If Bouton = 229 Then Bouton = 217
-                If Bouton = 241 Then Bouton = 229
-                If Bouton = 253 Then Bouton = 241
-                If Bouton = 265 Then Bouton = 253
-                If Bouton = 277 Then Bouton = 265
-                If Bouton = 289 Then Bouton = 277
+                SlotNr = SlotNr + 1
+                If SlotNr = 229 Then SlotNr = 217
+                If SlotNr = 241 Then SlotNr = 229
+                If SlotNr = 253 Then SlotNr = 241
+                If SlotNr = 265 Then SlotNr = 253
+                If SlotNr = 277 Then SlotNr = 265
+                If SlotNr = 289 Then SlotNr = 277
             Next
-            Bouton = Bouton + 12
+            SlotNr = SlotNr + 12
         Next
     End Sub
     ''' <summary>
@@ -390,7 +390,7 @@ Start2:
     ''' such as Backspace get through.
     ''' </summary>
     Private Sub Wachtwoord_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PIN.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
             Label22.Focus()
 
@@ -586,7 +586,7 @@ Start2:
             ' at the level tried last.
             While True
                 Try
-                    ConfigSound.SetVolume(Int(WRTrack.Value))
+                    ConfigSound.SetVolume(WRTrack.Value)
                     Exit While
                 Catch ex As Exception
                     If ex.Message = "Cannot Set Volume" Then

@@ -15,7 +15,7 @@ Partial Public Class Configuratie
                     ' Only an exception with exactly the message "Cannot Set Volume" raises the
                     ' slider one step and retries, so this text must match what SetVolume throws.
                     ' The raised value stays on the slider.
-                    SetVolume(Int(GrpTrack.Value))
+                    SetVolume(GrpTrack.Value)
                     Exit While
                 Catch ex As Exception
                     If ex.Message = "Cannot Set Volume" Then GrpTrack.Value += 1 Else Exit While
@@ -50,7 +50,7 @@ Partial Public Class Configuratie
 
             While 1
                 Try
-                    SetVolume(Int(LokTrack.Value))
+                    SetVolume(LokTrack.Value)
                     Exit While
                 Catch ex As Exception
                     If ex.Message = "Cannot Set Volume" Then LokTrack.Value += 1 Else Exit While
@@ -83,7 +83,7 @@ Partial Public Class Configuratie
 
             While 1
                 Try
-                    SetVolume(Int(SecondAlarmTrack.Value))
+                    SetVolume(SecondAlarmTrack.Value)
                     Exit While
                 Catch ex As Exception
                     If ex.Message = "Cannot Set Volume" Then SecondAlarmTrack.Value += 1 Else Exit While
@@ -121,7 +121,7 @@ Partial Public Class Configuratie
                 Case 1
                     While 1
                         Try
-                            SetVolume(Int(LT1Track.Value))
+                            SetVolume(LT1Track.Value)
                             Exit While
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then LT1Track.Value += 1 Else Exit While
@@ -131,7 +131,7 @@ Partial Public Class Configuratie
                 Case 2
                     While 1
                         Try
-                            SetVolume(Int(LT2Track.Value))
+                            SetVolume(LT2Track.Value)
                             Exit While
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then LT2Track.Value += 1 Else Exit While
@@ -141,7 +141,7 @@ Partial Public Class Configuratie
                 Case 3
                     While 1
                         Try
-                            SetVolume(Int(LT3Track.Value))
+                            SetVolume(LT3Track.Value)
                             Exit While
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then LT3Track.Value += 1 Else Exit While
@@ -151,7 +151,7 @@ Partial Public Class Configuratie
                 Case 4
                     While 1
                         Try
-                            SetVolume(Int(LT4Track.Value))
+                            SetVolume(LT4Track.Value)
                             Exit While
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then LT4Track.Value += 1 Else Exit While
@@ -161,7 +161,7 @@ Partial Public Class Configuratie
                 Case 5
                     While 1
                         Try
-                            SetVolume(Int(LT5Track.Value))
+                            SetVolume(LT5Track.Value)
                             Exit While
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then LT5Track.Value += 1 Else Exit While
@@ -171,7 +171,7 @@ Partial Public Class Configuratie
                 Case 6
                     While 1
                         Try
-                            SetVolume(Int(LT6Track.Value))
+                            SetVolume(LT6Track.Value)
                             Exit While
                         Catch ex As Exception
                             If ex.Message = "Cannot Set Volume" Then LT6Track.Value += 1 Else Exit While
@@ -411,11 +411,11 @@ Partial Public Class Configuratie
             NTTResult.Top = e.Y - 5
             ' Pixel x shows value x - 5 with two neighbours on each side. The bounds 7 to 258 keep
             ' the indices e.X - 7 to e.X - 3 inside 0..255; for example, x 258 lists 251 to 255.
-            NTTResult.Text = Str(e.X - 5 - 2) & " = " & Str(TempData(e.X - 5 - 2)) & vbNewLine
-            NTTResult.Text = NTTResult.Text & Str(e.X - 5 - 1) & " = " & Str(TempData(e.X - 5 - 1)) & vbNewLine
-            NTTResult.Text = NTTResult.Text & Str(e.X - 5) & " = " & Str(TempData(e.X - 5)) & vbNewLine
-            NTTResult.Text = NTTResult.Text & Str(e.X - 5 + 1) & " = " & Str(TempData(e.X - 5 + 1)) & vbNewLine
-            NTTResult.Text = NTTResult.Text & Str(e.X - 5 + 2) & " = " & Str(TempData(e.X - 5 + 2))
+            NTTResult.Text = Str(e.X - 5 - 2) & " = " & Str(NTTTelling(e.X - 5 - 2)) & vbNewLine
+            NTTResult.Text = NTTResult.Text & Str(e.X - 5 - 1) & " = " & Str(NTTTelling(e.X - 5 - 1)) & vbNewLine
+            NTTResult.Text = NTTResult.Text & Str(e.X - 5) & " = " & Str(NTTTelling(e.X - 5)) & vbNewLine
+            NTTResult.Text = NTTResult.Text & Str(e.X - 5 + 1) & " = " & Str(NTTTelling(e.X - 5 + 1)) & vbNewLine
+            NTTResult.Text = NTTResult.Text & Str(e.X - 5 + 2) & " = " & Str(NTTTelling(e.X - 5 + 2))
         End If
         ' The graph is redrawn without measuring, because lines drawn through CreateGraphics are
         ' lost wherever the label has covered them.
@@ -461,7 +461,7 @@ Partial Public Class Configuratie
 
             ' Old counts are cleared and the graph refreshed, so the new histogram starts from
             ' zero.
-            Array.Clear(TempData, 0, 256)
+            Array.Clear(NTTTelling, 0, 256)
             NTTGraph.Refresh()
 
             Call Main.Pollen(False)
@@ -475,7 +475,7 @@ Partial Public Class Configuratie
                 SerCardBits.MeasureNTT()
                 ' NTTSet, as left by MeasureNTT, is used directly as a bucket index, so it must
                 ' stay within 0 to 255, the range cleared and drawn here.
-                TempData(NTTSet) += 1
+                NTTTelling(NTTSet) += 1
                 Call Main.WaitDoevents(Val(MeasureDelay.Text))
             Next
             NTTTestBusy = False
@@ -509,7 +509,7 @@ Partial Public Class Configuratie
         For j = 0 To 255
             ' Bars grow 2 pixels per hit upward from the baseline at y 120, so 60 hits reach the
             ' top edge. With up to 1000 measurements, one bucket can run far past it.
-            gp.DrawLine(p, j + 5, 120, j + 5, 120 - (TempData(j) * 2))
+            gp.DrawLine(p, j + 5, 120, j + 5, 120 - (NTTTelling(j) * 2))
         Next
 
 

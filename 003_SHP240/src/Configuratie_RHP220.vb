@@ -16,8 +16,8 @@ Partial Public Class Configuratie
     ''' below are rebuilt from those grids. The form stays disabled until the end so nothing is
     ''' edited mid-save.
     ''' </summary>
-    Private Sub ABSettings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim errorFlag As Boolean = False
+    Private Sub Configuratie_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim GroepGebruikt As Boolean = False
         Me.Enabled = False
         ConfigExit.Show()
         NTTPanel.Visible = False
@@ -80,9 +80,9 @@ Partial Public Class Configuratie
         System.Array.Clear(Variabelen.LTBitPatternClass, 0, 1687)
         System.Array.Clear(Variabelen.LTBitPatterngroup, 0, 343)
         For lestijd As Integer = 1 To 6
-            For lesuur As Integer = 0 To Val(MaxAB.Text) - 1
-                If ABData.Item("LT" & Trim(Str(lestijd)), lesuur).Value = True And ABData.Item("AbActive", lesuur).Value = True Then
-                    Variabelen.LTBitPatternClass(lestijd, CInt(ABData.Item("ABPos", lesuur).Value)) = True
+            For AbRij As Integer = 0 To Val(MaxAB.Text) - 1
+                If ABData.Item("LT" & Trim(Str(lestijd)), AbRij).Value = True And ABData.Item("AbActive", AbRij).Value = True Then
+                    Variabelen.LTBitPatternClass(lestijd, CInt(ABData.Item("ABPos", AbRij).Value)) = True
                 End If
             Next
             ' There is one speaker group row per 5 stations: MaxAB 240 gives rows 0..47. The
@@ -103,14 +103,14 @@ Partial Public Class Configuratie
         ' A group gets its icon and name only when at least one station or speaker group row
         ' routes to it, and g is within MaxGrp.
         For g = 1 To 15
-            errorFlag = False
+            GroepGebruikt = False
             For i As Integer = 0 To Val(MaxAB.Text) - 1
-                If ABData.Item("OGR" & Trim(Str(g)), i).Value = True Then errorFlag = True
+                If ABData.Item("OGR" & Trim(Str(g)), i).Value = True Then GroepGebruikt = True
             Next
             For l As Integer = 0 To (Val(MaxAB.Text) / 5) - 1
-                If LSGrpGrid.Item("GR" & Trim(Str(g)), l).Value = True Then errorFlag = True
+                If LSGrpGrid.Item("GR" & Trim(Str(g)), l).Value = True Then GroepGebruikt = True
             Next
-            If errorFlag = False Or g > Val(MaxGrp.Text) Then
+            If GroepGebruikt = False Or g > Val(MaxGrp.Text) Then
                 Variabelen.GrpImageArray(g).Image = Nothing
                 Main.Controls("Groupnm" & Trim(Str(g))).Text = ""
             Else
@@ -171,7 +171,7 @@ Partial Public Class Configuratie
         ConfigExit.Dispose()
     End Sub
 
-    Private Sub ABSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Configuratie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Tabbladen.SelectedIndex = 0
         Main.Pollen(False)
 
@@ -298,12 +298,12 @@ Partial Public Class Configuratie
     ''' </summary>
     Private Sub Tijdpakker_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tijdpakker.KeyPress
         ' Under Mono a hidden control keeps the focus: the grid takes it, so LostFocus runs now.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
             Tijdpakker.Visible = False
             LestijdGrid.Focus()
         End If
-        If e.KeyChar = Chr(27) Then 'ESC 
+        If e.KeyChar = ChrW(Keys.Escape) Then
             e.Handled = True
             EscFlag = True
             Tijdpakker.Visible = False
@@ -316,7 +316,7 @@ Partial Public Class Configuratie
             EscFlag = False
             Tijdpakker.Visible = False
         Else
-            Dim alledat As Boolean = False
+            Dim CelWasGevuld As Boolean = False
             For n = 0 To LestijdGrid.RowCount - 1
                 ' The row being edited is skipped, so confirming an unchanged time is not reported
                 ' as a duplicate.
@@ -329,13 +329,13 @@ Partial Public Class Configuratie
             Next
             ' If the cell was empty before this entry, the cursor moves to the next row for the
             ' next time. If it held a value, the cursor stays.
-            If LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex).Value <> "" Then alledat = True
+            If LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex).Value <> "" Then CelWasGevuld = True
             If LestijdGrid.CurrentCell.RowIndex = LestijdGrid.RowCount - 1 Then
                 LestijdGrid.RowCount += 1
                 LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex - 1).Value = Tijdpakker.Text
             Else
                 LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex).Value = Tijdpakker.Text
-                If alledat = False Then LestijdGrid.CurrentCell = LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex + 1)
+                If CelWasGevuld = False Then LestijdGrid.CurrentCell = LestijdGrid.Item(LestijdGrid.CurrentCell.ColumnIndex, LestijdGrid.CurrentCell.RowIndex + 1)
             End If
             Tijdpakker.Visible = False
             SorteerLT()

@@ -63,7 +63,7 @@ Public Class ConfigPartsTests
 
     <Fact>
     Public Sub TheNttPanelCountsTheTelephoneCardsLevelsAndTheCpuResetReachesTheCentral()
-        Dim counts = GetType(Configuratie).GetField("TempData", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim counts = GetType(Configuratie).GetField("NTTTelling", BindingFlags.NonPublic Or BindingFlags.Instance)
         OpenDialog()
         Try
             OnUi(Sub()
