@@ -17,36 +17,31 @@ Public Class GemisteOproepen
         Dim bm As Bitmap
         Dim g As Graphics
         Dim ft As Font
-        Dim wbrush As SolidBrush
-        Dim bbrush As SolidBrush
+        Dim tekstBrush As SolidBrush
+        Dim schaduwBrush As SolidBrush
         Dim x As Single
         Dim y As Single
 
         bm = New Bitmap(OproepMemo.Width, 215)
         g = Graphics.FromImage(bm)
         ft = New Font("Arial", 12)
-        wbrush = New SolidBrush(Color.Black)
-        bbrush = New SolidBrush(Color.LightGray)
-        Dim zin1 As Single = 0
+        tekstBrush = New SolidBrush(Color.Black)
+        schaduwBrush = New SolidBrush(Color.LightGray)
         OproepMemo.Image = bm
         ' Centres the title. A 215-pixel box with 115-pixel text gives x = 50.
         x = (OproepMemo.Width - _
             g.MeasureString("Gemiste oproepen", ft).Width) / 2
 
-        ' ==> de breedte van de tekst
-        zin1 = g.MeasureString("Gemiste oproepen", ft).Width
-
         ' ==> Tekenen van de tekst 
-        g.DrawString("Gemiste oproepen", ft, bbrush, x + 1, 8)
-        g.DrawString("Gemiste oproepen", ft, wbrush, x, 7)
+        g.DrawString("Gemiste oproepen", ft, schaduwBrush, x + 1, 8)
+        g.DrawString("Gemiste oproepen", ft, tekstBrush, x, 7)
         OproepMemo.Image = bm
     End Sub
 
     Private Sub GemisteOproepen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set in het scherm een tekst
         SetText()
-        Dim TextIn As RichTextBox = GemOprText
-        With TextIn
+        With GemOprText
 
             ' ==> selecteer alle tekst in het richtextbox
             .SelectAll()
@@ -55,8 +50,6 @@ Public Class GemisteOproepen
             ' dat bepaald de plaats van de volgende tab.
             .SelectionTabs = New Integer() {1, 50, 80}
         End With
-        ' This only drops the local reference; the text box itself stays in use.
-        TextIn = Nothing
 
     End Sub
 End Class
