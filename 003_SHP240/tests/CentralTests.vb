@@ -123,6 +123,11 @@ Public Class CentralTests
             Assert.True(WaitFor(Function() OToestel(2) AndAlso F.CallerNr1.Text = "103", 10000), "answered, queue kept")
             Assert.True(OnUi(Function() AutoAnswerTimer(1) > 0), "station 1's countdown runs on")
         Finally
+            ' Hung up while MaxTel is still on, so the busy relay (BusyFlag) is released before MaxTel goes off.
+            For Each n In {2, 3}
+                If Haak(n) Then Station("hang", n)
+            Next
+            WaitFor(Function() Not BusyFlag)
             OnUi(Sub()
                      Config.AutoAnswerCheck.Checked = False : Config.MaxTel.Checked = False : Config.Calloutactive.Checked = False
                      Config.ABData("Telefoon", 1).Value = Nothing
