@@ -165,8 +165,7 @@ Partial Class Main
         SendByte(7) = TelD4Bits
         ' Controlesom holds the frame checksum. Bytes 8 to 10 count as zero because SendByte was
         ' cleared above.
-        Dim Controlesom As Integer
-        Controlesom = Val(SendByte(2)) + Val(SendByte(3)) + Val(SendByte(4)) + Val(SendByte(5)) + Val(SendByte(6)) + Val(SendByte(7)) + Val(SendByte(8)) + Val(SendByte(9)) + Val(SendByte(10))
+        Dim Controlesom As Integer = Val(SendByte(2)) + Val(SendByte(3)) + Val(SendByte(4)) + Val(SendByte(5)) + Val(SendByte(6)) + Val(SendByte(7)) + Val(SendByte(8)) + Val(SendByte(9)) + Val(SendByte(10))
 
         ' Only the low 8 bits of the sum are kept and sent as two nibbles, each ORed with &H30.
         ' Example: a sum of &H1A3 keeps &HA3, so byte 11 is &H33 and byte 12 is &H3A.

@@ -5,7 +5,8 @@ Imports System.Linq
 
 ''' <summary>
 ''' Jobs from the central (classroom calls, incoming calls, evacuation, external alarm and bell by
-''' input, configuration fault) in demo mode; the sending side in calls of the test's own with DemoMode off. Classrooms are set up as the Lokalen tab would.
+''' input, configuration fault) in demo mode; the sending side in calls of the test's own with
+''' DemoMode off. Classrooms are set up as the Lokalen tab would.
 ''' </summary>
 Public Class CentralTests
     Implements IDisposable
@@ -48,10 +49,15 @@ Public Class CentralTests
         OnUi(Sub() m.Invoke(Program.Main, args))
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    ''' <summary>Hangs up every station that is off the hook.</summary>
+    Private Sub HangUpAll()
         For n = 1 To 8
             If Haak(n) Then Station("hang", n)
         Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        HangUpAll()
         Rooms(0)
         OnUi(Sub()
                  Config.WRTactive.Checked = False : Config.GemOprCheck.Checked = False
@@ -124,9 +130,7 @@ Public Class CentralTests
             Assert.True(OnUi(Function() AutoAnswerTimer(1) > 0), "station 1's countdown runs on")
         Finally
             ' Hung up while MaxTel is still on, so the busy relay (BusyFlag) is released before MaxTel goes off.
-            For Each n In {2, 3}
-                If Haak(n) Then Station("hang", n)
-            Next
+            HangUpAll()
             WaitFor(Function() Not BusyFlag)
             OnUi(Sub()
                      Config.AutoAnswerCheck.Checked = False : Config.MaxTel.Checked = False : Config.Calloutactive.Checked = False
